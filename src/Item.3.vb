@@ -1,0 +1,4 @@
+Partial Public Class Item
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class
