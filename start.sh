@@ -1,0 +1,18 @@
+#!/usr/bin/env bash
+# Starts QC1x: builds if needed, starts the stand-ins from stubs/ in the background,
+# runs the program under Mono (on $DISPLAY, or under Xvfb when there is none) and stops
+# the stand-ins when the program exits.
+set -eu
+cd "$(dirname "$0")"
+exe=src/bin/Debug/net48/QC1x.exe
+[ -f "$exe" ] || dotnet build QC1x.sln -nologo -v q
+. ./stubs/env.sh
+data="${XDG_DATA_HOME:-$HOME/.local/share}"
+mkdir -p "$data/qc1x-sqlserver"
+pids=()
+trap 'kill "${pids[@]}" 2>/dev/null || true' EXIT
+dotnet stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll --data "$data/qc1x-sqlserver" & pids+=($!)
+if [ -f stubs/WebSites/bin/Debug/net10.0/WebSites.dll ]; then
+  dotnet stubs/WebSites/bin/Debug/net10.0/WebSites.dll & pids+=($!)
+fi
+if [ -n "${DISPLAY:-}" ]; then mono "$exe" "$@"; else xvfb-run -a mono "$exe" "$@"; fi
