@@ -83,7 +83,7 @@ Partial Public Class QCDataSet
             Me.columnCatID.ReadOnly = true
             Me.columnCatID.Unique = true
             Me.columnCategoryCustom.AllowDBNull = false
-            Me.columnCategoryCustom.MaxLength = 40
+            Me.columnCategoryCustom.MaxLength = 64
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -360,7 +360,7 @@ Partial Public Class QCDataSet
             Me.columnCatID.ReadOnly = true
             Me.columnCatID.Unique = true
             Me.columnCategorySector.AllowDBNull = false
-            Me.columnCategorySector.MaxLength = 40
+            Me.columnCategorySector.MaxLength = 64
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -146,6 +146,23 @@ err:    Next
         load_Configfile()
     End Sub
 
+    Sub Set_Adapters()
+        ' Points every adapter of the main window at the database of the current QCpath. The
+        ' adapters otherwise keep the connection string they were created with.
+        Me.ItemsTableAdapter.Connection.ConnectionString = connectionString
+        Me.DepotsTableAdapter.Connection.ConnectionString = connectionString
+        Me.HistTableAdapter.Connection.ConnectionString = connectionString
+        Me.TransTableAdapter.Connection.ConnectionString = connectionString
+        Me.ServersTableAdapter.Connection.ConnectionString = connectionString
+        Me.QCviewTableAdapter.Connection.ConnectionString = connectionString
+        Me.CategoryTypeTableAdapter.Connection.ConnectionString = connectionString
+        Me.CategoryRegionTableAdapter.Connection.ConnectionString = connectionString
+        Me.CategorySectorTableAdapter.Connection.ConnectionString = connectionString
+        Me.CategoryCustomTableAdapter.Connection.ConnectionString = connectionString
+        Me.CurrenciesTableAdapter.Connection.ConnectionString = connectionString
+        Me.DocsTableAdapter1.Connection.ConnectionString = connectionString
+    End Sub
+
     Private Sub Get_FilePath()
 
         Dim con As New SqlClient.SqlConnection("Data Source=" & Instance & ";Initial Catalog=master;Integrated Security=True;Connect Timeout=90;")

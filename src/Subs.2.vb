@@ -338,7 +338,7 @@ Partial Module Subs
 
         'Update
         '        @@@@@@@@@ config.Update
-        suchstring = "intraday="
+        suchstring = "::intraday="
         If InStr(1, z, suchstring) <> 0 Then Config.Intraday = Mid(z, InStr(1, z, suchstring) + Len(suchstring), InStr(InStr(1, z, suchstring) + Len(suchstring), z, "::") - (InStr(1, z, suchstring) + Len(suchstring)))
         suchstring = "stoploss="
         If InStr(1, z, suchstring) <> 0 Then Config.stoploss = Mid(z, InStr(1, z, suchstring) + Len(suchstring), InStr(InStr(1, z, suchstring) + Len(suchstring), z, "::") - (InStr(1, z, suchstring) + Len(suchstring)))

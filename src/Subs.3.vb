@@ -212,6 +212,7 @@ Partial Module Subs
         PrintLine(file, "chart_ma38_days=" & Config.Chart_MA38_Days)
         PrintLine(file, "chart_ma90_days=" & Config.Chart_MA90_Days)
         PrintLine(file, "chart_ma200_days=" & Config.Chart_MA200_Days)
+        PrintLine(file, "chart_trans=" & Config.Chart_Trans)
         PrintLine(file, "chart_range=" & Config.Chart_Range)
         PrintLine(file, "chart_range2=" & Config.Chart_Range2)
         PrintLine(file, "diagram=" & Config.Diagram)

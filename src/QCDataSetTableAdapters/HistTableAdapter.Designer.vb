@@ -125,7 +125,7 @@ Namespace QCDataSetTableAdapters
             Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_Quote", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Quote", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
             Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_Quote", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Quote", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
             Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_Volume", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Volume", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
-            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_Volume", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Volume", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_Volume", Global.System.Data.SqlDbType.BigInt, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Volume", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
             Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_Open1", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Open1", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
             Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_Open1", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Open1", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
             Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_Close1", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Close1", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
@@ -144,7 +144,7 @@ Namespace QCDataSetTableAdapters
             Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ID", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "ID", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
             Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@QuoteDate", Global.System.Data.SqlDbType.DateTime, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "QuoteDate", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
             Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Quote", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Quote", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
-            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Volume", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Volume", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Volume", Global.System.Data.SqlDbType.BigInt, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Volume", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
             Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Open1", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Open1", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
             Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Close1", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Close1", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
             Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Low", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Low", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
@@ -167,7 +167,7 @@ Namespace QCDataSetTableAdapters
             Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ID", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "ID", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
             Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@QuoteDate", Global.System.Data.SqlDbType.DateTime, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "QuoteDate", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
             Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Quote", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Quote", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Volume", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Volume", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Volume", Global.System.Data.SqlDbType.BigInt, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Volume", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
             Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Open1", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Open1", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
             Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Close1", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Close1", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
             Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Low", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Low", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
@@ -179,7 +179,7 @@ Namespace QCDataSetTableAdapters
             Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_Quote", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Quote", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
             Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_Quote", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Quote", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
             Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_Volume", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Volume", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
-            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_Volume", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Volume", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_Volume", Global.System.Data.SqlDbType.BigInt, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Volume", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
             Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_Open1", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Open1", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
             Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_Open1", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Open1", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
             Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_Close1", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Close1", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
@@ -301,7 +301,7 @@ Namespace QCDataSetTableAdapters
                     ByVal Original_ID As Integer,  _
                     ByVal Original_QuoteDate As Global.System.Nullable(Of Date),  _
                     ByVal Original_Quote As Global.System.Nullable(Of Double),  _
-                    ByVal Original_Volume As Global.System.Nullable(Of Double),  _
+                    ByVal Original_Volume As Global.System.Nullable(Of Long),  _
                     ByVal Original_Open1 As Global.System.Nullable(Of Double),  _
                     ByVal Original_Close1 As Global.System.Nullable(Of Double),  _
                     ByVal Original_Low As Global.System.Nullable(Of Double),  _
@@ -324,7 +324,7 @@ Namespace QCDataSetTableAdapters
             End If
             If (Original_Volume.HasValue = true) Then
                 Me.Adapter.DeleteCommand.Parameters(6).Value = CType(0,Object)
-                Me.Adapter.DeleteCommand.Parameters(7).Value = CType(Original_Volume.Value,Double)
+                Me.Adapter.DeleteCommand.Parameters(7).Value = CType(Original_Volume.Value,Long)
             Else
                 Me.Adapter.DeleteCommand.Parameters(6).Value = CType(1,Object)
                 Me.Adapter.DeleteCommand.Parameters(7).Value = Global.System.DBNull.Value
@@ -376,7 +376,7 @@ Namespace QCDataSetTableAdapters
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Insert, true)>  _
-        Public Overloads Overridable Function Insert(ByVal ID As Integer, ByVal QuoteDate As Global.System.Nullable(Of Date), ByVal Quote As Global.System.Nullable(Of Double), ByVal Volume As Global.System.Nullable(Of Double), ByVal Open1 As Global.System.Nullable(Of Double), ByVal Close1 As Global.System.Nullable(Of Double), ByVal Low As Global.System.Nullable(Of Double), ByVal High As Global.System.Nullable(Of Double)) As Integer
+        Public Overloads Overridable Function Insert(ByVal ID As Integer, ByVal QuoteDate As Global.System.Nullable(Of Date), ByVal Quote As Global.System.Nullable(Of Double), ByVal Volume As Global.System.Nullable(Of Long), ByVal Open1 As Global.System.Nullable(Of Double), ByVal Close1 As Global.System.Nullable(Of Double), ByVal Low As Global.System.Nullable(Of Double), ByVal High As Global.System.Nullable(Of Double)) As Integer
             Me.Adapter.InsertCommand.Parameters(0).Value = CType(ID,Integer)
             If (QuoteDate.HasValue = true) Then
                 Me.Adapter.InsertCommand.Parameters(1).Value = CType(QuoteDate.Value,Date)
@@ -389,7 +389,7 @@ Namespace QCDataSetTableAdapters
                 Me.Adapter.InsertCommand.Parameters(2).Value = Global.System.DBNull.Value
             End If
             If (Volume.HasValue = true) Then
-                Me.Adapter.InsertCommand.Parameters(3).Value = CType(Volume.Value,Double)
+                Me.Adapter.InsertCommand.Parameters(3).Value = CType(Volume.Value,Long)
             Else
                 Me.Adapter.InsertCommand.Parameters(3).Value = Global.System.DBNull.Value
             End If
@@ -436,7 +436,7 @@ Namespace QCDataSetTableAdapters
                     ByVal ID As Integer,  _
                     ByVal QuoteDate As Global.System.Nullable(Of Date),  _
                     ByVal Quote As Global.System.Nullable(Of Double),  _
-                    ByVal Volume As Global.System.Nullable(Of Double),  _
+                    ByVal Volume As Global.System.Nullable(Of Long),  _
                     ByVal Open1 As Global.System.Nullable(Of Double),  _
                     ByVal Close1 As Global.System.Nullable(Of Double),  _
                     ByVal Low As Global.System.Nullable(Of Double),  _
@@ -445,7 +445,7 @@ Namespace QCDataSetTableAdapters
                     ByVal Original_ID As Integer,  _
                     ByVal Original_QuoteDate As Global.System.Nullable(Of Date),  _
                     ByVal Original_Quote As Global.System.Nullable(Of Double),  _
-                    ByVal Original_Volume As Global.System.Nullable(Of Double),  _
+                    ByVal Original_Volume As Global.System.Nullable(Of Long),  _
                     ByVal Original_Open1 As Global.System.Nullable(Of Double),  _
                     ByVal Original_Close1 As Global.System.Nullable(Of Double),  _
                     ByVal Original_Low As Global.System.Nullable(Of Double),  _
@@ -463,7 +463,7 @@ Namespace QCDataSetTableAdapters
                 Me.Adapter.UpdateCommand.Parameters(2).Value = Global.System.DBNull.Value
             End If
             If (Volume.HasValue = true) Then
-                Me.Adapter.UpdateCommand.Parameters(3).Value = CType(Volume.Value,Double)
+                Me.Adapter.UpdateCommand.Parameters(3).Value = CType(Volume.Value,Long)
             Else
                 Me.Adapter.UpdateCommand.Parameters(3).Value = Global.System.DBNull.Value
             End If
@@ -505,7 +505,7 @@ Namespace QCDataSetTableAdapters
             End If
             If (Original_Volume.HasValue = true) Then
                 Me.Adapter.UpdateCommand.Parameters(14).Value = CType(0,Object)
-                Me.Adapter.UpdateCommand.Parameters(15).Value = CType(Original_Volume.Value,Double)
+                Me.Adapter.UpdateCommand.Parameters(15).Value = CType(Original_Volume.Value,Long)
             Else
                 Me.Adapter.UpdateCommand.Parameters(14).Value = CType(1,Object)
                 Me.Adapter.UpdateCommand.Parameters(15).Value = Global.System.DBNull.Value
@@ -562,7 +562,7 @@ Namespace QCDataSetTableAdapters
                     ByVal ID As Integer,  _
                     ByVal QuoteDate As Global.System.Nullable(Of Date),  _
                     ByVal Quote As Global.System.Nullable(Of Double),  _
-                    ByVal Volume As Global.System.Nullable(Of Double),  _
+                    ByVal Volume As Global.System.Nullable(Of Long),  _
                     ByVal Open1 As Global.System.Nullable(Of Double),  _
                     ByVal Close1 As Global.System.Nullable(Of Double),  _
                     ByVal Low As Global.System.Nullable(Of Double),  _
@@ -571,7 +571,7 @@ Namespace QCDataSetTableAdapters
                     ByVal Original_ID As Integer,  _
                     ByVal Original_QuoteDate As Global.System.Nullable(Of Date),  _
                     ByVal Original_Quote As Global.System.Nullable(Of Double),  _
-                    ByVal Original_Volume As Global.System.Nullable(Of Double),  _
+                    ByVal Original_Volume As Global.System.Nullable(Of Long),  _
                     ByVal Original_Open1 As Global.System.Nullable(Of Double),  _
                     ByVal Original_Close1 As Global.System.Nullable(Of Double),  _
                     ByVal Original_Low As Global.System.Nullable(Of Double),  _
