@@ -76,6 +76,13 @@ Public Module Module1
 #End Region
 
 #Region "Main window state"
+    ' Set when the main window has finished starting.
+    Public Loaded As Boolean
+    ' A quote download of the list is running; Stopp asks it to stop.
+    Public DownLoading As Boolean
+    Public Stopp As Boolean
+    ' The next export writes only the focused row.
+    Public Export1Quote As Boolean
     ' Auto-update countdown in Timer2 ticks.
     Public Counter As Integer
     ' News ticker: current feed (0..4), full cycles since the last reload, settings changed,

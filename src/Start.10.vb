@@ -121,6 +121,7 @@ Partial Public Class Start
         Bar1.Reset()
         Application.DoEvents()
         ServerId = 1
+        Server.SetData(BindingContext, QCDataSet)
         Server.ShowDialog()
     End Sub
 
@@ -139,6 +140,7 @@ Partial Public Class Start
             ' the Catch.
             SqlCommand.CommandText = "Insert Items (DepotID,Item,CurID,Hide,Skip,ExcludeFromExport) Values (" & CInt(XtraTabControl1.SelectedTabPage.Tooltip) & ",'QCnew',0,0,0,0)"
             v = SqlCommand.ExecuteNonQuery
+            LogSQL(v, SqlCommand.CommandText)
             ' This lookup assumes only the new row carries 'QCnew'.
             SqlCommand.CommandText = "Select ID FROM Items WHERE ITEM='QCnew'"
             ID = SqlCommand.ExecuteScalar
@@ -151,8 +153,6 @@ Partial Public Class Start
             Fill_QC()
 
             Log(v.ToString + " " + q(231))
-            ' CommandText is the Update by now, while v is the Insert's row count.
-            LogSQL(v, SqlCommand.CommandText)
         Catch ex As Exception
             LogExc(ex)
         End Try

@@ -249,11 +249,11 @@ Partial Public Class Start
         connection.Close()
         DepotsTableAdapter.Fill(QCDataSet.Depots)
         Tabs()
-        XtraTabControl1.SelectedTabPageIndex = XtraTabControl1.TabPages.Count
+        XtraTabControl1.SelectedTabPageIndex = XtraTabControl1.TabPages.Count - 1
 
         qciFile = FreeFile()
         n = Len(rec)
-        FileOpen(qciFile, OpenFileDialog1.FileName, OpenMode.Random, Len:=n)
+        FileOpen(qciFile, OpenFileDialog1.FileName, OpenMode.Random, RecordLength:=n)
         ' Only whole records count: a 1000-byte file with 96-byte records gives 10, and the
         ' trailing 40 bytes are ignored.
         y = LOF(qciFile) \ n
@@ -333,7 +333,7 @@ Partial Public Class Start
                 If File.Exists(dtefile) Then
                     n = Len(TransRec)
                     f = FreeFile()
-                    FileOpen(f, dtefile, OpenMode.Random, Len:=n)
+                    FileOpen(f, dtefile, OpenMode.Random, RecordLength:=n)
                     j = LOF(f) \ n
 
                     For m = 1 To j
@@ -369,7 +369,7 @@ Partial Public Class Start
                 End If
                 n = Len(HistRec)
                 hf = FreeFile()
-                FileOpen(hf, lf, OpenMode.Random, Len:=n)
+                FileOpen(hf, lf, OpenMode.Random, RecordLength:=n)
                 k = LOF(hf) \ n
 
                 ' An empty history file skips FileClose(hf); the argument-less FileClose after

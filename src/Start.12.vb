@@ -140,7 +140,7 @@ Partial Public Class Start
 
                     doyouwanttooverwritetheexistingfile = True
                     If Config.exportoverwrite = True Then
-                        If FileLen(file_Export) <> 0 Then
+                        If System.IO.File.Exists(zw1) Then
                             If XtraMessageBox.Show(q(254), "QuoteCompiler", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
                                 doyouwanttooverwritetheexistingfile = False
                             End If

@@ -79,13 +79,13 @@ Partial Public Class Start
                 End If
                 searchtxt = "[&Time]"
                 If Mid(hf_String, tcount, Len(searchtxt)) = searchtxt Then
-                    strtext = strtext & Format(Now(), "hh:mm:ss")
+                    strtext = strtext & Format(Now(), "HH:mm:ss")
                     tcount = tcount + Len(searchtxt) - 1
                     lenght = 1
                 End If
                 searchtxt = "[&Time.Hour]"
                 If Mid(hf_String, tcount, Len(searchtxt)) = searchtxt Then
-                    strtext = strtext & Mid(Format(Now(), "hh:mm:ss"), 1, 2)
+                    strtext = strtext & Mid(Format(Now(), "HH:mm:ss"), 1, 2)
                     tcount = tcount + Len(searchtxt) - 1
                     lenght = 1
                 End If
@@ -97,7 +97,7 @@ Partial Public Class Start
                 End If
                 searchtxt = "[&Timestamp]"
                 If Mid(hf_String, tcount, Len(searchtxt)) = searchtxt Then
-                    strtext = strtext & Format(Now(), "yyyyMMddhhmmss")
+                    strtext = strtext & Format(Now(), "yyyyMMddHHmmss")
                     tcount = tcount + Len(searchtxt) - 1
                     lenght = 1
                 End If
@@ -148,7 +148,7 @@ Partial Public Class Start
 
     End Sub
 
-    Private Sub BarButtonItem28_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem28.ItemClick
+    Private Sub BarButtonItem28_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem28.ItemClick, BarButtonItem25.ItemClick
         Configform.Import(0)
     End Sub
     Private Sub BarButtonItem29_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem29.ItemClick
@@ -289,6 +289,7 @@ Partial Public Class Start
         Dim tmp As DLparams = e.Argument
         Dim tmpstrg As String
         tmpstrg = DL2(tmp.URL, tmp.URL)
+        If tmpstrg <> "" Then Result(tmp.LFD, 1) = tmpstrg
         e.Result = tmp
     End Sub
     Private Sub BGW_Completed(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
@@ -386,7 +387,7 @@ Partial Public Class Start
             End If
 
             ' A response starting with "N/A" is treated as having no price data.
-            If Mid(tmpstr, 1, 3) = "N/A" Then
+            If Mid(tmpstr, 2, 3) = "N/A" Then
                 tmpStatus = q(252) ' keine Kursdaten verfügbar
                 GoTo 1009
             End If

@@ -183,7 +183,7 @@ Download_Finished:
                     Else
                         Result(i, 1) = q(219) & ": " & Result(i, 1)
                     End If
-                ElseIf Mid(Result(i, 1), 1, 3) = "N/A" Then
+                ElseIf Mid(Result(i, 0), 2, 3) = "N/A" Then
                     Result(i, 1) = q(252)
                 Else
 

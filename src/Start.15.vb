@@ -38,7 +38,7 @@ Partial Public Class Start
                 If count = 0 Then Continue For
                 Zid = Mid(L, 2, count - 2)
                 row = QCDataSet.Servers.Select("ZID=" & Zid)(0) : SqlCmd.CommandText = "SELECT * FROM Servers WHERE ZID=" & Zid
-                conn.Open() : count = 0 : count = SqlCmd.ExecuteScalar : conn.Close()
+                conn.Open() : count = 0 : count = If(SqlCmd.ExecuteScalar Is Nothing, 0, 1) : conn.Close()
                 If count = 0 Then         ' neue Zeile in Serverliste eintragen
                     SqlCmd.CommandText = "INSERT Servers (ZID) VALUES (" & Zid & ")"
                     conn.Open() : count = SqlCmd.ExecuteNonQuery() : conn.Close()

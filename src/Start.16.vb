@@ -25,10 +25,10 @@ Partial Public Class Start
         If GridView1.FocusedRowHandle >= 0 Then
             ID = GridView1.GetRowCellValue(GridView1.FocusedRowHandle, colID)
             Call Delete_Intraday(ID, GridView1.GetRowCellDisplayText(GridView1.FocusedRowHandle, colItem))
+            FillQCID(ID)
         Else
             Call LogErr(q(442))
         End If
-        FillQCID(ID)
         ResultClick()
 
     End Sub

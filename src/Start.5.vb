@@ -318,10 +318,10 @@ END_SL_SB:
         ' The key is marked handled even if neither grid view has focus.
         If e.Control And e.KeyValue = Keys.C Then
             If GridView1.IsFocusedView Then
-                Clipboard = GridView1.GetFocusedDisplayText()
+                set_Clipboard(GridView1.GetFocusedDisplayText())
             End If
             If CardView1.IsFocusedView Then
-                Clipboard = CardView1.GetFocusedDisplayText()
+                set_Clipboard(CardView1.GetFocusedDisplayText())
             End If
             e.Handled = True
         End If

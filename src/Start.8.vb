@@ -22,7 +22,7 @@ Partial Public Class Start
         End Try
     End Sub
 
-    Private Sub BarButtonItem4_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem4.ItemClick
+    Private Sub BarButtonItem4_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem4.ItemClick, BarButtonItem24.ItemClick
         Dim i As Integer
 
         ' Showing columns in their absolute order brings back the column order of the form.

@@ -190,7 +190,7 @@ Partial Public Class Start
         Timer6.Enabled = True
     End Sub
     Private Sub GridView1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridView1.KeyDown
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter And GridView1.FocusedRowHandle >= 0 And Not DownLoading Then
             KeyClick()
             Dim nfm As New Item
             nfm.SetData(Me.BindingContext, QCDataSet, 0)

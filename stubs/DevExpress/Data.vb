@@ -38,10 +38,11 @@ Namespace DevExpress.Data
     Public Class CustomSummaryEventArgs
         Inherits EventArgs
 
-        Public Sub New(ByVal process As CustomSummaryProcess, ByVal rowHandle As Integer, ByVal groupRowHandle As Integer, ByVal totalValue As Object)
+        Public Sub New(ByVal process As CustomSummaryProcess, ByVal rowHandle As Integer, ByVal groupRowHandle As Integer, ByVal isGroupSummary As Boolean, ByVal totalValue As Object)
             Me.SummaryProcess = process
             Me.RowHandle = rowHandle
             Me.GroupRowHandle = groupRowHandle
+            Me.IsGroupSummary = isGroupSummary
             Me.TotalValue = totalValue
         End Sub
 
@@ -57,10 +58,6 @@ Namespace DevExpress.Data
         End Property
 
         Public ReadOnly Property IsGroupSummary As Boolean
-            Get
-                Return GroupRowHandle <> Integer.MinValue
-            End Get
-        End Property
     End Class
 
 End Namespace

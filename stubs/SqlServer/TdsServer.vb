@@ -57,8 +57,8 @@ Public Class TdsServer
             Dim from As New Net.IPEndPoint(Net.IPAddress.Any, 0)
             Dim request As Byte() = udp.Receive(from)
             If request.Length = 0 OrElse request(0) < 2 OrElse request(0) > 4 Then Continue Do
-            Dim text As String = "ServerName;" & Environment.MachineName & ";InstanceName;SQLEXPRESS;IsClustered;No;Version;10.50.1600.1;tcp;" & Port & ";;"
-            Dim body As Byte() = Text.Encoding.ASCII.GetBytes(text)
+            Dim info As String = "ServerName;" & Environment.MachineName & ";InstanceName;SQLEXPRESS;IsClustered;No;Version;10.50.1600.1;tcp;" & Port & ";;"
+            Dim body As Byte() = Text.Encoding.ASCII.GetBytes(info)
             Dim answer(body.Length + 2) As Byte
             answer(0) = 5
             answer(1) = CByte(body.Length And &HFF)
