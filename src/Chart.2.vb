@@ -96,7 +96,7 @@ Partial Public Class Chart
             Chart1.Type = ChartType.Combo
 
             'ohne diese zeile passt auf einmal der XAxis nicht mehr
-            Chart1.XAxis.Scale = Scale.Time
+            Chart1.XAxis.Scale = dotnetCHARTING.WinForms.Scale.Time
 
             'Set the directory where the charts will be created.
             Chart1.TempDirectory = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
@@ -139,15 +139,15 @@ Partial Public Class Chart
             Dim dataEngineBenchmark As New DataEngine
 
             dataEngine.ConnectionString = connectionString
-            dataEngine.DataProviderType = DataProviderType.OleDb
+            dataEngine.DataProviderType = DataProviderType.SqlClient
             dataEngine.StartDate = fromdt
             dataEngine.EndDate = todt
 
             dataEngineSeriesLine.ConnectionString = connectionString
-            dataEngineSeriesLine.DataProviderType = DataProviderType.OleDb
+            dataEngineSeriesLine.DataProviderType = DataProviderType.SqlClient
 
             dataEngineBenchmark.ConnectionString = connectionString
-            dataEngineBenchmark.DataProviderType = DataProviderType.OleDb
+            dataEngineBenchmark.DataProviderType = DataProviderType.SqlClient
             dataEngineBenchmark.StartDate = fromdt
             dataEngineBenchmark.EndDate = todt
 
@@ -159,10 +159,10 @@ Partial Public Class Chart
             Chart1.YAxis.DefaultTick.Label.Color = Color.Black
             Chart1.YAxis.DefaultTick.Label.Font = New Font("Arial", 9.0F, FontStyle.Bold)
             If Config.Chart_Linear Then
-                Chart1.YAxis.Scale = Scale.Normal
+                Chart1.YAxis.Scale = dotnetCHARTING.WinForms.Scale.Normal
                 Chart1.YAxis.MinorInterval = 0
             Else
-                Chart1.YAxis.Scale = Scale.Range
+                Chart1.YAxis.Scale = dotnetCHARTING.WinForms.Scale.Range
                 Chart1.YAxis.MinorInterval = 10
             End If
 
@@ -170,9 +170,9 @@ Partial Public Class Chart
 
             ' Missing High, Low or Open fall back to the close, so a row with only a close still
             ' gives a valid bar. Missing volume counts as zero.
-            dataEngine.SqlStatement = "SELECT QuoteDate, COALESCE(Volume,0) AS Volume, COALESCE(High,Quote) As High,COALESCE(Low,Quote) As Low, Quote, COALESCE(Open1,Quote) As Open1 FROM Hist WHERE ID=" & Index & " ORDER BY QuoteDate"
+            dataEngine.SqlStatement = "SELECT QuoteDate, COALESCE(Volume,0) AS Volume, COALESCE(High,Quote) As High,COALESCE(Low,Quote) As Low, Quote, COALESCE(Open1,Quote) As Open1 FROM Hist WHERE ID=" & ID & " ORDER BY QuoteDate"
 
-            dataEngineSeriesLine.SqlStatement = "SELECT QuoteDate,Quote FROM Hist WHERE ID=" & Index & " ORDER BY QuoteDate"
+            dataEngineSeriesLine.SqlStatement = "SELECT QuoteDate,Quote FROM Hist WHERE ID=" & ID & " ORDER BY QuoteDate"
             dataEngineBenchmark.SqlStatement = "SELECT QuoteDate,Quote FROM Hist WHERE ID=" & IndexBenchmark & " ORDER BY QuoteDate"
 
 
@@ -231,7 +231,7 @@ Partial Public Class Chart
 
                 If Config.Chart_Trans Then
 
-                    transSeries = GetTrans(Index, fromdt, todt)
+                    transSeries = GetTrans(ID, fromdt, todt)
                     Bench(transSeries)
                     transSeries.Name = q(399)
                     transSeries.Type = SeriesType.Point
@@ -293,7 +293,7 @@ Partial Public Class Chart
                         momentumSeries.DefaultElement.Marker.Type = ElementMarkerType.None
                         chartArea2.HeightPercentage = 20
                         chartArea2.Label.Text = momentumSeries.Name
-                        chartArea2.YAxis.Scale = Scale.Normal
+                        chartArea2.YAxis.Scale = dotnetCHARTING.WinForms.Scale.Normal
                         Dim PercentRef As New AxisMarker("100 %", New Line(Color.Red), 100)
                         chartArea2.YAxis.Markers.Add(PercentRef)
 
@@ -331,7 +331,7 @@ Partial Public Class Chart
 
                         chartArea3.HeightPercentage = 20
                         chartArea3.Label.Text = q(542)
-                        chartArea3.YAxis.Scale = Scale.Normal
+                        chartArea3.YAxis.Scale = dotnetCHARTING.WinForms.Scale.Normal
                         chartArea3.SeriesCollection.Add(aroonUpSeries)
                         chartArea3.SeriesCollection.Add(aroonDownSeries)
 

@@ -35,7 +35,7 @@ Partial Public Class Chart
 
             ' Takes the first element strictly later than date1. If none is found, a stays 1 and
             ' the series is only divided by 0.01.
-            For p = 1 To ser.Elements.Count
+            For p = 0 To ser.Elements.Count - 1
                 If ser.Elements(p).XDateTime > date1 Then
                     a = ser.Elements(p).Close
                     Exit For
@@ -43,7 +43,7 @@ Partial Public Class Chart
                 End If
             Next
 
-            ser.Name = ser.Name & " [%] " & "(" & QCview.FindById(Index).Item & ")"
+            ser.Name = ser.Name & " [%] " & "(" & C_QCDataset.QCview.FindById(Start.GridView1.GetFocusedRowCellValue("ID")).Item & ")"
             ' Dividing by one percent of the base makes the base 100. For example, with a base
             ' close of 50 the divisor is 0.5, so a close of 55 becomes 110.
             ser = Series.Divide(ser, a * 0.01)
@@ -178,10 +178,10 @@ Partial Public Class Chart
         End Try
 
     End Function
-    Private Sub Chart_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Chart_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
 
     End Sub
-    Private Sub Chart_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Chart_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
 
         If (e.KeyCode = Keys.Escape) Then
@@ -361,7 +361,7 @@ Partial Public Class Chart
 
     Private Sub BarButtonItem8_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem8.ItemClick
 
-        Export(ImageFormat.Png)
+        Export(ImageFormat.Jpg)
 
     End Sub
 
@@ -373,7 +373,7 @@ Partial Public Class Chart
 
     Private Sub BarButtonItem10_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem10.ItemClick
 
-        Export(ImageFormat.Jpg)
+        Export(ImageFormat.Png)
 
     End Sub
 
@@ -478,7 +478,7 @@ Partial Public Class Chart
         Redraw_Chart()
     End Sub
 
-    Private Sub BarEditItem5_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BarEditItem5_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarEditItem5.ItemClick
 
     End Sub
 
@@ -598,7 +598,7 @@ Partial Public Class Chart
     ''' Removes the last drawn point. When the series has no points left, the series itself is
     ''' removed.
     ''' </summary>
-    Private Sub SimpleButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SimpleButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton3.Click
         KeyClick()
         If ElementCount > 0 Then
 
@@ -629,7 +629,7 @@ Partial Public Class Chart
 
     End Sub
 
-    Private Sub RepositoryItemGridLookUpEdit1_ButtonClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs)
+    Private Sub RepositoryItemGridLookUpEdit1_ButtonClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles RepositoryItemGridLookUpEdit1.ButtonClick
 
         ' Button 1 clears the benchmark selection.
         If e.Button.Index = 1 Then
@@ -639,7 +639,7 @@ Partial Public Class Chart
 
     End Sub
 
-    Private Sub RepositoryItemGridLookUpEdit1_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RepositoryItemGridLookUpEdit1_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RepositoryItemGridLookUpEdit1.EditValueChanged
 
         KeyClick()
 
@@ -656,7 +656,7 @@ Partial Public Class Chart
     ''' <summary>
     ''' Saves the window size and position after the user finishes resizing it.
     ''' </summary>
-    Private Sub Chart_ResizeEnd(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Chart_ResizeEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ResizeEnd
 
 
         Config.Chart_Width = sender.width
@@ -669,7 +669,7 @@ Partial Public Class Chart
         save_Configfile()
     End Sub
 
-    Private Sub BarEditItem4_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BarEditItem4_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BarEditItem4.EditValueChanged
 
         ' The clear button is enabled only while a benchmark is selected.
         If BarEditItem4.EditValue = Nothing Then

@@ -5,7 +5,7 @@ Partial Public Class Chart
 #Region " Windows Form Designer generated code "
 
 
-    Private Sub RepositoryItemCheckEdit2_EditValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RepositoryItemCheckEdit2_EditValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RepositoryItemCheckEdit2.EditValueChanged
         KeyClick()
         ' Ticked means a non-linear scale, so Chart_Linear stores the inverse of the edit value.
         Config.Chart_Linear = Not (sender.editvalue)
@@ -18,7 +18,7 @@ Partial Public Class Chart
     End Sub
 
 
-    Private Sub BarEditItem6_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BarEditItem6_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarEditItem6.ItemClick
 
     End Sub
 

@@ -513,7 +513,7 @@ Partial Class Chart
         '
         'BarButtonItem7
         '
-        Me.BarButtonItem7.Caption = "To BMP"
+        Me.BarButtonItem7.Caption = "To GIF"
         Me.BarButtonItem7.Id = 17
         Me.BarButtonItem7.Name = "BarButtonItem7"
         '
@@ -525,7 +525,7 @@ Partial Class Chart
         '
         'BarButtonItem9
         '
-        Me.BarButtonItem9.Caption = "To TIF"
+        Me.BarButtonItem9.Caption = "To SVG"
         Me.BarButtonItem9.Id = 19
         Me.BarButtonItem9.Name = "BarButtonItem9"
         '

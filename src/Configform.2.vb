@@ -167,7 +167,7 @@ Partial Public Class Configform
                     Verz = ButtonEdit12.Text
                     ' Closes every file opened with FileOpen before files are copied.
                     FileClose()
-                    If System.IO.File.Exists(file_Ini) Then System.IO.File.Copy(file_Ini, Verz & "QC.ini", True)
+                    If System.IO.File.Exists(file_Ini) Then System.IO.File.Copy(file_Ini, Verz & DB & ".ini", True)
                     If System.IO.File.Exists(file_Layout) Then System.IO.File.Copy(file_Layout, Verz & "Layout.xml", True)
                     If System.IO.File.Exists(file_Layout_Card) Then System.IO.File.Copy(file_Layout_Card, Verz & "Layout_Card.xml", True)
                     If System.IO.File.Exists(file_LayoutCustom) Then System.IO.File.Copy(file_LayoutCustom, Verz & "LayoutCustom.xml", True)

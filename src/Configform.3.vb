@@ -25,18 +25,19 @@ Partial Public Class Configform
         ' current-row position with other controls using that context.
         Me.BindingContext = QCDataset_BindingContext
 
-        ' The DataMember strings must match the table names in C_QCDataset exactly. A misspelled
-        ' name fails here and the grid stays unbound.
-        CurrenciesGridControl1.DataSource = C_QCDataset
-        CurrenciesGridControl1.DataMember = "Currencies"
-        CategoryTypeGridControl.DataSource = C_QCDataset
-        CategoryTypeGridControl.DataMember = "CategoryType"
-        CategoryRegionGridControl.DataSource = C_QCDataset
-        CategoryRegionGridControl.DataMember = "CategoryRegion"
-        CategorySectorGridControl.DataSource = C_QCDataset
-        CategorySectorGridControl.DataMember = "CategorySector"
-        CategoryCustomGridControl.DataSource = C_QCDataset
-        CategoryCustomGridControl.DataMember = "CategoryCustom"
+        ' The BindingSources (DataMember set by the designer) are pointed at C_QCDataset and the
+        ' grids bound through them, so their EndEdit in the Update* savers commits the grid edits.
+        CurrenciesBindingSource.DataSource = C_QCDataset
+        CurrenciesGridControl1.DataSource = CurrenciesBindingSource
+        CategoryTypeBindingSource.DataSource = C_QCDataset
+        CategoryTypeGridControl.DataSource = CategoryTypeBindingSource
+        CategoryRegionBindingSource.DataSource = C_QCDataset
+        CategoryRegionGridControl.DataSource = CategoryRegionBindingSource
+        CategorySectorBindingSource.DataSource = C_QCDataset
+        CategorySectorGridControl.DataSource = CategorySectorBindingSource
+        CategoryCustomBindingSource.DataSource = C_QCDataset
+        CategoryCustomGridControl.DataSource = CategoryCustomBindingSource
+        CurHistBindingSource.DataSource = C_QCDataset
 
         ' The lookup stores ServerID in the grid cell and shows Name. The cell value must match
         ' ServerID values in Servers.
@@ -553,7 +554,7 @@ Partial Public Class Configform
 
         Check_Export()
         DateEdit1.EditValue = Config.exportFrom
-        DateEdit7.EditValue = Now
+        DateEdit7.EditValue = Config.exportTo
 
         ' Same rule for imports: Config.importtype indexes the four items of RadioGroup3 in
         ' caption order.

@@ -32,7 +32,8 @@ Partial Public Class Configform
     ''' <summary>
     ''' Gets the QC base currency from the database
     ''' </summary>
-    Public Function get_BaseCurrency() As String
+    Public ReadOnly Property BaseCurrency() As String
+        Get
         ' Returns "" when the query throws (the error is logged), and Nothing when no row with
         ' CurID 0 exists.
         Dim cnn As New SqlConnection(connectionString)
@@ -49,7 +50,8 @@ Partial Public Class Configform
             cnn.Close()
         End Try
         Return Currency
-    End Function
+        End Get
+    End Property
 
     Private Sub Charting(ByVal curid As Integer)
 
@@ -510,8 +512,9 @@ Partial Public Class Configform
                 GoTo err
             End If
 
-            ' A response beginning with "N/A" means the server had no data for the symbol.
-            If Mid(strHTML, 1, 3) = "N/A" Then
+            ' A response beginning with "N/A" means the server had no data for the symbol. DL2
+            ' puts the page in quotes, so the text starts at the second character.
+            If Mid(strHTML, 2, 3) = "N/A" Then
                 strResult = q(252) '"Parse error! No Data found!"
                 GoTo err
             End If

@@ -27,8 +27,12 @@ Partial Public Class Configform
                             import_counter += 1
                             current = ""
                         End If
-                        import_array(import_counter) = Mid(remaining, 1, InStr(1, remaining, "]"))
-                        remaining = Mid(remaining, InStr(1, remaining, "]") + 1)
+                        ' A token without "]" takes the rest of the text, so it ends the loop
+                        ' and is rejected as an unknown placeholder.
+                        Dim token_end As Integer = InStr(1, remaining, "]")
+                        If token_end = 0 Then token_end = Len(remaining)
+                        import_array(import_counter) = Mid(remaining, 1, token_end)
+                        remaining = Mid(remaining, token_end + 1)
                         ' Restarting the outer loop moves import_counter past the token's slot.
                         Continue Do
                     End If

@@ -107,9 +107,9 @@ Partial Public Class Configform
                     dbcommand.CommandText = "INSERT Depots (DepotName, Pos) VALUES ('" & "Import" & "', " & depotid & ")"
 
                     temp = dbcommand.ExecuteNonQuery
-                    ' The new DepotID is read back through Pos, so that Pos value has to identify
-                    ' the new row.
-                    dbcommand.CommandText = "Select DepotID from Depots WHERE Pos=" & depotid
+                    ' The new DepotID is read back through Pos. Another depot may hold the same
+                    ' Pos, so the newest one with it is taken.
+                    dbcommand.CommandText = "Select MAX(DepotID) from Depots WHERE Pos=" & depotid
                     depotid = CInt(dbcommand.ExecuteScalar)
                     Log(q(5) & " Import " & q(70))
                     LogSQL(temp, dbcommand.CommandText)
@@ -146,6 +146,7 @@ Partial Public Class Configform
                     ' This keeps the form responsive and lets the progress value repaint during
                     ' long imports.
                     Application.DoEvents()
+                    error_msg = ""
                     rowContent = LineInput(fileNumber) ' Read line into variable.
                     ' Tabs become spaces, so a literal space in the format also matches
                     ' tab-separated files.
@@ -220,9 +221,9 @@ Partial Public Class Configform
                                             GoTo naechste
                                         End Try
                                     Case "[&Quote]"
-                                        ' CDbl reads the current culture, so turning dots into
-                                        ' commas only helps where comma is the decimal separator.
-                                        fieldContent = Replace(fieldContent, ".", ",")     'umrechnen falls kommadarstellung fehlt
+                                        ' CDbl reads the current culture, so dots are turned into
+                                        ' its decimal separator.
+                                        fieldContent = Replace(fieldContent, ".", Application.CurrentCulture.NumberFormat.NumberDecimalSeparator)     'umrechnen falls kommadarstellung fehlt
                                         Try
                                             temp = CDbl(fieldContent)
                                             tmp2q.value = CSng(temp)
@@ -257,7 +258,7 @@ Partial Public Class Configform
                                         End Try
 
                                     Case "[&Open]"
-                                        fieldContent = Replace(fieldContent, ".", ",")     'umrechnen falls kommadarstellung fehlt
+                                        fieldContent = Replace(fieldContent, ".", Application.CurrentCulture.NumberFormat.NumberDecimalSeparator)     'umrechnen falls kommadarstellung fehlt
                                         Try
                                             temp = CDbl(fieldContent)
                                             tmp2q.Open = CSng(temp)
@@ -284,7 +285,7 @@ Partial Public Class Configform
                                         End Try
 
                                     Case "[&Close]"
-                                        fieldContent = Replace(fieldContent, ".", ",")     'umrechnen falls kommadarstellung fehlt
+                                        fieldContent = Replace(fieldContent, ".", Application.CurrentCulture.NumberFormat.NumberDecimalSeparator)     'umrechnen falls kommadarstellung fehlt
                                         Try
                                             temp = CDbl(fieldContent)
                                             tmp2q.Close = CSng(temp)
@@ -311,7 +312,7 @@ Partial Public Class Configform
                                         End Try
 
                                     Case "[&High]"
-                                        fieldContent = Replace(fieldContent, ".", ",")     'umrechnen falls kommadarstellung fehlt
+                                        fieldContent = Replace(fieldContent, ".", Application.CurrentCulture.NumberFormat.NumberDecimalSeparator)     'umrechnen falls kommadarstellung fehlt
                                         Try
                                             temp = CDbl(fieldContent)
                                             tmp2q.High = CSng(temp)
@@ -338,7 +339,7 @@ Partial Public Class Configform
                                         End Try
 
                                     Case "[&Low]"
-                                        fieldContent = Replace(fieldContent, ".", ",")     'umrechnen falls kommadarstellung fehlt
+                                        fieldContent = Replace(fieldContent, ".", Application.CurrentCulture.NumberFormat.NumberDecimalSeparator)     'umrechnen falls kommadarstellung fehlt
                                         Try
                                             temp = CDbl(fieldContent)
                                             tmp2q.Low = CSng(temp)
@@ -368,7 +369,7 @@ Partial Public Class Configform
                                         Try
                                             temp = CDate(fieldContent)
                                             dateimport = True
-                                            tmp2q.Value_date = CDate(temp)
+                                            tmp2q.Value_date = CDate(temp) + tmp2q.Value_date.TimeOfDay
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -446,7 +447,7 @@ Partial Public Class Configform
                                         Try
                                             temp = CDate(fieldContent)
                                             timeimport = True
-                                            tmp2q.Value_date = CDate(CStr(tmp2q.Value_date & " ") + temp)
+                                            tmp2q.Value_date = tmp2q.Value_date.Date + CDate(temp).TimeOfDay
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -503,14 +504,18 @@ Partial Public Class Configform
 
                     Next
                     If dateimport = False Then
-                        ' The date from parts is built as day.month.year and read by CDate, so it
-                        ' depends on a day-first culture. Day and month are only checked
-                        ' separately, so an impossible pair such as 31.2.2021 makes CDate throw
-                        ' here, outside any Try.
-                        tmp2q.Value_date = CStr(tmp2q.Value_date) + " " + CStr(CDate(day & "." & month & "." & year))
+                        ' The date from parts does not depend on the culture. Day and month are
+                        ' only checked separately, so an impossible pair such as 31.2.2021 rejects
+                        ' the row here.
+                        Try
+                            tmp2q.Value_date = New Date(year, month, day) + tmp2q.Value_date.TimeOfDay
+                        Catch ex As Exception
+                            error_msg = q(321) & " - " & day & "." & month & "." & year
+                            GoTo naechste
+                        End Try
                     End If
                     If timeimport = False Then
-                        tmp2q.Value_date = CStr(tmp2q.Value_date) + " " + CStr(CDate(hour & ":" & minute))
+                        tmp2q.Value_date = tmp2q.Value_date.AddHours(hour).AddMinutes(minute)
                     End If
 
                     col = 0
@@ -579,6 +584,8 @@ Partial Public Class Configform
                                     dbcommand.Parameters.AddWithValue("@Item", name)
                                     dbcommand.ExecuteNonQuery()
                                     dbcommand.Parameters.Clear()
+                                    ' The new item is matched by the next rows of the same security.
+                                    Start.ItemsTableAdapter.Fill(Start.QCDataSet.Items)
 
                                 Catch ex As Exception
                                     LogExc(ex)

@@ -305,10 +305,9 @@ Partial Public Class Configform
 
     Private Sub ButtonEdit12_ButtonClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles ButtonEdit12.ButtonClick
         FolderBrowserDialog1.SelectedPath = QCpath
-        FolderBrowserDialog1.ShowDialog()
-        ' Cancelling the dialog keeps the preset path, so the field is reset to QCpath. A
-        ' backslash is appended here, while the backup path in ButtonEdit13 gets none.
-        ButtonEdit12.Text = FolderBrowserDialog1.SelectedPath & "\"
+        ' Cancelling the dialog leaves the field unchanged. A backslash is appended here, while
+        ' the backup path in ButtonEdit13 gets none.
+        If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then ButtonEdit12.Text = FolderBrowserDialog1.SelectedPath & "\"
     End Sub
 
     Private Sub ButtonEdit12_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEdit12.EditValueChanged
@@ -337,7 +336,7 @@ Partial Public Class Configform
 		comq=new SqlCommand("", conn)
 		Try
 			startT = Now
-			Start.QCviewTableAdapter.Fill(Me.QCDataSet.QCview)
+			Start.QCviewTableAdapter.Fill(Start.QCDataSet.QCview)
 
 		Catch exc As Exception
 			LogExc(exc)
@@ -384,7 +383,7 @@ Partial Public Class Configform
 			End Try
 			Try
                 startT = Now
-                Start.QCviewTableAdapter.Fill(Me.QCDataSet.QCview)
+                Start.QCviewTableAdapter.Fill(Start.QCDataSet.QCview)
             Catch exc As Exception
                 LogExc(exc)
             End Try

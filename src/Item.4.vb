@@ -47,7 +47,7 @@ Partial Public Class Item
             CategorySectorTableAdapter.Fill(I_QCDataset.CategorySector)
 
             Me.Text = Start.GridView1.GetFocusedRowCellValue("Item").ToString
-            Index = Int(Start.GridView1.GetFocusedRowCellValue(colID))
+            Index = Int(Start.GridView1.GetFocusedRowCellValue(Start.colID))
             ' History, transactions and documents are loaded only for this item, so each grid
             ' shows just this security's rows.
             HistTableAdapter.FillBy(I_QCDataset.Hist, CInt(Index))
@@ -334,7 +334,7 @@ Partial Public Class Item
             Dim TypeTable As DataTable
             Dim Row As DataRow
             TypeTable = TypeDS.Tables.Add("TypeTable")
-            TypeTable.Columns.Add(q(175))
+            TypeTable.Columns.Add(q(175), GetType(Byte))
             TypeTable.Columns.Add(q(176))
             Row = TypeTable.NewRow()
             Row(0) = CStr(1)

@@ -150,8 +150,8 @@ Partial Public Class Item
     End Sub
 
     Private Sub GridView1_ValidateRow(sender As Object, e As DevExpress.XtraGrid.Views.Base.ValidateRowEventArgs) Handles GridView1.ValidateRow
-        ' Rows whose fourth field is zero or negative are rejected.
-        If e.Row.row.itemarray(3) <= 0 Then
+        ' Rows whose fourth field is empty, zero or negative are rejected.
+        If IsDBNull(e.Row.row.itemarray(3)) OrElse e.Row.row.itemarray(3) <= 0 Then
             e.Valid = False
         End If
         ' ErrorText is set on every row but matters only when Valid is False.

@@ -88,10 +88,9 @@ Partial Public Class Item
                         connection.Open()
                         command.CommandText = "INSERT INTO Docs (ID, Name, FileName, FileType, DocDate, Doc) VALUES (" & Index & ", @name, @filename, " & ImageComboBoxEdit1.EditValue & ", " & " '" & Format(DateEdit3.DateTime, "yyyyMMdd HH:mm:ss") & "',cast(@text AS VARBINARY(max)) )"
                         command.Parameters.AddWithValue("@name", TextEdit2.Text)
-                        ' For links, FileName holds the URL and Doc holds the memo text, which may
-                        ' be empty.
+                        ' For links, FileName and Doc both hold the URL.
                         command.Parameters.AddWithValue("@filename", ButtonEdit1.EditValue)
-                        command.Parameters.Add("@text", SqlDbType.VarChar, -1).Value = MemoExEdit1.EditValue & ""
+                        command.Parameters.Add("@text", SqlDbType.VarChar, -1).Value = ButtonEdit1.EditValue & ""
                         command.ExecuteNonQuery()
                         Log(q(619) & " " & ButtonEdit1.EditValue & " " & q(624))
                         ButtonEdit1.EditValue = ""

@@ -144,6 +144,7 @@ err:    Next
         Log("QCpath: " & QCpath)
         Set_Adapters()
         load_Configfile()
+        Set_Language()
     End Sub
 
     Sub Set_Adapters()

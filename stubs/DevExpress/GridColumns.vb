@@ -39,7 +39,7 @@ Namespace DevExpress.XtraGrid.Columns
                 Return _fieldName
             End Get
             Set(ByVal value As String)
-                _fieldName = If(value, "") : Changed(True)
+                _fieldName = If(value, "") : Changed()
             End Set
         End Property
 
@@ -119,7 +119,7 @@ Namespace DevExpress.XtraGrid.Columns
                 Return _columnEdit
             End Get
             Set(ByVal value As RepositoryItem)
-                _columnEdit = value : Changed(True)
+                _columnEdit = value : Changed()
             End Set
         End Property
 
@@ -181,7 +181,7 @@ Namespace DevExpress.XtraGrid.Columns
             FilterInfo = Nothing
         End Sub
 
-        Friend Sub Changed(ByVal structural As Boolean)
+        Friend Sub Changed()
             If View IsNot Nothing Then View.ColumnsChanged()
         End Sub
     End Class
@@ -203,7 +203,7 @@ Namespace DevExpress.XtraGrid.Columns
                 Return _allowEdit
             End Get
             Set(ByVal value As Boolean)
-                _allowEdit = value : owner.Changed(False)
+                _allowEdit = value : owner.Changed()
             End Set
         End Property
 
@@ -212,7 +212,7 @@ Namespace DevExpress.XtraGrid.Columns
                 Return _readOnly
             End Get
             Set(ByVal value As Boolean)
-                _readOnly = value : owner.Changed(False)
+                _readOnly = value : owner.Changed()
             End Set
         End Property
 
@@ -221,7 +221,7 @@ Namespace DevExpress.XtraGrid.Columns
                 Return _allowSize
             End Get
             Set(ByVal value As Boolean)
-                _allowSize = value : owner.Changed(False)
+                _allowSize = value : owner.Changed()
             End Set
         End Property
 
@@ -230,7 +230,7 @@ Namespace DevExpress.XtraGrid.Columns
                 Return _fixedWidth
             End Get
             Set(ByVal value As Boolean)
-                _fixedWidth = value : owner.Changed(False)
+                _fixedWidth = value : owner.Changed()
             End Set
         End Property
 

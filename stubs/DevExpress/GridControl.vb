@@ -131,7 +131,7 @@ Namespace DevExpress.XtraGrid
                     Dim dv = TryCast(node.LevelTemplate, ColumnView)
                     If dv Is Nothing OrElse table Is Nothing OrElse Not table.ChildRelations.Contains(node.RelationName) Then Continue For
                     If detailTabs Is Nothing Then
-                        detailTabs = New TabControl() With {.Dock = DockStyle.Bottom, .Height = Math.Max(Height \ 2, 80)}
+                        detailTabs = New TabControl() With {.Dock = DockStyle.Bottom, .Height = DetailHeight()}
                     End If
                     Dim page As New TabPage(If(dv.ViewCaption <> "", dv.ViewCaption, node.RelationName))
                     dv.Host.Dock = DockStyle.Fill
@@ -146,6 +146,15 @@ Namespace DevExpress.XtraGrid
                 End If
             End If
             ResumeLayout()
+        End Sub
+
+        Private Function DetailHeight() As Integer
+            Return Math.Max(Height * 2 \ 5, 80)
+        End Function
+
+        Protected Overrides Sub OnResize(ByVal e As EventArgs)
+            MyBase.OnResize(e)
+            If detailTabs IsNot Nothing Then detailTabs.Height = DetailHeight()
         End Sub
 
         ''' <summary>Called by the main view when its focused row changes: the details follow it.</summary>
@@ -232,20 +241,18 @@ Namespace DevExpress.XtraGrid
         Inherits NotifyingCollection(Of StyleFormatCondition)
     End Class
 
-    ''' <summary>The total summary of a column, shown in the view's footer.</summary>
-    Public Class GridColumnSummaryItem
+    ''' <summary>A summary: its kind, the field it is computed over, and how it is shown.</summary>
+    Public MustInherit Class GridSummaryItem
         Private _summaryType As DevExpress.Data.SummaryItemType = DevExpress.Data.SummaryItemType.None
         Private _displayFormat As String = ""
-        Friend Column As GridColumn
-        Friend CachedValue As Object
-        Friend CachedVersion As Integer = -1
+        Private _fieldName As String = ""
 
         Public Property SummaryType As DevExpress.Data.SummaryItemType
             Get
                 Return _summaryType
             End Get
             Set(ByVal value As DevExpress.Data.SummaryItemType)
-                _summaryType = value : CachedVersion = -1 : Changed()
+                _summaryType = value : OnChanged()
             End Set
         End Property
 
@@ -254,9 +261,31 @@ Namespace DevExpress.XtraGrid
                 Return _displayFormat
             End Get
             Set(ByVal value As String)
-                _displayFormat = If(value, "") : Changed()
+                _displayFormat = If(value, "") : OnChanged()
             End Set
         End Property
+
+        ''' <summary>The field the summary is computed over.</summary>
+        Public Property FieldName As String
+            Get
+                Return _fieldName
+            End Get
+            Set(ByVal value As String)
+                _fieldName = If(value, "") : OnChanged()
+            End Set
+        End Property
+
+        Protected Overridable Sub OnChanged()
+        End Sub
+    End Class
+
+    ''' <summary>The total summary of a column, shown in the view's footer.</summary>
+    Public Class GridColumnSummaryItem
+        Inherits GridSummaryItem
+
+        Friend Column As GridColumn
+        Friend CachedValue As Object
+        Friend CachedVersion As Integer = -1
 
         ''' <summary>The summary over the rows the view shows (after filter).</summary>
         Public ReadOnly Property SummaryValue As Object
@@ -268,31 +297,41 @@ Namespace DevExpress.XtraGrid
 
         ''' <summary>The footer text: the value through DisplayFormat.</summary>
         Friend Function GetDisplayText() As String
-            If _summaryType = DevExpress.Data.SummaryItemType.None Then Return ""
+            If SummaryType = DevExpress.Data.SummaryItemType.None Then Return ""
             Dim v = SummaryValue
-            If _displayFormat = "" Then Return If(v Is Nothing OrElse IsDBNull(v), "", v.ToString())
+            If DisplayFormat = "" Then Return If(v Is Nothing OrElse IsDBNull(v), "", v.ToString())
             Try
-                Return String.Format(_displayFormat, v)
+                Return String.Format(DisplayFormat, v)
             Catch ex As FormatException
-                Return _displayFormat
+                Return DisplayFormat
             End Try
         End Function
 
-        Private Sub Changed()
+        Protected Overrides Sub OnChanged()
+            CachedVersion = -1
             If Column IsNot Nothing AndAlso Column.View IsNot Nothing Then Column.View.InvalidateFooter()
         End Sub
     End Class
 
     ''' <summary>A summary of each group of rows.</summary>
     Public Class GridGroupSummaryItem
-        Public Property FieldName As String = ""
-        Public Property SummaryType As DevExpress.Data.SummaryItemType = DevExpress.Data.SummaryItemType.None
-        Public Property DisplayFormat As String = ""
+        Inherits GridSummaryItem
+
+        Public Sub New()
+        End Sub
+
+        Public Sub New(ByVal summaryType As DevExpress.Data.SummaryItemType, ByVal fieldName As String, ByVal showInGroupColumnFooter As GridColumn, ByVal displayFormat As String)
+            Me.SummaryType = summaryType
+            Me.FieldName = fieldName
+            Me.ShowInGroupColumnFooter = showInGroupColumnFooter
+            Me.DisplayFormat = displayFormat
+        End Sub
+
         Public Property ShowInGroupColumnFooter As GridColumn
     End Class
 
     Public Class GridGroupSummaryItemCollection
-        Inherits NotifyingCollection(Of GridGroupSummaryItem)
+        Inherits NotifyingCollection(Of GridSummaryItem)
     End Class
 
 End Namespace

@@ -78,6 +78,10 @@ Namespace DevExpress.XtraGrid.Views.Base
         Protected Overridable Sub OnEndInit()
         End Sub
 
+        ''' <summary>Gives the keyboard focus to the view.</summary>
+        Public Overridable Sub Focus()
+        End Sub
+
         ''' <summary>Reads the rows again (filter, sort, summaries) and repaints.</summary>
         Public Overridable Sub RefreshData()
         End Sub
@@ -122,6 +126,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private filterLabel As Label
         Private syncing As Boolean
         Private gridSyncPending As Boolean
+        Private clearCurrentRequested As Boolean
         Private columnsDirty As Boolean = True
         Private pendingEdit As DataRowView
         Private parseOverride As Object
@@ -441,7 +446,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Sub
 
         Private Sub DataView_ListChanged(ByVal sender As Object, ByVal e As ListChangedEventArgs)
-            BeginDataChange()
+            If e.ListChangedType <> ListChangedType.ItemChanged Then BeginDataChange()
             If e.ListChangedType = ListChangedType.ItemAdded AndAlso master IsNot Nothing AndAlso masterRelation IsNot Nothing Then
                 ' A row added in a detail view belongs to the master's focused row.
                 Dim parentRow = master.FocusedDataRow
@@ -454,6 +459,8 @@ Namespace DevExpress.XtraGrid.Views.Base
             End If
             If _optionsBehavior.AutoUpdateTotalSummary Then dataVersion += 1
             ResyncFocus(e.ListChangedType = ListChangedType.Reset)
+            ' A row the grid's new-item row just added is the focused one.
+            If e.ListChangedType = ListChangedType.ItemAdded AndAlso IsDataRow(e.NewIndex) AndAlso dataView(e.NewIndex).IsNew Then SetFocus(e.NewIndex)
             InvalidateFooter()
         End Sub
 
@@ -483,6 +490,11 @@ Namespace DevExpress.XtraGrid.Views.Base
                 Return focusedRow
             End Get
         End Property
+
+        Public Overrides Sub Focus()
+            If GridControl IsNot Nothing Then GridControl.SetFocusedView(Me)
+            If dgv IsNot Nothing AndAlso dgv.CanFocus Then dgv.Focus()
+        End Sub
 
         Public Overrides Sub RefreshData()
             If dataView Is Nothing Then Return
@@ -527,6 +539,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                 If value >= DataRowCount AndAlso DataRowCount > 0 Then value = DataRowCount - 1
                 If value >= DataRowCount Then value = Global.DevExpress.XtraGrid.GridControl.InvalidRowHandle
                 SetFocus(value)
+                clearCurrentRequested = value < 0
                 ScheduleGridSync()
             End Set
         End Property
@@ -659,7 +672,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             If item.CachedVersion = dataVersion Then Return item.CachedValue
             item.CachedVersion = dataVersion
             item.CachedValue = Nothing
-            Dim col = item.Column
+            Dim col = If(item.FieldName <> "" AndAlso _columns(item.FieldName) IsNot Nothing, _columns(item.FieldName), item.Column)
             Dim n = DataRowCount
             Select Case item.SummaryType
                 Case DevExpress.Data.SummaryItemType.Count
@@ -1026,15 +1039,15 @@ Namespace DevExpress.XtraGrid.Views.Base
             AddHandler dgv.CellValidating, AddressOf Grid_CellValidating
             AddHandler dgv.CellParsing, AddressOf Grid_CellParsing
             AddHandler dgv.CellValueChanged, AddressOf Grid_CellValueChanged
-            AddHandler dgv.RowValidating, AddressOf Grid_RowValidating
-            AddHandler dgv.RowValidated, AddressOf Grid_RowValidated
+            AddHandler dgv.RowLeave, AddressOf Grid_RowLeave
+            AddHandler dgv.Leave, AddressOf Grid_Leave
             AddHandler dgv.DataError, AddressOf Grid_DataError
             AddHandler dgv.ColumnHeaderMouseClick, AddressOf Grid_ColumnHeaderMouseClick
             AddHandler dgv.ColumnWidthChanged, AddressOf Grid_ColumnWidthChanged
             AddHandler dgv.ColumnDisplayIndexChanged, AddressOf Grid_ColumnDisplayIndexChanged
             AddHandler dgv.Scroll, Sub(s, e) InvalidateFooter()
             AddHandler dgv.DoubleClick, Sub(s, e) OnDoubleClick(e)
-            AddHandler dgv.KeyDown, Sub(s, e) OnKeyDown(e)
+            AddHandler dgv.KeyDown, AddressOf Grid_KeyDown
             AddHandler dgv.MouseUp, Sub(s, e) If GridControl IsNot Nothing Then GridControl.ForwardMouseUp(dgv, e)
             AddHandler dgv.Click, Sub(s, e) If GridControl IsNot Nothing Then GridControl.ForwardClick(e)
             AddHandler dgv.Enter, Sub(s, e) If GridControl IsNot Nothing Then GridControl.SetFocusedView(Me)
@@ -1107,7 +1120,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                     End If
                     gc.Resizable = If(c.OptionsColumn.AllowSize AndAlso Not c.OptionsColumn.FixedWidth, DataGridViewTriState.True, DataGridViewTriState.False)
                     gc.ReadOnly = Not bound OrElse Not editable OrElse c.OptionsColumn.ReadOnly OrElse Not c.OptionsColumn.AllowEdit OrElse (c.ColumnEdit IsNot Nothing AndAlso c.ColumnEdit.ReadOnly)
-                    Dim numeric = dc IsNot Nothing AndAlso (dc.DataType Is GetType(Double) OrElse dc.DataType Is GetType(Decimal) OrElse dc.DataType Is GetType(Single) OrElse dc.DataType Is GetType(Integer) OrElse dc.DataType Is GetType(Long) OrElse dc.DataType Is GetType(Short))
+                    Dim numeric = dc IsNot Nothing AndAlso (c.ColumnEdit Is Nothing OrElse TypeOf c.ColumnEdit Is RepositoryItemSpinEdit OrElse c.ColumnEdit.GetType() Is GetType(RepositoryItemTextEdit)) AndAlso (dc.DataType Is GetType(Double) OrElse dc.DataType Is GetType(Decimal) OrElse dc.DataType Is GetType(Single) OrElse dc.DataType Is GetType(Integer) OrElse dc.DataType Is GetType(Long) OrElse dc.DataType Is GetType(Short))
                     gc.DefaultCellStyle.Alignment = ToCellAlignment(c.AppearanceCell.GetContentAlignment(If(numeric, HorizontalAlignment.Right, HorizontalAlignment.Left)))
                     Dim hAlign = If(ha IsNot Nothing, ha.GetContentAlignment(HorizontalAlignment.Left), HorizontalAlignment.Left)
                     gc.HeaderCell.Style.Alignment = ToCellAlignment(c.AppearanceHeader.GetContentAlignment(hAlign))
@@ -1173,13 +1186,16 @@ Namespace DevExpress.XtraGrid.Views.Base
             Next
         End Sub
 
+        ''' <summary>Rows were added, removed or moved: until the DataGridView has followed, its own
+        ''' moves of the current cell are not taken as focus changes, and then it is set to the focus.</summary>
         Private Sub BeginDataChange()
-            If dgv IsNot Nothing AndAlso dgv.IsHandleCreated Then gridSyncPending = True
+            If dgv IsNot Nothing AndAlso dgv.IsHandleCreated Then ScheduleGridSync()
         End Sub
 
         Private Sub ScheduleGridSync()
             If dgv Is Nothing Then Return
             If dgv.IsHandleCreated Then
+                If gridSyncPending Then Return
                 gridSyncPending = True
                 dgv.BeginInvoke(New MethodInvoker(AddressOf SyncGrid))
             Else
@@ -1200,9 +1216,10 @@ Namespace DevExpress.XtraGrid.Views.Base
                     If dgv.CurrentCell Is Nothing OrElse dgv.CurrentCell.RowIndex <> h OrElse dgv.CurrentCell.ColumnIndex <> gc.Index Then
                         dgv.CurrentCell = dgv(gc.Index, h)
                     End If
-                ElseIf h < 0 AndAlso dgv.CurrentCell IsNot Nothing Then
+                ElseIf h < 0 AndAlso clearCurrentRequested AndAlso dgv.CurrentCell IsNot Nothing Then
                     dgv.CurrentCell = Nothing
                 End If
+                clearCurrentRequested = False
             Catch ex As InvalidOperationException
             Finally
                 syncing = False
@@ -1339,7 +1356,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             For Each ch In choices
                 lb.Items.Add(ch.Value)
             Next
-            lb.Size = New Size(Math.Max(cell.Width, 120), Math.Max(1, Math.Min(choices.Count, 10)) * lb.ItemHeight + 4)
+            lb.Size = New Size(Math.Max(cell.Width, 120), Math.Max(1, Math.Min(choices.Count, 10)) * (lb.ItemHeight + 2) + 8)
             Dim hostItem As New ToolStripControlHost(lb) With {.Margin = Padding.Empty, .Padding = Padding.Empty, .AutoSize = False, .Size = lb.Size}
             Dim dd As New ToolStripDropDown() With {.Padding = Padding.Empty}
             dd.Items.Add(hostItem)
@@ -1411,39 +1428,61 @@ Namespace DevExpress.XtraGrid.Views.Base
             If Not syncing AndAlso IsDataRow(e.RowIndex) Then pendingEdit = dataView(e.RowIndex)
         End Sub
 
-        Private Sub Grid_RowValidating(ByVal sender As Object, ByVal e As DataGridViewCellCancelEventArgs)
+        ''' <summary>Leaving a row: an untouched new row is dropped, an edited one is validated
+        ''' (ValidateRow) and stored (RowUpdated), or, when not valid, shows its error and keeps the focus.</summary>
+        Private Sub Grid_RowLeave(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
             If syncing OrElse Not IsDataRow(e.RowIndex) Then Return
             Dim drv = dataView(e.RowIndex)
-            If Not (drv Is pendingEdit OrElse drv.IsEdit OrElse drv.IsNew OrElse dgv.IsCurrentRowDirty) Then Return
+            If drv.IsNew AndAlso drv IsNot pendingEdit Then
+                drv.CancelEdit()
+                Return
+            End If
+            If drv Is pendingEdit Then CommitRow(drv, e.RowIndex)
+        End Sub
+
+        Private Sub Grid_Leave(ByVal sender As Object, ByVal e As EventArgs)
+            If pendingEdit Is Nothing Then Return
+            For i = 0 To DataRowCount - 1
+                If dataView(i) Is pendingEdit Then CommitRow(pendingEdit, i) : Return
+            Next
+            pendingEdit = Nothing
+        End Sub
+
+        Private Sub CommitRow(ByVal drv As DataRowView, ByVal rowIndex As Integer)
             Dim args As New ValidateRowEventArgs(drv)
             RaiseEvent ValidateRow(Me, args)
             If Not args.Valid Then
-                e.Cancel = True
-                dgv.Rows(e.RowIndex).ErrorText = args.ErrorText
-            Else
-                dgv.Rows(e.RowIndex).ErrorText = ""
-                pendingEdit = drv
+                If rowIndex < dgv.Rows.Count Then dgv.Rows(rowIndex).ErrorText = args.ErrorText
+                Dim back = Sub()
+                               For i = 0 To DataRowCount - 1
+                                   If dataView(i) Is drv Then FocusedRowHandle = i : Exit For
+                               Next
+                           End Sub
+                If dgv.IsHandleCreated Then dgv.BeginInvoke(back) Else back()
+                Return
             End If
-        End Sub
-
-        Private Sub Grid_RowValidated(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
-            Dim drv = pendingEdit
-            If drv Is Nothing OrElse syncing Then Return
+            If rowIndex < dgv.Rows.Count Then dgv.Rows(rowIndex).ErrorText = ""
             pendingEdit = Nothing
             Try
                 drv.EndEdit()
             Catch ex As Exception
-                Dim iv As New InvalidValueExceptionEventArgs(ex.Message, Nothing)
-                RaiseEvent InvalidValueException(Me, iv)
+                RaiseEvent InvalidValueException(Me, New InvalidValueExceptionEventArgs(ex.Message, Nothing))
                 Return
             End Try
             If drv.Row.RowState = DataRowState.Detached Then Return
             Dim raise = Sub() RaiseEvent RowUpdated(Me, New RowObjectEventArgs(drv))
-            If dgv.IsHandleCreated Then
-                dgv.BeginInvoke(raise)
-            Else
-                raise()
-            End If
+            If dgv.IsHandleCreated Then dgv.BeginInvoke(raise) Else raise()
+        End Sub
+
+        Private Sub Grid_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+            OnKeyDown(e)
+            If e.Handled OrElse e.KeyCode <> Keys.Escape OrElse dgv.IsCurrentCellInEditMode OrElse pendingEdit Is Nothing Then Return
+            ' Escape on an edited row gives the row back its stored values.
+            Dim drv = pendingEdit
+            pendingEdit = Nothing
+            drv.CancelEdit()
+            If dgv.CurrentRow IsNot Nothing Then dgv.CurrentRow.ErrorText = ""
+            dgv.Invalidate()
         End Sub
 
         Private Sub Grid_DataError(ByVal sender As Object, ByVal e As DataGridViewDataErrorEventArgs)

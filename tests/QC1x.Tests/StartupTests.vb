@@ -18,7 +18,7 @@ Public Class StartupTests
         ' LocalApplicationData (the program's data folder) follows XDG_DATA_HOME under Mono.
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", Data)
         Module1.file_Log = Path.Combine(Data, "QC.log")
-        Root = Path.GetDirectoryName(GetType(Start).Assembly.Location)
+        Root = Path.GetDirectoryName(New Uri(GetType(Start).Assembly.CodeBase).LocalPath)
         Do Until Directory.Exists(Path.Combine(Root, "stubs"))
             Root = Path.GetDirectoryName(Root)
         Loop
