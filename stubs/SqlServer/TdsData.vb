@@ -76,12 +76,12 @@ Public Class TdsReader
                 p.SqlType = FixedTypeName(t, size)
                 If n > 0 Then raw = Bytes(n)
                 p.Value = If(raw Is Nothing, DBNull.Value, DecodeFixed(t, raw))
-            Case &H6A, &H6C                     ' DECIMALN, NUMERICN
+            Case &H6A, &H6C                     ' DECIMALN, NUMERICN (both given as decimal)
                 B()
                 B()   ' precision
                 Dim scale As Integer = B()
                 Dim n As Integer = B()
-                p.SqlType = If(t = &H6A, "decimal", "numeric")
+                p.SqlType = "decimal"
                 If n > 0 Then raw = Bytes(n)
                 p.Value = If(raw Is Nothing, DBNull.Value, DecodeDecimal(raw, scale))
             Case &HE7, &HEF, &HA7, &HAF, &HA5, &HAD   ' NVARCHAR, NCHAR, BIGVARCHAR, BIGCHAR, BIGVARBINARY, BIGBINARY
@@ -142,7 +142,7 @@ Public Class TdsReader
                     Case Else : Return BitConverter.ToInt32(raw, 0)
                 End Select
             Case &H68 : Return raw(0) <> 0
-            Case &H6D : Return If(raw.Length = 4, CDbl(BitConverter.ToSingle(raw, 0)), BitConverter.ToDouble(raw, 0))
+            Case &H6D : Return If(raw.Length = 4, CObj(BitConverter.ToSingle(raw, 0)), BitConverter.ToDouble(raw, 0))
             Case &H6E
                 If raw.Length = 4 Then Return BitConverter.ToInt32(raw, 0) / 10000D
                 Return ((CLng(BitConverter.ToInt32(raw, 0)) << 32) Or BitConverter.ToUInt32(raw, 4)) / 10000D
