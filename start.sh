@@ -9,6 +9,8 @@ exe=src/bin/Debug/net48/QC1x.exe
 . ./stubs/env.sh
 data="${XDG_DATA_HOME:-$HOME/.local/share}"
 mkdir -p "$data/qc1x-sqlserver"
+# A new data folder gets the proxy settings that point the program at the web stand-in.
+[ -f "$data/QC.ini" ] || printf 'useproxy=True\nproxyname=127.0.0.1\nproxyport=8118\n' > "$data/QC.ini"
 pids=()
 trap 'kill "${pids[@]}" 2>/dev/null || true' EXIT
 dotnet stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll --data "$data/qc1x-sqlserver" & pids+=($!)

@@ -12,4 +12,4 @@ fi
 dotnet build QC1x.sln -nologo -v q
 . ./stubs/env.sh
 runner=$(ls -d "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net472 | head -1)
-xvfb-run -a mono "$runner/xunit.console.exe" tests/QC1x.Tests/bin/Debug/net48/QC1x.Tests.dll -parallel none "$@"
+xvfb-run -a mono "$runner/xunit.console.exe" tests/QC1x.Tests/bin/Debug/net48/QC1x.Tests.dll -parallel none -noshadow "$@"

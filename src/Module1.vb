@@ -60,7 +60,7 @@ Public Module Module1
     End Property
 
     ' The language file ships with the program and lies beside the .exe.
-    Public file_Lng As String = Path.Combine(Path.GetDirectoryName(GetType(Module1).Assembly.Location), "QC1x.lng")
+    Public file_Lng As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "QC1x.lng")
     ' The log is written before the data folder is known, so it has a fixed place.
     Public file_Log As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "QC.log")
     ' Scratch file that the import deletes before it starts.

@@ -103,9 +103,17 @@ Partial Module Subs
         ' The language button shows the first three characters of that language's header
         ' field.
         Start.BarButtonItem7.Caption = Mid(arr(Config.Language), 1, 3)
-        GridLocalizer.Active = New GermanGridLocalizer
-        DevExpress.XtraEditors.Controls.Localizer.Active = New GermanEditorsLocalizer
-        PreviewLocalizer.Active = New GermanPrintLocalizer
+        ' The German localizers are for the German language only; other languages get the
+        ' controls' own texts back.
+        If Trim(arr(Config.Language)) = "Deutsch" Then
+            GridLocalizer.Active = New GermanGridLocalizer
+            DevExpress.XtraEditors.Controls.Localizer.Active = New GermanEditorsLocalizer
+            PreviewLocalizer.Active = New GermanPrintLocalizer
+        Else
+            GridLocalizer.Active = New GridLocalizer
+            DevExpress.XtraEditors.Controls.Localizer.Active = New DevExpress.XtraEditors.Controls.Localizer
+            PreviewLocalizer.Active = New PreviewLocalizer
+        End If
 
         Do While Not EOF(FileID)
             LineText = LineInput(FileID)

@@ -371,7 +371,7 @@ Partial Public Class report
     End Sub
     Private Sub NavBarItem6_LinkClicked(ByVal sender As System.Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles NavBarItem6.LinkClicked
         KeyClick()
-        XtraTabControl1.SelectedTabPageIndex = 4
+        XtraTabControl1.SelectedTabPageIndex = 3
         PreviewBar1.Visible = False
         ' PieChartNr records the selected pie chart so other code can redraw the same one.
         PieChartNr = 1
@@ -379,21 +379,21 @@ Partial Public Class report
     End Sub
     Private Sub NavBarItem7_LinkClicked(ByVal sender As System.Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles NavBarItem7.LinkClicked
         KeyClick()
-        XtraTabControl1.SelectedTabPageIndex = 4
+        XtraTabControl1.SelectedTabPageIndex = 3
         PreviewBar1.Visible = False
         PieChartNr = 2
         piechart(PieChartNr)
     End Sub
     Private Sub NavBarItem8_LinkClicked(ByVal sender As System.Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles NavBarItem8.LinkClicked
         KeyClick()
-        XtraTabControl1.SelectedTabPageIndex = 4
+        XtraTabControl1.SelectedTabPageIndex = 3
         PreviewBar1.Visible = False
         PieChartNr = 3
         piechart(PieChartNr)
     End Sub
     Private Sub NavBarItem9_LinkClicked(ByVal sender As System.Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles NavBarItem9.LinkClicked
         KeyClick()
-        XtraTabControl1.SelectedTabPageIndex = 4
+        XtraTabControl1.SelectedTabPageIndex = 3
         PreviewBar1.Visible = False
         PieChartNr = 4
         piechart(PieChartNr)

@@ -7,6 +7,9 @@ Public Class ConfigTests
     Implements IDisposable
 
     Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "qc1x-config-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly oldIni As String = Module1.file_Ini
+    Private ReadOnly oldLog As String = Module1.file_Log
+    Private ReadOnly oldConfig As ConfigType = Module1.Config
 
     Public Sub New()
         Directory.CreateDirectory(dir)
@@ -18,6 +21,9 @@ Public Class ConfigTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         FileClose()
+        Module1.file_Ini = oldIni
+        Module1.file_Log = oldLog
+        Module1.Config = oldConfig
         Directory.Delete(dir, True)
     End Sub
 
