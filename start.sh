@@ -13,7 +13,9 @@ mkdir -p "$data/qc1x-sqlserver"
 [ -f "$data/QC.ini" ] || printf 'useproxy=True\nproxyname=127.0.0.1\nproxyport=8118\n' > "$data/QC.ini"
 pids=()
 trap 'kill "${pids[@]}" 2>/dev/null || true' EXIT
-dotnet stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll --data "$data/qc1x-sqlserver" & pids+=($!)
+export QC1X_SQLDATA="$data/qc1x-sqlserver"   # also where SQLservice's ServiceController starts it
+dotnet stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll --data "$QC1X_SQLDATA" & pids+=($!)
+for i in $(seq 50); do (exec 3<>/dev/tcp/127.0.0.1/1433) 2>/dev/null && break; sleep 0.2; done
 if [ -f stubs/WebSites/bin/Debug/net10.0/WebSites.dll ]; then
   dotnet stubs/WebSites/bin/Debug/net10.0/WebSites.dll & pids+=($!)
 fi

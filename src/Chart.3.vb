@@ -21,7 +21,7 @@ Partial Public Class Chart
     Inherits DevExpress.XtraEditors.XtraForm
 
     ''' <summary>
-    ''' Rescales ser to percent of its first close after date1 and returns that base close. The
+    ''' Rescales ser to percent of its first close on or after date1 and returns that base close. The
     ''' caller's series is replaced because ser is ByRef. With no benchmark selected, ser is
     ''' unchanged and 1 is returned.
     ''' </summary>
@@ -33,10 +33,10 @@ Partial Public Class Chart
 
         If IndexBenchmark > 0 Then
 
-            ' Takes the first element strictly later than date1. If none is found, a stays 1 and
+            ' Takes the first element on or after date1. If none is found, a stays 1 and
             ' the series is only divided by 0.01.
             For p = 0 To ser.Elements.Count - 1
-                If ser.Elements(p).XDateTime > date1 Then
+                If ser.Elements(p).XDateTime >= date1 Then
                     a = ser.Elements(p).Close
                     Exit For
 

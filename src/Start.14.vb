@@ -465,7 +465,7 @@ HighDone:
         ' Tag
         s1 = drv_server.dd_String1
         If s1 = "" Then
-            Dat = Day(Now)
+            Dat = DateAndTime.Day(Now)
         Else
             s1 = drv_server.dd_String1
             s2 = drv_server.dd_String2
@@ -477,7 +477,7 @@ HighDone:
             ex_Str = ""
             ' "[&date]" takes the part from today's date instead of from the page.
             If Trim(s1) = "[&date]" Then
-                Dat = Day(Now)
+                Dat = DateAndTime.Day(Now)
             Else
                 ' Date and time parts are read from strNewText, the text before separator
                 ' normalization. With Th "." a date like "05.03.2024" would otherwise collapse

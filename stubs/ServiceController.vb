@@ -42,7 +42,15 @@ Public Class ServiceController
         If Not String.IsNullOrEmpty(data) Then args &= " --data """ & data & """"
         Dim info As New ProcessStartInfo("dotnet", args)
         info.UseShellExecute = False
-        Process.Start(info)
+        ' Like a service, the server does not keep this program's console: its messages go to this
+        ' program's stderr while the program runs.
+        info.RedirectStandardOutput = True
+        info.RedirectStandardError = True
+        Dim p As Process = Process.Start(info)
+        AddHandler p.OutputDataReceived, Sub(sender As Object, e As DataReceivedEventArgs) If e.Data IsNot Nothing Then Console.Error.WriteLine(e.Data)
+        AddHandler p.ErrorDataReceived, Sub(sender As Object, e As DataReceivedEventArgs) If e.Data IsNot Nothing Then Console.Error.WriteLine(e.Data)
+        p.BeginOutputReadLine()
+        p.BeginErrorReadLine()
     End Sub
 
     Sub WaitForStatus(ByVal desiredStatus As System.ServiceProcess.ServiceControllerStatus)

@@ -91,13 +91,7 @@ Namespace DevExpress.XtraBars
         Private Sub SetSilently(ByVal ed As BaseEdit, ByVal value As Object)
             syncing = True
             Try
-                Dim f As Reflection.FieldInfo = GetType(BaseEdit).GetField("_editValue", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
-                If f IsNot Nothing Then
-                    f.SetValue(ed, value)
-                    ed.RefreshDisplay()
-                Else
-                    ed.EditValue = value
-                End If
+                ed.SetValueSilently(value)
             Finally
                 syncing = False
             End Try

@@ -8,6 +8,9 @@
 '     its EditValue/EditValueChanged are the value of the cell or bar item. The editor raises the
 '     item's EditValueChanged (and ButtonClick, Click) with itself as sender.
 '   - item.GetDisplayText(value) gives the text of a value (formats, look-up display members).
+'   - item.ValidateValue(value) raises the item's Validating for a value a host is about to take
+'     (sender: an editor made by CreateEditor that shows it); False when a handler cancels.
+'   - editor.SetValueSilently(value) sets and shows a host's value without raising events.
 Imports System.ComponentModel
 Imports DevExpress.Utils
 Imports DevExpress.XtraEditors.Controls
@@ -31,6 +34,8 @@ Namespace DevExpress.XtraEditors.Repository
 
         Public Event EditValueChanged As EventHandler
         Public Event Click As EventHandler
+        ''' <summary>Raised when an editor with these settings validates its value (sender: the editor).</summary>
+        Public Event Validating As CancelEventHandler
 
         ''' <summary>Raised when a setting that changes how editors show the value changes.</summary>
         Friend Event PropertiesChanged As EventHandler
@@ -117,6 +122,21 @@ Namespace DevExpress.XtraEditors.Repository
         Friend Sub RaiseClick(ByVal sender As Object, ByVal e As EventArgs)
             RaiseEvent Click(sender, e)
         End Sub
+
+        Friend Sub RaiseValidating(ByVal sender As Object, ByVal e As CancelEventArgs)
+            RaiseEvent Validating(sender, e)
+        End Sub
+
+        ''' <summary>Raises Validating for a value a host (grid cell) is about to take; False when refused.</summary>
+        Friend Function ValidateValue(ByVal value As Object) As Boolean
+            If ValidatingEvent Is Nothing Then Return True
+            Using ed As BaseEdit = CreateEditor()
+                ed.SetValueSilently(value)
+                Dim e As New CancelEventArgs()
+                RaiseEvent Validating(ed, e)
+                Return Not e.Cancel
+            End Using
+        End Function
 
         ''' <summary>The text a value is shown as.</summary>
         Friend Overridable Function GetDisplayText(ByVal value As Object) As String

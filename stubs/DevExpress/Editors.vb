@@ -55,6 +55,12 @@ Namespace DevExpress.XtraEditors
             If Not same Then OnEditValueChanged(EventArgs.Empty)
         End Sub
 
+        ''' <summary>Sets and shows a value without raising events (hosts showing their own value).</summary>
+        Friend Sub SetValueSilently(ByVal value As Object)
+            _editValue = value
+            RefreshDisplay()
+        End Sub
+
         Friend Shared Function SameValue(ByVal a As Object, ByVal b As Object) As Boolean
             If a Is Nothing OrElse IsDBNull(a) Then Return b Is Nothing OrElse IsDBNull(b)
             If b Is Nothing OrElse IsDBNull(b) Then Return False
@@ -123,6 +129,7 @@ Namespace DevExpress.XtraEditors
         Protected Overrides Sub OnValidating(ByVal e As CancelEventArgs)
             If CommitText() Then
                 MyBase.OnValidating(e)
+                If Not e.Cancel Then _properties.RaiseValidating(Me, e)
             Else
                 e.Cancel = True
             End If

@@ -239,6 +239,13 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
     Public Class InitNewRowEventArgs
         Inherits EventArgs
+
+        Public Sub New(ByVal rowHandle As Integer)
+            Me.RowHandle = rowHandle
+        End Sub
+
+        ''' <summary>The handle of the new row.</summary>
+        Public ReadOnly Property RowHandle As Integer
     End Class
 
 End Namespace

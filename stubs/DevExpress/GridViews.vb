@@ -145,6 +145,8 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Event ValidateRow(ByVal sender As Object, ByVal e As ValidateRowEventArgs)
         Public Event ValidatingEditor As BaseContainerValidateEditorEventHandler
         Public Event InvalidValueException As InvalidValueExceptionEventHandler
+        ''' <summary>Raised when the new-item row becomes a row of the data (its defaults are set here).</summary>
+        Public Event InitNewRow(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Grid.InitNewRowEventArgs)
 
 #Region "Columns"
         Public ReadOnly Property Columns As GridColumnCollection
@@ -460,7 +462,10 @@ Namespace DevExpress.XtraGrid.Views.Base
             If _optionsBehavior.AutoUpdateTotalSummary Then dataVersion += 1
             ResyncFocus(e.ListChangedType = ListChangedType.Reset)
             ' A row the grid's new-item row just added is the focused one.
-            If e.ListChangedType = ListChangedType.ItemAdded AndAlso IsDataRow(e.NewIndex) AndAlso dataView(e.NewIndex).IsNew Then SetFocus(e.NewIndex)
+            If e.ListChangedType = ListChangedType.ItemAdded AndAlso IsDataRow(e.NewIndex) AndAlso dataView(e.NewIndex).IsNew Then
+                SetFocus(e.NewIndex)
+                RaiseEvent InitNewRow(Me, New DevExpress.XtraGrid.Views.Grid.InitNewRowEventArgs(e.NewIndex))
+            End If
             InvalidateFooter()
         End Sub
 
@@ -1012,7 +1017,7 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         Private Sub CreateHost()
             _host = New Panel() With {.Dock = DockStyle.Fill}
-            dgv = New ViewGrid()
+            dgv = New ViewGrid(Me)
             dgv.AutoGenerateColumns = False
             dgv.AllowUserToAddRows = False
             dgv.AllowUserToDeleteRows = False
@@ -1363,6 +1368,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             Dim pick = Sub()
                            If lb.SelectedIndex < 0 Then Return
                            Dim v = choices(lb.SelectedIndex).Key
+                           If Not c.ColumnEdit.ValidateValue(If(v Is Nothing, DBNull.Value, v)) Then Return
                            dd.Close()
                            If Not IsDataRow(rowIndex) Then
                                ' The new-item row: starting an edit adds the row to the data.
@@ -1435,6 +1441,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             Dim drv = dataView(e.RowIndex)
             If drv.IsNew AndAlso drv IsNot pendingEdit Then
                 drv.CancelEdit()
+                RestoreNewItemRow()
                 Return
             End If
             If drv Is pendingEdit Then CommitRow(drv, e.RowIndex)
@@ -1469,6 +1476,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                 RaiseEvent InvalidValueException(Me, New InvalidValueExceptionEventArgs(ex.Message, Nothing))
                 Return
             End Try
+            RestoreNewItemRow()
             If drv.Row.RowState = DataRowState.Detached Then Return
             Dim raise = Sub() RaiseEvent RowUpdated(Me, New RowObjectEventArgs(drv))
             If dgv.IsHandleCreated Then dgv.BeginInvoke(raise) Else raise()
@@ -1481,8 +1489,38 @@ Namespace DevExpress.XtraGrid.Views.Base
             Dim drv = pendingEdit
             pendingEdit = Nothing
             drv.CancelEdit()
+            RestoreNewItemRow()
             If dgv.CurrentRow IsNot Nothing Then dgv.CurrentRow.ErrorText = ""
             dgv.Invalidate()
+        End Sub
+
+        ''' <summary>The user entered the new-item row: its row is added to the data (InitNewRow) and
+        ''' gets the current cell; the new-item row is hidden until that row is stored or dropped.</summary>
+        Private Sub StartNewRow()
+            If dataView Is Nothing Then Return
+            Dim col = If(dgv.CurrentCell IsNot Nothing, dgv.CurrentCell.ColumnIndex, 0)
+            syncing = True
+            Try
+                dgv.AllowUserToAddRows = False
+            Finally
+                syncing = False
+            End Try
+            dataView.AddNew()
+            Dim h = dataView.Count - 1
+            If h < dgv.Rows.Count AndAlso col < dgv.Columns.Count Then dgv.CurrentCell = dgv(col, h)
+        End Sub
+
+        ''' <summary>Shows the new-item row again (after the added row was stored or dropped). Mono's
+        ''' DataView reports a stored new row as added once more, and its grid then shows it twice:
+        ''' the grid reads its rows again.</summary>
+        Private Sub RestoreNewItemRow()
+            If dgv Is Nothing OrElse dgv.AllowUserToAddRows Then Return
+            Dim show = Sub()
+                           If dataView Is Nothing Then Return
+                           If dgv.Rows.Count <> dataView.Count AndAlso dgv.BindingContext IsNot Nothing Then DirectCast(dgv.BindingContext(dataView), CurrencyManager).Refresh()
+                           dgv.AllowUserToAddRows = AllowNewRows AndAlso _optionsBehavior.Editable AndAlso dataView.AllowNew
+                       End Sub
+            If dgv.IsHandleCreated Then dgv.BeginInvoke(show) Else show()
         End Sub
 
         Private Sub Grid_DataError(ByVal sender As Object, ByVal e As DataGridViewDataErrorEventArgs)
@@ -1542,8 +1580,18 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private Class ViewGrid
             Inherits DataGridView
 
-            Public Sub New()
+            Private ReadOnly owner As ColumnView
+
+            Public Sub New(ByVal owner As ColumnView)
+                Me.owner = owner
                 DoubleBuffered = True
+            End Sub
+
+            ''' <summary>Entering the new-item row: the view adds the row itself (Mono's grid, left
+            ''' to itself, adds a bound row twice and stores the first one empty).</summary>
+            Protected Overrides Sub OnUserAddedRow(ByVal e As DataGridViewRowEventArgs)
+                ' (Before the grid is bound to its rows, e.g. without a form yet, there is nothing to add.)
+                If e.Row.Index = owner.DataRowCount Then owner.StartNewRow() Else MyBase.OnUserAddedRow(e)
             End Sub
         End Class
 

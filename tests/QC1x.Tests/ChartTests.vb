@@ -54,7 +54,7 @@ Public Class ChartTests
         Dim depot As Integer = CInt(f.Scalar("SELECT MAX(DepotID) FROM Depots"))
         f.Exec("INSERT Items (DepotID,Item,WKN,CurID,Hide,Skip,ExcludeFromExport) VALUES (" & depot & ",'" & name & "','W" & name & "',0,0,0,0)")
         Dim id As Integer = CInt(f.Scalar("SELECT MAX(ID) FROM Items"))
-        Dim sql As New Text.StringBuilder
+        Dim sql As New System.Text.StringBuilder
         For i As Integer = 0 To Days
             Dim c As Double = Close(seed, i)
             sql.Append("INSERT Hist (ID,QuoteDate,Quote,High,Low,Open1,Volume) VALUES (" & id & ",'" & Day(i).ToString("yyyyMMdd HH:mm:ss") & "'," &
@@ -168,9 +168,8 @@ Public Class ChartTests
                          Assert.Equal(want.Count, s.Elements.Count)
                          Assert.Equal(Day(want(0)), s.Elements(0).XDateTime)
                          Near(Close(0, want.Last()), s.Elements.Last().Close)
-                         ' The axis starts at the first quote when the range reaches further back.
-                         Dim min As Date = CDate(Graph(cf).XAxis.Minimum)
-                         If Day(0) > back(r) Then Assert.Equal(Day(0), min) Else Assert.InRange((min - back(r)).TotalSeconds, -5, 5)
+                         ' The axis starts at the first quote of the range.
+                         Assert.Equal(Day(want(0)), Graph(cf).XAxis.Minimum)
                      Next
                      ' Range 0 takes the two dates of the bar.
                      CType(Ctl(cf, "BarEditItem1"), DevExpress.XtraBars.BarEditItem).EditValue = Day(100)

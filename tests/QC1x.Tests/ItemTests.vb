@@ -1,0 +1,420 @@
+Imports System.Reflection
+Imports System.Threading
+Imports System.Windows.Forms
+Imports QC1x
+
+' The item editor's jobs, run through the program's own code: the Item dialog is opened from the
+' main window (edit item) on the shared StartFixture, and the job is done while it is shown.
+Public Class WebFixture
+    Implements IDisposable
+
+    Public Const Port As Integer = 8129
+    Private ReadOnly web As Process
+
+    Public Sub New()
+        Dim root As String = Path.GetDirectoryName(GetType(Start).Assembly.Location)
+        Do Until Directory.Exists(Path.Combine(root, "stubs"))
+            root = Path.GetDirectoryName(root)
+        Loop
+        web = Process.Start(New ProcessStartInfo("dotnet", """" & Path.Combine(root, "stubs/WebSites/bin/Debug/net10.0/WebSites.dll") & """ --port " & Port) With {.UseShellExecute = False})
+        For i As Integer = 1 To 100
+            Try
+                Using c As New Net.Sockets.TcpClient("127.0.0.1", Port)
+                End Using
+                Exit For
+            Catch ex As Exception
+                Thread.Sleep(100)
+            End Try
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Try
+            web.Kill()
+        Catch ex As Exception
+        End Try
+    End Sub
+End Class
+
+<Collection("Start")>
+Public Class ItemTests
+    Implements IClassFixture(Of WebFixture)
+
+    Private ReadOnly f As StartFixture
+
+    Public Sub New(fixture As StartFixture, web As WebFixture)
+        f = fixture
+        f.Answer = Nothing
+    End Sub
+
+    Private Shared Function M(form As Object, name As String) As Object
+        Return GetType(Item).GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(form)
+    End Function
+
+    Private Shared Function CallItem(form As Object, name As String, ParamArray args As Object()) As Object
+        Return GetType(Item).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(form, args)
+    End Function
+
+    Private Shared Sub Press(form As Object, button As String)
+        CType(M(form, button), Button).PerformClick()
+    End Sub
+
+    Private current As Form
+
+    Private Function NewItem(name As String, Optional extra As String = "") As Integer
+        f.Answer = StartFixture.Accept("D" & name)
+        f.Click("BarButtonItem9")
+        f.Answer = Nothing
+        Dim depot As Integer = CInt(f.Scalar("SELECT MAX(DepotID) FROM Depots"))
+        f.Exec("INSERT Items (DepotID,Item,WKN,ISIN,TICKER,CurID,Hide,Skip,ExcludeFromExport" & If(extra = "", "", ",HistSource,StockExchange") & ") VALUES (" &
+               depot & ",'" & name & "','W" & name & "','I" & name & "','T" & name & "',0,0,0,0" & If(extra = "", "", "," & extra) & ")")
+        Dim id As Integer = CInt(f.Scalar("SELECT MAX(ID) FROM Items"))
+        f.Ui(Sub() f.Form.Fill_Tables())
+        f.Ui(Sub()
+                 Dim tabs As DevExpress.XtraTab.XtraTabControl = f.Member("XtraTabControl1")
+                 For i As Integer = 0 To tabs.TabPages.Count - 1
+                     If tabs.TabPages(i).Tooltip = CStr(depot) Then tabs.SelectedTabPageIndex = i
+                 Next
+             End Sub)
+        Return id
+    End Function
+
+    ''' <summary>Opens the item dialog on the item, runs job while it is shown, then closes it
+    ''' (other dialogs opened meanwhile go to answer, or are closed).</summary>
+    Private Sub Edit(id As Integer, job As Action(Of Form), Optional answer As Action(Of Form) = Nothing)
+        f.Ui(Sub()
+                 Dim view As DevExpress.XtraGrid.Views.Grid.GridView = f.Member("GridView1")
+                 For r As Integer = 0 To view.RowCount - 1
+                     If CInt(view.GetRowCellValue(r, view.Columns("ID"))) = id Then view.FocusedRowHandle = r
+                 Next
+             End Sub)
+        Dim done As Boolean = False
+        f.Answer = Sub(dlg As Form)
+                       If TypeOf dlg Is Item Then
+                           If done Then Return
+                           done = True
+                           current = dlg
+                           job(dlg)
+                           dlg.Close()
+                       ElseIf answer IsNot Nothing Then
+                           answer(dlg)
+                       Else
+                           dlg.Close()
+                       End If
+                   End Sub
+        f.Click("BarButtonItem14")
+        f.Answer = Nothing
+        Assert.True(done)
+    End Sub
+
+    Private Shared Function Grid(form As Object, name As String) As DevExpress.XtraGrid.Views.Grid.GridView
+        Return M(form, name)
+    End Function
+
+    Private Shared Sub Focus(view As DevExpress.XtraGrid.Views.Grid.GridView, column As String, value As Object)
+        For r As Integer = 0 To view.RowCount - 1
+            If Object.Equals(view.GetRowCellValue(r, column), value) Then view.FocusedRowHandle = r
+        Next
+    End Sub
+
+    ''' <summary>Types text into the first text box of a dialog (a VB InputBox) and presses its OK button.</summary>
+    Private Shared Function Typing(text As String) As Action(Of Form)
+        Return Sub(dlg As Form)
+                   Dim box As TextBox = All(dlg).OfType(Of TextBox)().FirstOrDefault()
+                   If box IsNot Nothing Then box.Text = text
+                   If dlg.AcceptButton IsNot Nothing Then dlg.AcceptButton.PerformClick() Else dlg.Close()
+               End Sub
+    End Function
+
+    Private Shared Function All(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) New Control() {x}.Concat(All(x)))
+    End Function
+
+    ''' <summary>Mono's file dialog is a form of its own: its name box gets the file and its open
+    ''' button is pressed.</summary>
+    Private Function Choose(file As String) As Action(Of Form)
+        Return Sub(dlg As Form)
+                   Dim ofd As Object = M(current, "OpenFileDialog1")
+                   Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
+                   Dim box = GetType(FileDialog).GetField("fileNameComboBox", flags)
+                   Dim ok = GetType(FileDialog).GetField("openSaveButton", flags)
+                   CType(box.GetValue(ofd), Control).Text = file
+                   CType(ok.GetValue(ofd), Button).PerformClick()
+               End Sub
+    End Function
+
+    ' ---- Item fields ----
+
+    <Fact>
+    Public Sub Edited_fields_are_saved_to_the_item()
+        Dim id As Integer = NewItem("Fields")
+        Edit(id, Sub(dlg)
+                     Dim wkn As TextBox = M(dlg, "WKNTextBox")
+                     Dim sl As DevExpress.XtraEditors.TextEdit = M(dlg, "SLTextEdit")
+                     wkn.Focus()
+                     wkn.Text = "NEWWKN"
+                     sl.Focus()
+                     sl.Text = (12.5).ToString()
+                     CType(M(dlg, "SimpleButton1"), Control).Focus()
+                 End Sub)
+        Assert.Equal("NEWWKN", f.Scalar("SELECT WKN FROM Items WHERE ID=" & id))
+        Assert.Equal(12.5, CDbl(f.Scalar("SELECT SL FROM Items WHERE ID=" & id)))
+    End Sub
+
+    ' ---- Transactions and historical quotes ----
+
+    <Fact>
+    Public Sub Transactions_added_edited_and_deleted_are_saved_on_close()
+        Dim id As Integer = NewItem("Trans")
+        f.Exec("INSERT Trans (ID,TransDate,Type,Shares,Price,Fee) VALUES (" & id & ",'20240102 10:00:00',1,5,10,1)")
+        f.Exec("INSERT Trans (ID,TransDate,Type,Shares,Price,Fee) VALUES (" & id & ",'20240103 10:00:00',1,6,11,1)")
+        Edit(id, Sub(dlg)
+                     Dim view = Grid(dlg, "GridView3")
+                     Focus(view, "Shares", 5.0)
+                     view.SetRowCellValue(view.FocusedRowHandle, M(dlg, "colShares"), 7.0)
+                     Focus(view, "Shares", 6.0)
+                     Press(dlg, "SimpleButton6")
+                     Dim t As QCDataSet.TransDataTable = f.Form.QCDataSet.Trans
+                     Dim r As QCDataSet.TransRow = t.NewTransRow()
+                     r.ID = 0 : r.TransDate = #2/1/2024# : r.Type = 2 : r.Shares = -3 : r.Price = 12
+                     t.AddTransRow(r)
+                 End Sub)
+        Assert.Equal(7.0, CDbl(f.Scalar("SELECT Shares FROM Trans WHERE ID=" & id & " AND TransDate='20240102 10:00:00'")))
+        Assert.Equal(0, CInt(f.Scalar("SELECT COUNT(*) FROM Trans WHERE ID=" & id & " AND Shares=6")))
+        Assert.Equal(-3.0, CDbl(f.Scalar("SELECT Shares FROM Trans WHERE ID=" & id & " AND Type=2")))
+    End Sub
+
+    <Fact>
+    Public Sub Historical_quotes_added_edited_and_deleted_are_saved_on_close()
+        Dim id As Integer = NewItem("Hist")
+        f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",10,'20240102 17:30:00')")
+        f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",11,'20240103 17:30:00')")
+        Edit(id, Sub(dlg)
+                     Dim view = Grid(dlg, "GridView1")
+                     Focus(view, "Quote", 10.0)
+                     view.SetRowCellValue(view.FocusedRowHandle, M(dlg, "colQuote"), 10.5)
+                     Focus(view, "Quote", 11.0)
+                     Press(dlg, "SimpleButton5")
+                     Dim h As QCDataSet.HistDataTable = f.Form.QCDataSet.Hist
+                     Dim r As QCDataSet.HistRow = h.NewHistRow()
+                     r.ID = 0 : r.QuoteDate = #1/4/2024 5:30:00 PM# : r.Quote = 12
+                     h.AddHistRow(r)
+                 End Sub)
+        Assert.Equal(10.5, CDbl(f.Scalar("SELECT Quote FROM Hist WHERE ID=" & id & " AND QuoteDate<'20240103'")))
+        Assert.Equal(0, CInt(f.Scalar("SELECT COUNT(*) FROM Hist WHERE ID=" & id & " AND Quote=11")))
+        Assert.Equal(12.0, CDbl(f.Scalar("SELECT Quote FROM Hist WHERE ID=" & id & " AND QuoteDate>'20240104'")))
+    End Sub
+
+    <Fact>
+    Public Sub Delete_intraday_keeps_the_last_quote_of_each_day_and_refills_the_grid()
+        Dim id As Integer = NewItem("Intraday")
+        f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",10,'20240102 10:00:00')")
+        f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",11,'20240102 17:30:00')")
+        f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",12,'20240103 09:00:00')")
+        Dim rows As Integer
+        Edit(id, Sub(dlg)
+                     Press(dlg, "SimpleButton16")
+                     rows = Grid(dlg, "GridView1").RowCount
+                 End Sub)
+        Assert.Equal(2, rows)
+        Assert.Equal(11.0, CDbl(f.Scalar("SELECT Quote FROM Hist WHERE ID=" & id & " AND QuoteDate<'20240103'")))
+    End Sub
+
+    <Fact>
+    Public Sub Historical_quotes_are_downloaded_for_the_chosen_range()
+        ' BASF on Ariva (HistSource 2), Xetra (exchange 0), as the web stand-in's data has it.
+        Dim id As Integer = NewItem("BASF", "2,0")
+        f.Exec("UPDATE Items SET WKN='BASF11', ISIN='DE000BASF111', TICKER='BAS' WHERE ID=" & id)
+        f.Ui(Sub() f.Form.Fill_Tables())
+        Config.UseProxy = True
+        Config.ProxyName = "127.0.0.1"
+        Config.ProxyPort = WebFixture.Port
+        Edit(id, Sub(dlg)
+                     CType(M(dlg, "DateEdit1"), DevExpress.XtraEditors.DateEdit).EditValue = #1/2/2024#
+                     CType(M(dlg, "DateEdit2"), DevExpress.XtraEditors.DateEdit).EditValue = #1/5/2024#
+                     Press(dlg, "SimpleButton14")
+                 End Sub)
+        Assert.Equal(44.11, CDbl(f.Scalar("SELECT Quote FROM Hist WHERE ID=" & id & " AND QuoteDate>='20240102' AND QuoteDate<'20240103'")), 2)
+        Assert.True(CInt(f.Scalar("SELECT COUNT(*) FROM Hist WHERE ID=" & id)) >= 3)
+    End Sub
+
+    <Fact>
+    Public Sub Split_divides_the_quotes_before_the_focused_one()
+        Dim id As Integer = NewItem("Split")
+        f.Exec("INSERT Hist (ID,Quote,Volume,QuoteDate) VALUES (" & id & ",100,10,'20240102 17:30:00')")
+        f.Exec("INSERT Hist (ID,Quote,Volume,QuoteDate) VALUES (" & id & ",52,30,'20240103 17:30:00')")
+        Edit(id, Sub(dlg)
+                     Focus(Grid(dlg, "GridView1"), "Quote", 52.0)
+                     Press(dlg, "SimpleButton7")
+                 End Sub, Typing("2"))
+        Assert.Equal(50.0, CDbl(f.Scalar("SELECT Quote FROM Hist WHERE ID=" & id & " AND QuoteDate<'20240103'")))
+        Assert.Equal(20L, CLng(f.Scalar("SELECT Volume FROM Hist WHERE ID=" & id & " AND QuoteDate<'20240103'")))
+        Assert.Equal(52.0, CDbl(f.Scalar("SELECT Quote FROM Hist WHERE ID=" & id & " AND QuoteDate>'20240103'")))
+    End Sub
+
+    <Fact>
+    Public Sub Each_grid_is_exported_as_xls_txt_and_htm()
+        Dim id As Integer = NewItem("Export")
+        f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",77.25,'20240102 17:30:00')")
+        f.Exec("INSERT Trans (ID,TransDate,Type,Shares,Price,Fee) VALUES (" & id & ",'20240102 10:00:00',1,4321,10,1)")
+        Config.exportfile = Path.Combine(f.Data, "itemexport.csv")
+        Dim found As New List(Of String)
+        Edit(id, Sub(dlg)
+                     For Each b In {"SimpleButton8", "SimpleButton9", "SimpleButton10", "SimpleButton13", "SimpleButton12", "SimpleButton11"}
+                         Press(dlg, b)
+                         Dim ext As String = If(b = "SimpleButton8" Or b = "SimpleButton13", "xls", If(b = "SimpleButton9" Or b = "SimpleButton12", "txt", "htm"))
+                         found.Add(File.ReadAllText(Path.Combine(f.Data, "itemexport." & ext)))
+                     Next
+                 End Sub)
+        For i As Integer = 0 To 2
+            Assert.Contains("77", found(i))
+            Assert.DoesNotContain("4321", found(i))
+        Next
+        For i As Integer = 3 To 5
+            Assert.Contains("4321", found(i))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Money_weighted_return_of_the_entered_transactions()
+        ' Bought 10 at 100 two years ago, worth 121 now: 21 % in two years is 10 % a year.
+        Dim id As Integer = NewItem("Return")
+        f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",121,'" & Format(Now, "yyyyMMdd HH:mm:ss") & "')")
+        f.Exec("INSERT Trans (ID,TransDate,Type,Shares,Price,Fee) VALUES (" & id & ",'" & Format(Now.AddDays(-730), "yyyyMMdd HH:mm:ss") & "',1,10,100,0)")
+        f.Ui(Sub() f.Form.Fill_Tables())
+        Dim text As String = ""
+        Edit(id, Sub(dlg)
+                     CType(dlg, Item).Rendite1()
+                     text = CType(f.Member("LabelControl1"), Control).Text
+                 End Sub)
+        Dim line As String = text.Split({vbNewLine}, StringSplitOptions.None).First(Function(l) l.StartsWith("Rendite = "))
+        Assert.Equal(10.0, CDbl(line.Substring(10)), 6)
+        Assert.Contains("BMV = 1000", text)
+    End Sub
+
+    ' ---- Documents ----
+
+    Private Shared Sub ChooseType(dlg As Object, type As Integer)
+        CType(M(dlg, "ImageComboBoxEdit1"), DevExpress.XtraEditors.ImageComboBoxEdit).EditValue = type
+    End Sub
+
+    <Fact>
+    Public Sub File_is_uploaded_as_a_document_and_opened()
+        Dim id As Integer = NewItem("DocFile")
+        Dim file As String = Path.Combine(f.Data, "report.txt")
+        System.IO.File.WriteAllText(file, "quarterly report")
+        ' Where GET_Document writes it (the InternetCache folder, "\" and the name).
+        Dim opened As String = Environment.GetFolderPath(Environment.SpecialFolder.InternetCache) & "\report.txt"
+        If System.IO.File.Exists(opened) Then System.IO.File.Delete(opened)
+        Edit(id, Sub(dlg)
+                     ChooseType(dlg, 1)
+                     CType(M(dlg, "TextEdit2"), DevExpress.XtraEditors.TextEdit).Text = "Q report"
+                     CallItem(dlg, "ButtonEdit1_ButtonClick", M(dlg, "ButtonEdit1"), Nothing)
+                     Press(dlg, "SimpleButton18")
+                     Dim view = Grid(dlg, "GridView4")
+                     Focus(view, "Name", "Q report")
+                     CType(dlg, Item).GET_Document(view)
+                 End Sub, Choose(file))
+        Assert.Equal("report.txt", f.Scalar("SELECT FileName FROM Docs WHERE ID=" & id & " AND Name='Q report' AND FileType=1"))
+        Assert.Equal("quarterly report", System.IO.File.ReadAllText(opened))
+    End Sub
+
+    <Fact>
+    Public Sub Clipboard_picture_is_uploaded_as_a_screenshot()
+        Dim id As Integer = NewItem("DocPic")
+        Edit(id, Sub(dlg)
+                     Using b As New Drawing.Bitmap(4, 3)
+                         Clipboard.SetImage(b)
+                     End Using
+                     ChooseType(dlg, 6)
+                     CType(M(dlg, "TextEdit2"), DevExpress.XtraEditors.TextEdit).Text = "Shot"
+                     Press(dlg, "SimpleButton18")
+                 End Sub)
+        Assert.Equal("Screenshot.bmp", f.Scalar("SELECT FileName FROM Docs WHERE ID=" & id & " AND FileType=6"))
+        Dim bytes As Byte() = f.Scalar("SELECT Doc FROM Docs WHERE ID=" & id)
+        Assert.Equal(AscW("B"c), CInt(bytes(0)))
+        Assert.Equal(AscW("M"c), CInt(bytes(1)))
+    End Sub
+
+    <Fact>
+    Public Sub Text_is_uploaded_as_a_note()
+        Dim id As Integer = NewItem("DocText")
+        Edit(id, Sub(dlg)
+                     ChooseType(dlg, 7)
+                     CType(M(dlg, "TextEdit2"), DevExpress.XtraEditors.TextEdit).Text = "Note"
+                     CType(M(dlg, "MemoExEdit1"), DevExpress.XtraEditors.MemoExEdit).EditValue = "Buy more" & vbCrLf & "at 40"
+                     Press(dlg, "SimpleButton18")
+                 End Sub)
+        Assert.Equal("Buy moreat.txt", f.Scalar("SELECT FileName FROM Docs WHERE ID=" & id & " AND FileType=7"))
+        Assert.Equal("Buy more" & vbCrLf & "at 40", System.Text.Encoding.Default.GetString(f.Scalar("SELECT Doc FROM Docs WHERE ID=" & id)))
+    End Sub
+
+    <Fact>
+    Public Sub Link_is_uploaded_and_the_document_deleted()
+        Dim id As Integer = NewItem("DocLink")
+        Dim count As Integer
+        Edit(id, Sub(dlg)
+                     ChooseType(dlg, 8)
+                     CType(M(dlg, "TextEdit2"), DevExpress.XtraEditors.TextEdit).Text = "Home"
+                     CType(M(dlg, "ButtonEdit1"), DevExpress.XtraEditors.ButtonEdit).EditValue = "http://www.example.com/basf"
+                     Press(dlg, "SimpleButton18")
+                     count = CInt(f.Scalar("SELECT COUNT(*) FROM Docs WHERE ID=" & id & " AND FileName='http://www.example.com/basf'"))
+                     Dim view = Grid(dlg, "GridView4")
+                     Focus(view, "Name", "Home")
+                     CallItem(dlg, "RepositoryItemButtonEdit1_ButtonClick", M(dlg, "RepositoryItemButtonEdit1"), Nothing)
+                 End Sub, StartFixture.Accept())
+        Assert.Equal(1, count)
+        Assert.Equal(0, CInt(f.Scalar("SELECT COUNT(*) FROM Docs WHERE ID=" & id)))
+    End Sub
+
+    ' ---- Error paths ----
+
+    <Fact>
+    Public Sub Quote_of_zero_or_none_is_refused_with_its_message()
+        Dim id As Integer = NewItem("Valid")
+        Dim zero, none As DevExpress.XtraGrid.Views.Base.ValidateRowEventArgs
+        Edit(id, Sub(dlg)
+                     Dim h As QCDataSet.HistDataTable = f.Form.QCDataSet.Hist
+                     Dim v As New DataView(h)
+                     Dim r As DataRowView = v.AddNew()
+                     r("ID") = id : r("Quote") = 0
+                     zero = New DevExpress.XtraGrid.Views.Base.ValidateRowEventArgs(r)
+                     CallItem(dlg, "GridView1_ValidateRow", M(dlg, "GridView1"), zero)
+                     r("Quote") = DBNull.Value
+                     none = New DevExpress.XtraGrid.Views.Base.ValidateRowEventArgs(r)
+                     CallItem(dlg, "GridView1_ValidateRow", M(dlg, "GridView1"), none)
+                     r.CancelEdit()
+                 End Sub)
+        Assert.False(zero.Valid)
+        Assert.Equal(q(603) & " " & q(604), zero.ErrorText)
+        Assert.False(none.Valid)
+    End Sub
+
+    <Fact>
+    Public Sub File_over_one_MiB_is_refused()
+        Dim id As Integer = NewItem("BigFile")
+        Dim file As String = Path.Combine(f.Data, "big.pdf")
+        System.IO.File.WriteAllBytes(file, New Byte(1024 * 1024) {})
+        Dim enabled As Boolean = True
+        Edit(id, Sub(dlg)
+                     ChooseType(dlg, 2)
+                     CallItem(dlg, "ButtonEdit1_ButtonClick", M(dlg, "ButtonEdit1"), Nothing)
+                     enabled = CType(M(dlg, "SimpleButton18"), Control).Enabled
+                 End Sub, Choose(file))
+        Assert.False(enabled)
+        Assert.Contains(q(625), System.IO.File.ReadAllText(Module1.file_Log))
+    End Sub
+
+    <Fact>
+    Public Sub Invalid_link_is_not_saved()
+        Dim id As Integer = NewItem("BadLink")
+        Edit(id, Sub(dlg)
+                     ChooseType(dlg, 8)
+                     CType(M(dlg, "ButtonEdit1"), DevExpress.XtraEditors.ButtonEdit).EditValue = "no address here"
+                     Press(dlg, "SimpleButton18")
+                 End Sub)
+        Assert.Equal(0, CInt(f.Scalar("SELECT COUNT(*) FROM Docs WHERE ID=" & id)))
+        Assert.Contains(q(631) & ": no address here", File.ReadAllText(Module1.file_Log))
+    End Sub
+
+End Class

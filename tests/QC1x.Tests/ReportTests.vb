@@ -1,0 +1,264 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports QC1x
+
+' The report window (opened from the main window's menu), the first-run language dialog and the
+' German localizers, run through the program's own code on the main window's fixture.
+<Collection("Start")>
+Public Class ReportTests
+
+    Private ReadOnly f As StartFixture
+
+    Public Sub New(fixture As StartFixture)
+        f = fixture
+        f.Answer = Nothing
+    End Sub
+
+    Private Shared Function M(form As Object, name As String) As Object
+        Return form.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(form)
+    End Function
+
+    Private Shared Sub Run(form As Object, name As String, ParamArray args As Object())
+        form.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(form, args)
+    End Sub
+
+    ' Subs is a module of the program (Friend), so its subs are called by name.
+    Private Shared Sub Subs(name As String)
+        GetType(Start).Assembly.GetType("QC1x.Subs").GetMethod(name).Invoke(Nothing, Nothing)
+    End Sub
+
+    Private Shared Sub Link(form As Object, item As String)
+        Run(form, item & "_LinkClicked", M(form, item), Nothing)
+    End Sub
+
+    ''' <summary>A portfolio with two items (types 1 and 2) and their trades and quotes.</summary>
+    Private Function Depot(name As String, Optional tradeDate As String = "20240105", Optional scale As Integer = 1) As Integer
+        f.Answer = StartFixture.Accept(name)
+        f.Click("BarButtonItem9")
+        f.Answer = Nothing
+        Dim d As Integer = CInt(f.Scalar("SELECT MAX(DepotID) FROM Depots"))
+        ' A: 10 shares quoted 30, type/region category 1; B: 5 shares quoted 60, category 2.
+        For Each it In {New With {.Name = name & "A", .Cat = 1, .Shares = 10 * scale, .Price = 20.0, .Quote = 30.0},
+                        New With {.Name = name & "B", .Cat = 2, .Shares = 5, .Price = 40.0, .Quote = 60.0}}
+            f.Exec("INSERT Items (DepotID,Item,WKN,CurID,Hide,Skip,ExcludeFromExport,CategoryTypeID,CategoryRegionID,CategorySectorID,CategoryCustomID) VALUES (" & d & ",'" & it.Name & "','W" & it.Name & "',0,0,0,0," & it.Cat & "," & it.Cat & ",1,0)")
+            Dim id As Integer = CInt(f.Scalar("SELECT MAX(ID) FROM Items"))
+            f.Exec("INSERT Trans (ID,TransDate,Type,Shares,Price,Fee) VALUES (" & id & ",'" & tradeDate & " 10:00:00',1," & it.Shares & "," & it.Price & ",1)")
+            f.Exec("INSERT Hist (ID,QuoteDate,Quote) VALUES (" & id & ",'" & tradeDate & " 18:00:00'," & it.Quote & ")")
+        Next
+        f.Ui(Sub() f.Form.Fill_Tables())
+        Dim tabs As DevExpress.XtraTab.XtraTabControl = f.Member("XtraTabControl1")
+        f.Ui(Sub()
+                 For i As Integer = 0 To tabs.TabPages.Count - 1
+                     If tabs.TabPages(i).Tooltip = CStr(d) Then tabs.SelectedTabPageIndex = i
+                 Next
+             End Sub)
+        Return d
+    End Function
+
+    ''' <summary>Opens the report from the main window's menu and runs a job in it before it closes.</summary>
+    Private Sub InReport(job As Action(Of Form))
+        Dim err As Exception = Nothing
+        f.Answer = Sub(w As Form)
+                       If w.GetType().Name = "report" Then
+                           Try
+                               job(w)
+                           Catch ex As Exception
+                               err = ex
+                           End Try
+                       End If
+                       w.Close()
+                   End Sub
+        f.Click("BarButtonItem53")
+        f.Answer = Nothing
+        If err IsNot Nothing Then Throw New Exception(err.Message, err)
+    End Sub
+
+    <Fact>
+    Public Sub Report_lists_the_transactions_of_the_date_range_entered()
+        Depot("RepDates", "20230610")
+        InReport(Sub(r)
+                     CType(M(r, "DateEdit1"), DevExpress.XtraEditors.DateEdit).EditValue = New Date(2023, 6, 1)
+                     CType(M(r, "DateEdit2"), DevExpress.XtraEditors.DateEdit).EditValue = New Date(2023, 6, 30)
+                     Dim t As DataTable = CType(M(r, "DataSet1"), DataSet).Tables("Transact")
+                     Assert.Equal(2, t.Rows.Count)
+                     Assert.Equal("RepDatesA", t.Select("Shares = 10")(0)("ID"))
+                     Assert.Equal(201.0, CDbl(t.Select("Shares = 10")(0)("Total")))
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Report_exports_the_transactions_as_xls_text_and_html()
+        Depot("RepExport")
+        Dim file As String = Path.Combine(f.Data, "rep.csv")
+        Config.exportfile = file
+        InReport(Sub(r)
+                     CType(M(r, "DateEdit1"), DevExpress.XtraEditors.DateEdit).EditValue = New Date(2024, 1, 1)
+                     For Each b In {"SimpleButton13", "SimpleButton12", "SimpleButton11"}
+                         CType(M(r, b), Button).PerformClick()
+                     Next
+                 End Sub)
+        For Each ext In {"xls", "txt", "htm"}
+            Assert.Contains("RepExportB", IO.File.ReadAllText(Path.ChangeExtension(file, ext)))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Value_chart_has_the_sample_points_of_the_portfolio_chosen()
+        Dim d As Integer = Depot("RepValue", Format(Now.AddDays(-20), "yyyyMMdd"))
+        InReport(Sub(r)
+                     Link(r, "NavBarItem2")
+                     CType(M(r, "ComboBoxEdit2"), DevExpress.XtraEditors.ComboBoxEdit).SelectedIndex = 1
+                     Dim pts As DevExpress.XtraEditors.ButtonEdit = M(r, "ButtonEdit1")
+                     pts.EditValue = 4
+                     Run(r, "ButtonEdit1_ButtonClick", pts, Nothing)
+                     Dim s = CType(M(r, "Chart2"), dotnetCHARTING.WinForms.Chart).SeriesCollection(0)
+                     Assert.Equal(4, s.Elements.Count)
+                     ' Newest first: today's point holds 10*30 + 5*60; a month ago nothing was held.
+                     Assert.Equal(600.0, s.Elements(0).Close)
+                     Assert.Equal(0.0, s.Elements(3).Close)
+                 End Sub)
+    End Sub
+
+    Private Shared Function Slices(chart As dotnetCHARTING.WinForms.Chart) As String
+        Dim s = chart.SeriesCollection(0)
+        Return String.Join("|", Enumerable.Range(0, s.Elements.Count).Select(Function(i) s.Elements(i).Name & "=" & s.Elements(i).YValue & " " & Split(s.Elements(i).SmartLabel.Text, vbLf)(2)).OrderBy(Function(t) t))
+    End Function
+
+    <Fact>
+    Public Sub Pie_charts_share_the_portfolio_value_by_category()
+        Depot("RepPie")
+        Dim half As String = Format(0.5, "0.0 %"), all As String = Format(1, "0.0 %")
+        InReport(Sub(r)
+                     Dim chart As dotnetCHARTING.WinForms.Chart = M(r, "Chart1")
+                     Dim expected As New Dictionary(Of String, String) From {
+                         {"NavBarItem6", q(140) & "=300 " & half & "|" & q(141) & "=300 " & half},
+                         {"NavBarItem7", q(150) & "=300 " & half & "|" & q(151) & "=300 " & half},
+                         {"NavBarItem8", q(374) & "=600 " & all},
+                         {"NavBarItem9", q(160) & "=600 " & all}}
+                     For Each nav In expected.Keys
+                         Link(r, nav)
+                         Assert.Equal(3, CType(M(r, "XtraTabControl1"), DevExpress.XtraTab.XtraTabControl).SelectedTabPageIndex)
+                         Assert.Equal(expected(nav), Slices(chart))
+                         Assert.EndsWith(": RepPie", chart.Title)
+                     Next
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Pie_follows_the_portfolio_named_in_its_title()
+        Depot("RepPieOne", scale:=3)
+        Depot("RepPieTwo")
+        InReport(Sub(r)
+                     Link(r, "NavBarItem6")
+                     CType(M(r, "ComboBoxEdit4"), DevExpress.XtraEditors.ComboBoxEdit).EditValue = "RepPieOne"
+                     Dim chart As dotnetCHARTING.WinForms.Chart = M(r, "Chart1")
+                     Assert.EndsWith(": RepPieOne", chart.Title)
+                     Assert.Equal(q(140) & "=900 " & Format(0.75, "0.0 %") & "|" & q(141) & "=300 " & Format(0.25, "0.0 %"), Slices(chart))
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Chart_export_saves_the_value_chart_picture()
+        Depot("RepPic")
+        Dim p As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "QuoteCompilerChart.png")
+        If IO.File.Exists(p) Then IO.File.Delete(p)
+        InReport(Sub(r)
+                     Link(r, "NavBarItem2")
+                     CType(M(r, "SimpleButton1"), Button).PerformClick()
+                 End Sub)
+        Assert.True(IO.File.Exists(p))
+        IO.File.Delete(p)
+    End Sub
+
+    <Fact>
+    Public Sub Print_preview_shows_the_transactions_of_the_chosen_portfolio_and_exports_them()
+        Depot("RepPrintOne")
+        Depot("RepPrintTwo")
+        Dim file As String = Path.Combine(f.Data, "preview.csv")
+        InReport(Sub(r)
+                     CType(M(r, "DateEdit1"), DevExpress.XtraEditors.DateEdit).EditValue = New Date(2024, 1, 1)
+                     Link(r, "NavBarItem5")
+                     CType(M(r, "ComboBoxEdit3"), DevExpress.XtraEditors.ComboBoxEdit).EditValue = "RepPrintOne"
+                     Dim pc As DevExpress.XtraPrinting.Control.PrintControl = M(r, "PrintControl1")
+                     Assert.Equal(2, CType(M(r, "XtraTabControl1"), DevExpress.XtraTab.XtraTabControl).SelectedTabPageIndex)
+                     Assert.True(CType(M(r, "PreviewBar1"), DevExpress.XtraBars.Bar).Visible)
+                     Assert.Equal(1, pc.PageCount)
+                     pc.PrintingSystem.ExportToCsv(file)
+                 End Sub)
+        Dim text As String = IO.File.ReadAllText(file)
+        Assert.Contains("RepPrintOneA", text)
+        Assert.DoesNotContain("RepPrintTwo", text)
+    End Sub
+
+    <Fact>
+    Public Sub Print_preview_prints_the_pie_chart_on_the_default_printer()
+        Depot("RepPrintPie")
+        ' A file printer (CUPS with cups-pdf) writes the job to ~/PDF; without a printer Print is off.
+        Dim pdfs As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "PDF")
+        Dim before As Integer = If(Directory.Exists(pdfs), Directory.GetFiles(pdfs).Length, 0)
+        Dim printers As Integer = Drawing.Printing.PrinterSettings.InstalledPrinters.Count
+        InReport(Sub(r)
+                     Link(r, "NavBarItem6")
+                     Link(r, "NavBarItem5")
+                     Dim print As DevExpress.XtraBars.BarItem = M(r, "PrintPreviewBarItem9")
+                     Assert.Equal(printers > 0, print.Enabled)
+                     print.PerformClick()
+                 End Sub)
+        If printers = 0 Then Return
+        For i As Integer = 1 To 100
+            If Directory.Exists(pdfs) AndAlso Directory.GetFiles(pdfs).Length > before Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.True(Directory.GetFiles(pdfs).Length > before)
+    End Sub
+
+    <Fact>
+    Public Sub Language_dialog_choice_is_written_to_the_ini_and_switches_the_texts()
+        Dim ini As String = Module1.file_Ini
+        Dim saved As String = ini & ".saved"
+        If IO.File.Exists(ini) Then IO.File.Move(ini, saved)
+        Try
+            f.Answer = Sub(w As Form)
+                           If w.GetType().Name = "Language" Then
+                               Dim combo As DevExpress.XtraEditors.ComboBoxEdit = M(w, "ComboBoxEdit1")
+                               Assert.Equal(2, combo.Properties.Items.Count)
+                               combo.SelectedIndex = 1
+                               CType(M(w, "SimpleButton1"), Button).PerformClick()
+                           Else
+                               w.Close()
+                           End If
+                       End Sub
+            f.Ui(Sub() Subs("load_Configfile"))
+            f.Answer = Nothing
+            Assert.Equal(1, Config.Language)
+            Assert.Contains("language=1", IO.File.ReadAllText(ini))
+            Assert.Equal("Datei", q(2))
+        Finally
+            f.Answer = Nothing
+            IO.File.Delete(ini)
+            If IO.File.Exists(saved) Then IO.File.Move(saved, ini)
+            f.Ui(Sub() Subs("load_Configfile"))
+            f.Ui(Sub() Subs("Set_Language"))
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Localizers_give_the_texts_of_the_language_chosen()
+        Dim old As Integer = Config.Language
+        Try
+            For Each lang In {0, 1}
+                Config.Language = lang
+                f.Ui(Sub() Subs("Set_Language"))
+                Dim loc = DevExpress.XtraEditors.Controls.Localizer.Active
+                Assert.Equal(If(lang = 1, "Heute", "Today"), loc.GetLocalizedString(DevExpress.XtraEditors.Controls.StringId.DateEditToday))
+                Assert.Equal(If(lang = 1, "Abbrechen", "Cancel"), loc.GetLocalizedString(DevExpress.XtraEditors.Controls.StringId.Cancel))
+                Assert.Equal(lang = 1, TypeOf DevExpress.XtraGrid.Localization.GridLocalizer.Active Is GermanGridLocalizer)
+            Next
+            Assert.Equal("Drucken", New GermanPrintLocalizer().GetLocalizedString(CType(48, DevExpress.XtraPrinting.Localization.PreviewStringId)))
+        Finally
+            Config.Language = old
+            f.Ui(Sub() Subs("Set_Language"))
+        End Try
+    End Sub
+
+End Class
