@@ -43,7 +43,7 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString), _
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\QC.mdf;Integrated Security=True;Connect Timeout=30;User Instance=True")> _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=.\SQLEXPRESS;Initial Catalog=QC;Integrated Security=True;Connect Timeout=30;User Instance=True")> _
         Public ReadOnly Property QCConnectionString() As String
             Get
                 Return CType(Me("QCConnectionString"), String)

@@ -33,15 +33,19 @@ Public Class ConfigformTests
                        If cf Is Nothing Then
                            If answer IsNot Nothing Then answer(dlg) Else dlg.Close()
                        ElseIf state = 0 Then
+                           ' Run after this timer tick, so that the dialogs the job opens are
+                           ' answered by the next ticks.
                            state = 1
-                           Try
-                               job(cf)
-                               If ok Then Press(cf, "SimpleButton1")
-                           Catch ex As Exception
-                               failure = ex
-                           End Try
-                           state = 2
-                           If cf.Visible Then cf.Close()
+                           cf.BeginInvoke(New Action(Sub()
+                                                         Try
+                                                             job(cf)
+                                                             If ok Then Press(cf, "SimpleButton1")
+                                                         Catch ex As Exception
+                                                             failure = ex
+                                                         End Try
+                                                         state = 2
+                                                         If cf.Visible Then cf.Close()
+                                                     End Sub))
                        ElseIf state = 2 AndAlso cf.Visible Then
                            cf.Close()
                        End If
