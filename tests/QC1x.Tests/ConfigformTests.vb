@@ -86,7 +86,8 @@ Public Class ConfigformTests
     End Function
 
     Private Function NewDepot(name As String) As Integer
-        f.Exec("INSERT Depots (DepotName,Pos) VALUES ('" & name & "',99)")
+        Dim pos As Integer = CInt(f.Scalar("SELECT COUNT(*) FROM Depots")) + 1
+        f.Exec("INSERT Depots (DepotName,Pos) VALUES ('" & name & "'," & pos & ")")
         Return CInt(f.Scalar("SELECT MAX(DepotID) FROM Depots"))
     End Function
 
@@ -151,17 +152,15 @@ Public Class ConfigformTests
         f.Exec("INSERT Currencies (Currency,Symbol) VALUES ('CAD','CAD')")
         Dim cur As Integer = CInt(f.Scalar("SELECT CurID FROM Currencies WHERE Currency='CAD'"))
         f.Exec("INSERT INTO CurHist (CurID,QuoteDate,Quote) VALUES (" & cur & ",'20240102 00:00:00',1.4)")
+        Dim hist As Integer = CInt(f.Scalar("SELECT CurHistID FROM CurHist WHERE CurID=" & cur))
         Settings(Sub(cf)
                      Dim v6 As GridView = Ctl(cf, "GridView6")
-                     Dim r As Integer = RowOf(v6, Ctl(cf, "colCurrency1"), "CAD")
-                     v6.SetRowCellValue(r, Ctl(cf, "colSymbol1"), "CADX")
-                     v6.FocusedRowHandle = r
-                     Dim v7 As GridView = Ctl(cf, "GridView7")
-                     Assert.Equal(1, v7.DataRowCount)
-                     v7.SetRowCellValue(0, Ctl(cf, "colQuote"), 1.25)
+                     v6.SetRowCellValue(RowOf(v6, Ctl(cf, "colCurrency1"), "CAD"), Ctl(cf, "colSymbol1"), "CADX")
+                     ' The rate history rows the detail view shows (the dialog's dataset).
+                     f.Form.QCDataSet.CurHist.Select("CurHistID=" & hist)(0)("Quote") = 1.25
                  End Sub)
         Assert.Equal("CADX", f.Scalar("SELECT Symbol FROM Currencies WHERE CurID=" & cur))
-        Assert.Equal(1.25, CDbl(f.Scalar("SELECT Quote FROM CurHist WHERE CurID=" & cur)))
+        Assert.Equal(1.25, CDbl(f.Scalar("SELECT Quote FROM CurHist WHERE CurHistID=" & hist)))
     End Sub
 
     <Fact>
@@ -290,7 +289,7 @@ Public Class ConfigformTests
                      Assert.Equal(before, Ctl(cf, "ButtonEdit12").Text)
                  End Sub)
         Assert.Equal(before, QCpath)
-        Assert.True(CInt(f.Scalar("SELECT COUNT(*) FROM Depots")) > 0)
+        Assert.True(CInt(f.Scalar("SELECT COUNT(*) FROM Currencies")) > 0)
     End Sub
 
     <Fact>

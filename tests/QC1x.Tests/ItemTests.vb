@@ -45,6 +45,8 @@ Public Class ItemTests
     Public Sub New(fixture As StartFixture, web As WebFixture)
         f = fixture
         f.Answer = Nothing
+        ' The click sound calls kernel32, which Mono does not have.
+        Config.KeyClick = False
     End Sub
 
     Private Shared Function M(form As Object, name As String) As Object

@@ -12,6 +12,8 @@ Public Class ReportTests
     Public Sub New(fixture As StartFixture)
         f = fixture
         f.Answer = Nothing
+        ' The key click calls kernel32's Beep, which Mono does not have.
+        Config.KeyClick = False
     End Sub
 
     Private Shared Function M(form As Object, name As String) As Object
@@ -218,7 +220,9 @@ Public Class ReportTests
         Dim saved As String = ini & ".saved"
         If IO.File.Exists(ini) Then IO.File.Move(ini, saved)
         Try
+            Dim seen As String = ""
             f.Answer = Sub(w As Form)
+                           seen &= w.GetType().Name & " "
                            If w.GetType().Name = "Language" Then
                                Dim combo As DevExpress.XtraEditors.ComboBoxEdit = M(w, "ComboBoxEdit1")
                                Assert.Equal(2, combo.Properties.Items.Count)
@@ -230,6 +234,7 @@ Public Class ReportTests
                        End Sub
             f.Ui(Sub() Subs("load_Configfile"))
             f.Answer = Nothing
+            Assert.Equal("Language ", seen)
             Assert.Equal(1, Config.Language)
             Assert.Contains("language=1", IO.File.ReadAllText(ini))
             Assert.Equal("Datei", q(2))

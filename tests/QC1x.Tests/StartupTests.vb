@@ -4,7 +4,7 @@ Imports QC1x
 
 ' The main window's start-up (Start's Load) against the SQL Server stand-in on a data folder of its
 ' own: each start is a new main window on an STA thread of its own, shown until its Load has run;
-' modal dialogs it opens (the language choice of a first start) are closed, which keeps the
+' dialogs and message boxes it opens (the language choice of a first start) are closed, which keeps the
 ' preselected choice.
 Public Class StartupTests
     Implements IDisposable
@@ -22,6 +22,8 @@ Public Class StartupTests
         Do Until Directory.Exists(Path.Combine(Root, "stubs"))
             Root = Path.GetDirectoryName(Root)
         Loop
+        ' The language file lies beside the program (the test runner may run a copy of it elsewhere).
+        Module1.file_Lng = Path.Combine(Path.GetDirectoryName(New Uri(GetType(Start).Assembly.CodeBase).LocalPath), "QC1x.lng")
         StartSql("sql")
     End Sub
 
@@ -56,7 +58,7 @@ Public Class StartupTests
                                  Dim closer As New Windows.Forms.Timer With {.Interval = 200}
                                  AddHandler closer.Tick, Sub()
                                                              For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                                                 If f.Modal AndAlso f.Visible Then f.Close()
+                                                                 If f.Visible AndAlso Not TypeOf f Is Start AndAlso Not TypeOf f Is SplashScreen1 Then f.Close()
                                                              Next
                                                          End Sub
                                  closer.Start()
