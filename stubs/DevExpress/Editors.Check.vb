@@ -12,7 +12,7 @@ Namespace DevExpress.XtraEditors
         Inherits BaseEdit
 
         Private ReadOnly box As New CheckBox With {.Dock = DockStyle.Fill, .AutoCheck = False}
-        Private lastState As CheckState = CheckState.Indeterminate
+        Private lastState As CheckState = CheckState.Unchecked
 
         Public Event CheckedChanged As EventHandler
         Public Event CheckStateChanged As EventHandler
@@ -26,7 +26,7 @@ Namespace DevExpress.XtraEditors
             Controls.Add(box)
             HookInner(box)
             AddHandler box.Click, Sub(s, e) If Not properties.ReadOnly Then Checked = Not Checked
-            MyBase.EditValue = False
+            SetValueSilently(False)
         End Sub
 
         Public Shadows ReadOnly Property Properties As RepositoryItemCheckEdit
@@ -199,7 +199,7 @@ Namespace DevExpress.XtraEditors
             Controls.Add(bar)
             HookInner(bar)
             AddHandler bar.Paint, AddressOf PaintTitle
-            MyBase.EditValue = 0
+            SetValueSilently(0)
         End Sub
 
         Public Shadows ReadOnly Property Properties As RepositoryItemProgressBar
@@ -248,7 +248,7 @@ Namespace DevExpress.XtraEditors
             Controls.Add(bar)
             HookInner(bar)
             AddHandler bar.ValueChanged, Sub(s, e) If Not updating Then EditValue = bar.Value
-            MyBase.EditValue = 0
+            SetValueSilently(0)
         End Sub
 
         Public Shadows ReadOnly Property Properties As RepositoryItemTrackBar

@@ -477,7 +477,7 @@ Namespace DevExpress.XtraEditors
             Controls.Add(swatch)
             Box.BringToFront()
             HookInner(swatch)
-            EditValue = Color.Empty
+            SetValueSilently(Color.Empty)
         End Sub
 
         Public Shadows ReadOnly Property Properties As RepositoryItemColorEdit

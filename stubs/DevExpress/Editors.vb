@@ -354,7 +354,7 @@ Namespace DevExpress.XtraEditors
 
         Friend Sub New(ByVal properties As RepositoryItemSpinEdit)
             MyBase.New(properties)
-            EditValue = 0D
+            SetValueSilently(0D)
             AddHandler Box.KeyDown, AddressOf SpinKeys
             AddHandler Box.MouseWheel, Sub(s, e) If Not Properties.ReadOnly Then Spin(Math.Sign(e.Delta))
         End Sub

@@ -91,13 +91,19 @@ Public Class ItemTests
                  Next
              End Sub)
         Dim done As Boolean = False
+        Dim failed As Exception = Nothing
         f.Answer = Sub(dlg As Form)
                        If TypeOf dlg Is Item Then
                            If done Then Return
                            done = True
                            current = dlg
-                           job(dlg)
-                           dlg.Close()
+                           Try
+                               job(dlg)
+                           Catch ex As Exception
+                               failed = ex
+                           Finally
+                               dlg.Close()
+                           End Try
                        ElseIf answer IsNot Nothing Then
                            answer(dlg)
                        Else
@@ -107,6 +113,7 @@ Public Class ItemTests
         f.Click("BarButtonItem14")
         f.Answer = Nothing
         Assert.True(done)
+        If failed IsNot Nothing Then Throw New Exception("in the item dialog", failed)
     End Sub
 
     Private Shared Function Grid(form As Object, name As String) As DevExpress.XtraGrid.Views.Grid.GridView

@@ -108,6 +108,7 @@ Public Class ReportTests
     Public Sub Value_chart_has_the_sample_points_of_the_portfolio_chosen()
         Dim d As Integer = Depot("RepValue", Format(Now.AddDays(-20), "yyyyMMdd"))
         InReport(Sub(r)
+                     CType(M(r, "ComboBoxEdit1"), DevExpress.XtraEditors.ComboBoxEdit).EditValue = "RepValue"
                      Link(r, "NavBarItem2")
                      CType(M(r, "ComboBoxEdit2"), DevExpress.XtraEditors.ComboBoxEdit).SelectedIndex = 1
                      Dim pts As DevExpress.XtraEditors.ButtonEdit = M(r, "ButtonEdit1")
@@ -137,6 +138,8 @@ Public Class ReportTests
                          {"NavBarItem7", q(150) & "=300 " & half & "|" & q(151) & "=300 " & half},
                          {"NavBarItem8", q(374) & "=600 " & all},
                          {"NavBarItem9", q(160) & "=600 " & all}}
+                     Link(r, "NavBarItem6")
+                     CType(M(r, "ComboBoxEdit4"), DevExpress.XtraEditors.ComboBoxEdit).EditValue = "RepPie"
                      For Each nav In expected.Keys
                          Link(r, nav)
                          Assert.Equal(3, CType(M(r, "XtraTabControl1"), DevExpress.XtraTab.XtraTabControl).SelectedTabPageIndex)
@@ -165,6 +168,7 @@ Public Class ReportTests
         Dim p As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "QuoteCompilerChart.png")
         If IO.File.Exists(p) Then IO.File.Delete(p)
         InReport(Sub(r)
+                     CType(M(r, "ComboBoxEdit1"), DevExpress.XtraEditors.ComboBoxEdit).EditValue = "RepPic"
                      Link(r, "NavBarItem2")
                      CType(M(r, "SimpleButton1"), Button).PerformClick()
                  End Sub)
@@ -201,6 +205,7 @@ Public Class ReportTests
         Dim printers As Integer = Drawing.Printing.PrinterSettings.InstalledPrinters.Count
         InReport(Sub(r)
                      Link(r, "NavBarItem6")
+                     CType(M(r, "ComboBoxEdit4"), DevExpress.XtraEditors.ComboBoxEdit).EditValue = "RepPrintPie"
                      Link(r, "NavBarItem5")
                      Dim print As DevExpress.XtraBars.BarItem = M(r, "PrintPreviewBarItem9")
                      Assert.Equal(printers > 0, print.Enabled)
