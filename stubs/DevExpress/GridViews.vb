@@ -1588,10 +1588,12 @@ Namespace DevExpress.XtraGrid.Views.Base
             End Sub
 
             ''' <summary>Entering the new-item row: the view adds the row itself (Mono's grid, left
-            ''' to itself, adds a bound row twice and stores the first one empty).</summary>
+            ''' to itself, adds a bound row twice and stores the first one empty). While the grid has
+            ''' not yet shown the rows of its source (before it is bound, or when the source is
+            ''' refilled and the position moves first), its last row only looks like the new-item
+            ''' row: nothing is added then.</summary>
             Protected Overrides Sub OnUserAddedRow(ByVal e As DataGridViewRowEventArgs)
-                ' (Before the grid is bound to its rows, e.g. without a form yet, there is nothing to add.)
-                If e.Row.Index = owner.DataRowCount Then owner.StartNewRow() Else MyBase.OnUserAddedRow(e)
+                If e.Row.Index = owner.DataRowCount Then owner.StartNewRow()
             End Sub
         End Class
 

@@ -3,9 +3,8 @@ Imports System.Windows.Forms
 Imports QC1x
 
 ' The main window's start-up (Start's Load) against the SQL Server stand-in on a data folder of its
-' own: each start is a new main window on an STA thread of its own, shown until its Load has run;
-' dialogs and message boxes it opens (the language choice of a first start) are closed, which keeps the
-' preselected choice.
+' own: each start is a new main window, shown until its Load has run. Dialogs and message boxes it
+' opens (the language choice of a first start) are closed, which keeps the preselected choice.
 Public Class StartupTests
     Implements IDisposable
 
@@ -49,12 +48,16 @@ Public Class StartupTests
         End Try
     End Sub
 
-    ''' <summary>Shows a new main window until its Load has run and returns what check reads from
-    ''' it on its UI thread. The window is then disposed (not closed: closing ends the process).</summary>
-    Private Function RunStart(Of T)(check As Func(Of Start, T)) As T
-        Dim result As T
-        Dim failure As Exception = Nothing
+    ' Every start of the test run is made on one UI thread: a second UI thread of Mono's Windows
+    ' Forms does not show its windows once the first one has ended.
+    Private Shared ui As Control
+
+    Private Shared Sub EnsureUi()
+        If ui IsNot Nothing Then Return
+        Dim ready As New ManualResetEvent(False)
         Dim th As New Thread(Sub()
+                                 ui = New Control()
+                                 ui.CreateControl()
                                  Dim closer As New Windows.Forms.Timer With {.Interval = 200}
                                  AddHandler closer.Tick, Sub()
                                                              For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
@@ -62,28 +65,41 @@ Public Class StartupTests
                                                              Next
                                                          End Sub
                                  closer.Start()
-                                 Try
-                                     Dim frm As New Start()
-                                     AddHandler frm.Shown, Sub()
-                                                               Try
-                                                                   result = check(frm)
-                                                               Catch ex As Exception
-                                                                   failure = ex
-                                                               End Try
-                                                               frm.Dispose()
-                                                               Application.ExitThread()
-                                                           End Sub
-                                     frm.Show()
-                                     Application.Run()
-                                 Catch ex As Exception
-                                     failure = ex
-                                 End Try
-                                 closer.Dispose()
+                                 ready.Set()
+                                 Application.Run()
                              End Sub)
         th.SetApartmentState(ApartmentState.STA)
         th.IsBackground = True
         th.Start()
-        Assert.True(th.Join(180000), "the main window did not start")
+        ready.WaitOne()
+    End Sub
+
+    ''' <summary>Shows a new main window until its Load has run and returns what check reads from
+    ''' it on the UI thread. The window is then disposed (not closed: closing ends the process).</summary>
+    Private Function RunStart(Of T)(check As Func(Of Start, T)) As T
+        Dim result As T
+        Dim failure As Exception = Nothing
+        Dim done As New ManualResetEvent(False)
+        EnsureUi()
+        ui.BeginInvoke(New MethodInvoker(Sub()
+                                             Try
+                                                 Dim frm As New Start()
+                                                 AddHandler frm.Shown, Sub()
+                                                                           Try
+                                                                               result = check(frm)
+                                                                           Catch ex As Exception
+                                                                               failure = ex
+                                                                           End Try
+                                                                           frm.Dispose()
+                                                                           done.Set()
+                                                                       End Sub
+                                                 frm.Show()
+                                             Catch ex As Exception
+                                                 failure = ex
+                                                 done.Set()
+                                             End Try
+                                         End Sub))
+        Assert.True(done.WaitOne(180000), "the main window did not start")
         If failure IsNot Nothing Then Throw New Exception("start failed", failure)
         Return result
     End Function
@@ -168,5 +184,10 @@ Public Class StartupTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         StopSql()
+        ' A first start backs the new database up into the personal folder (Backup, weekly by
+        ' default); the log names the file.
+        For Each m As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(File.ReadAllText(Module1.file_Log), "QC_\d{12}\.bak")
+            File.Delete(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), m.Value))
+        Next
     End Sub
 End Class
