@@ -249,7 +249,7 @@ Namespace dotnetCHARTING.WinForms
                 Dim idx As Integer = 0
                 For Each a As ChartArea In areas
                     For Each s As Series In a.SeriesCollection
-                        If s.Name.Trim() <> "" Then entries.Add(New KeyValuePair(Of String, Color)(s.Name.Trim(), SeriesColor(s, idx)))
+                        If Trim(s.Name) <> "" Then entries.Add(New KeyValuePair(Of String, Color)(Trim(s.Name), SeriesColor(s, idx)))
                         idx += 1
                     Next
                 Next
@@ -988,7 +988,7 @@ Namespace dotnetCHARTING.WinForms
                             Return e.XDateTime.ToString(If(fmt <> "", fmt, "d"))
                         Case "name"
                             If e IsNot Nothing AndAlso e.Name <> "" Then Return e.Name
-                            If s IsNot Nothing Then Return s.Name.Trim()
+                            If s IsNot Nothing Then Return Trim(s.Name)
                             Return ""
                         Case Else
                             Return m.Value

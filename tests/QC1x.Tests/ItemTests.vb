@@ -57,6 +57,11 @@ Public Class ItemTests
         Return GetType(Item).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(form, args)
     End Function
 
+    ''' <summary>Shows a page: 0 item, 1 SL/SB, 2 documents, 3 transactions, 4 historical quotes.</summary>
+    Private Shared Sub Page(form As Object, index As Integer)
+        CType(M(form, "XtraTabControl1"), DevExpress.XtraTab.XtraTabControl).SelectedTabPageIndex = index
+    End Sub
+
     Private Shared Sub Press(form As Object, button As String)
         CType(M(form, button), Button).PerformClick()
     End Sub
@@ -162,6 +167,7 @@ Public Class ItemTests
                      Dim sl As DevExpress.XtraEditors.TextEdit = M(dlg, "SLTextEdit")
                      wkn.Focus()
                      wkn.Text = "NEWWKN"
+                     Page(dlg, 1)
                      sl.Focus()
                      sl.Text = (12.5).ToString()
                      CType(M(dlg, "SimpleButton1"), Control).Focus()
@@ -178,6 +184,7 @@ Public Class ItemTests
         f.Exec("INSERT Trans (ID,TransDate,Type,Shares,Price,Fee) VALUES (" & id & ",'20240102 10:00:00',1,5,10,1)")
         f.Exec("INSERT Trans (ID,TransDate,Type,Shares,Price,Fee) VALUES (" & id & ",'20240103 10:00:00',1,6,11,1)")
         Edit(id, Sub(dlg)
+                     Page(dlg, 3)
                      Dim view = Grid(dlg, "GridView3")
                      Focus(view, "Shares", 5.0)
                      view.SetRowCellValue(view.FocusedRowHandle, M(dlg, "colShares"), 7.0)
@@ -199,6 +206,7 @@ Public Class ItemTests
         f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",10,'20240102 17:30:00')")
         f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",11,'20240103 17:30:00')")
         Edit(id, Sub(dlg)
+                     Page(dlg, 4)
                      Dim view = Grid(dlg, "GridView1")
                      Focus(view, "Quote", 10.0)
                      view.SetRowCellValue(view.FocusedRowHandle, M(dlg, "colQuote"), 10.5)
@@ -222,6 +230,7 @@ Public Class ItemTests
         f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",12,'20240103 09:00:00')")
         Dim rows As Integer
         Edit(id, Sub(dlg)
+                     Page(dlg, 4)
                      Press(dlg, "SimpleButton16")
                      rows = Grid(dlg, "GridView1").RowCount
                  End Sub)
@@ -239,6 +248,7 @@ Public Class ItemTests
         Config.ProxyName = "127.0.0.1"
         Config.ProxyPort = WebFixture.Port
         Edit(id, Sub(dlg)
+                     Page(dlg, 4)
                      CType(M(dlg, "DateEdit1"), DevExpress.XtraEditors.DateEdit).EditValue = #1/2/2024#
                      CType(M(dlg, "DateEdit2"), DevExpress.XtraEditors.DateEdit).EditValue = #1/5/2024#
                      Press(dlg, "SimpleButton14")
@@ -253,6 +263,7 @@ Public Class ItemTests
         f.Exec("INSERT Hist (ID,Quote,Volume,QuoteDate) VALUES (" & id & ",100,10,'20240102 17:30:00')")
         f.Exec("INSERT Hist (ID,Quote,Volume,QuoteDate) VALUES (" & id & ",52,30,'20240103 17:30:00')")
         Edit(id, Sub(dlg)
+                     Page(dlg, 4)
                      Focus(Grid(dlg, "GridView1"), "Quote", 52.0)
                      Press(dlg, "SimpleButton7")
                  End Sub, Typing("2"))
@@ -270,6 +281,7 @@ Public Class ItemTests
         Dim found As New List(Of String)
         Edit(id, Sub(dlg)
                      For Each b In {"SimpleButton8", "SimpleButton9", "SimpleButton10", "SimpleButton13", "SimpleButton12", "SimpleButton11"}
+                         Page(dlg, If(b = "SimpleButton8" Or b = "SimpleButton9" Or b = "SimpleButton10", 4, 3))
                          Press(dlg, b)
                          Dim ext As String = If(b = "SimpleButton8" Or b = "SimpleButton13", "xls", If(b = "SimpleButton9" Or b = "SimpleButton12", "txt", "htm"))
                          found.Add(File.ReadAllText(Path.Combine(f.Data, "itemexport." & ext)))
@@ -304,6 +316,7 @@ Public Class ItemTests
     ' ---- Documents ----
 
     Private Shared Sub ChooseType(dlg As Object, type As Integer)
+        Page(dlg, 2)
         CType(M(dlg, "ImageComboBoxEdit1"), DevExpress.XtraEditors.ImageComboBoxEdit).EditValue = type
     End Sub
 
