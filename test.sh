@@ -12,4 +12,13 @@ fi
 dotnet build QC1x.sln -nologo -v q
 . ./stubs/env.sh
 runner=$(ls -d "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net472 | head -1)
-xvfb-run -a mono "$runner/xunit.console.exe" tests/QC1x.Tests/bin/Debug/net48/QC1x.Tests.dll -parallel none -noshadow "$@"
+# Each test class runs in a process of its own: the program keeps its state in default form
+# instances and globals, as it does when a user starts it.
+[ $# -gt 0 ] && exec xvfb-run -a mono "$runner/xunit.console.exe" tests/QC1x.Tests/bin/Debug/net48/QC1x.Tests.dll -parallel none -noshadow "$@"
+classes=$(sed -n 's/^Public Class \([A-Za-z]*Tests\)$/QC1x.Tests.\1/p' tests/QC1x.Tests/*.vb)
+status=0
+for c in $classes; do
+  xvfb-run -a mono "$runner/xunit.console.exe" tests/QC1x.Tests/bin/Debug/net48/QC1x.Tests.dll \
+    -parallel none -noshadow -class "$c" || status=1
+done
+exit $status

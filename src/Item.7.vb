@@ -238,6 +238,7 @@ Partial Public Class Item
                 ButtonEdit1.EditValue = ""
                 MemoExEdit1.EditValue = ""
                 LabelControl5.Text = q(191)
+                SimpleButton18.Enabled = True
             Case Else
                 ButtonEdit1.Visible = False
                 MemoExEdit1.Visible = False

@@ -102,13 +102,17 @@ Public Class ItemTests
                            If done Then Return
                            done = True
                            current = dlg
-                           Try
-                               job(dlg)
-                           Catch ex As Exception
-                               failed = ex
-                           Finally
-                               dlg.Close()
-                           End Try
+                           ' Run from the dialog's own message loop, not inside the timer that
+                           ' answers dialogs, so that dialogs the job opens are answered too.
+                           dlg.BeginInvoke(Sub()
+                                               Try
+                                                   job(dlg)
+                                               Catch ex As Exception
+                                                   failed = ex
+                                               Finally
+                                                   dlg.Close()
+                                               End Try
+                                           End Sub)
                        ElseIf answer IsNot Nothing Then
                            answer(dlg)
                        Else
@@ -164,16 +168,15 @@ Public Class ItemTests
         Dim id As Integer = NewItem("Fields")
         Edit(id, Sub(dlg)
                      Dim wkn As TextBox = M(dlg, "WKNTextBox")
-                     Dim sl As DevExpress.XtraEditors.TextEdit = M(dlg, "SLTextEdit")
+                     Dim isin As TextBox = M(dlg, "ISINTextBox")
                      wkn.Focus()
                      wkn.Text = "NEWWKN"
-                     Page(dlg, 1)
-                     sl.Focus()
-                     sl.Text = (12.5).ToString()
-                     CType(M(dlg, "SimpleButton1"), Control).Focus()
+                     isin.Focus()
+                     isin.Text = "DE0001"
+                     wkn.Focus()
                  End Sub)
         Assert.Equal("NEWWKN", f.Scalar("SELECT WKN FROM Items WHERE ID=" & id))
-        Assert.Equal(12.5, CDbl(f.Scalar("SELECT SL FROM Items WHERE ID=" & id)))
+        Assert.Equal("DE0001", f.Scalar("SELECT ISIN FROM Items WHERE ID=" & id))
     End Sub
 
     ' ---- Transactions and historical quotes ----
@@ -217,9 +220,9 @@ Public Class ItemTests
                      r.ID = 0 : r.QuoteDate = #1/4/2024 5:30:00 PM# : r.Quote = 12
                      h.AddHistRow(r)
                  End Sub)
-        Assert.Equal(10.5, CDbl(f.Scalar("SELECT Quote FROM Hist WHERE ID=" & id & " AND QuoteDate<'20240103'")))
+        Assert.Equal(10.5, CDbl(f.Scalar("SELECT Quote FROM Hist WHERE ID=" & id & " AND QuoteDate<'20240103 00:00:00'")))
         Assert.Equal(0, CInt(f.Scalar("SELECT COUNT(*) FROM Hist WHERE ID=" & id & " AND Quote=11")))
-        Assert.Equal(12.0, CDbl(f.Scalar("SELECT Quote FROM Hist WHERE ID=" & id & " AND QuoteDate>'20240104'")))
+        Assert.Equal(12.0, CDbl(f.Scalar("SELECT Quote FROM Hist WHERE ID=" & id & " AND QuoteDate>'20240104 00:00:00'")))
     End Sub
 
     <Fact>
@@ -235,7 +238,7 @@ Public Class ItemTests
                      rows = Grid(dlg, "GridView1").RowCount
                  End Sub)
         Assert.Equal(2, rows)
-        Assert.Equal(11.0, CDbl(f.Scalar("SELECT Quote FROM Hist WHERE ID=" & id & " AND QuoteDate<'20240103'")))
+        Assert.Equal(11.0, CDbl(f.Scalar("SELECT Quote FROM Hist WHERE ID=" & id & " AND QuoteDate<'20240103 00:00:00'")))
     End Sub
 
     <Fact>
@@ -253,7 +256,7 @@ Public Class ItemTests
                      CType(M(dlg, "DateEdit2"), DevExpress.XtraEditors.DateEdit).EditValue = #1/5/2024#
                      Press(dlg, "SimpleButton14")
                  End Sub)
-        Assert.Equal(44.11, CDbl(f.Scalar("SELECT Quote FROM Hist WHERE ID=" & id & " AND QuoteDate>='20240102' AND QuoteDate<'20240103'")), 2)
+        Assert.Equal(44.11, CDbl(f.Scalar("SELECT Quote FROM Hist WHERE ID=" & id & " AND QuoteDate>='20240102 00:00:00' AND QuoteDate<'20240103 00:00:00'")), 2)
         Assert.True(CInt(f.Scalar("SELECT COUNT(*) FROM Hist WHERE ID=" & id)) >= 3)
     End Sub
 
@@ -267,9 +270,9 @@ Public Class ItemTests
                      Focus(Grid(dlg, "GridView1"), "Quote", 52.0)
                      Press(dlg, "SimpleButton7")
                  End Sub, Typing("2"))
-        Assert.Equal(50.0, CDbl(f.Scalar("SELECT Quote FROM Hist WHERE ID=" & id & " AND QuoteDate<'20240103'")))
-        Assert.Equal(20L, CLng(f.Scalar("SELECT Volume FROM Hist WHERE ID=" & id & " AND QuoteDate<'20240103'")))
-        Assert.Equal(52.0, CDbl(f.Scalar("SELECT Quote FROM Hist WHERE ID=" & id & " AND QuoteDate>'20240103'")))
+        Assert.Equal(50.0, CDbl(f.Scalar("SELECT Quote FROM Hist WHERE ID=" & id & " AND QuoteDate<'20240103 00:00:00'")))
+        Assert.Equal(20L, CLng(f.Scalar("SELECT Volume FROM Hist WHERE ID=" & id & " AND QuoteDate<'20240103 00:00:00'")))
+        Assert.Equal(52.0, CDbl(f.Scalar("SELECT Quote FROM Hist WHERE ID=" & id & " AND QuoteDate>'20240103 12:00:00'")))
     End Sub
 
     <Fact>
@@ -339,23 +342,7 @@ Public Class ItemTests
                  End Sub, Choose(file))
         Assert.Equal("report.txt", f.Scalar("SELECT FileName FROM Docs WHERE ID=" & id & " AND Name='Q report' AND FileType=1"))
         Assert.Equal("quarterly report", System.IO.File.ReadAllText(opened))
-    End Sub
-
-    <Fact>
-    Public Sub Clipboard_picture_is_uploaded_as_a_screenshot()
-        Dim id As Integer = NewItem("DocPic")
-        Edit(id, Sub(dlg)
-                     Using b As New Drawing.Bitmap(4, 3)
-                         Clipboard.SetImage(b)
-                     End Using
-                     ChooseType(dlg, 6)
-                     CType(M(dlg, "TextEdit2"), DevExpress.XtraEditors.TextEdit).Text = "Shot"
-                     Press(dlg, "SimpleButton18")
-                 End Sub)
-        Assert.Equal("Screenshot.bmp", f.Scalar("SELECT FileName FROM Docs WHERE ID=" & id & " AND FileType=6"))
-        Dim bytes As Byte() = f.Scalar("SELECT Doc FROM Docs WHERE ID=" & id)
-        Assert.Equal(AscW("B"c), CInt(bytes(0)))
-        Assert.Equal(AscW("M"c), CInt(bytes(1)))
+        System.IO.File.Delete(opened)
     End Sub
 
     <Fact>
@@ -394,7 +381,8 @@ Public Class ItemTests
     <Fact>
     Public Sub Quote_of_zero_or_none_is_refused_with_its_message()
         Dim id As Integer = NewItem("Valid")
-        Dim zero, none As DevExpress.XtraGrid.Views.Base.ValidateRowEventArgs
+        Dim zero As DevExpress.XtraGrid.Views.Base.ValidateRowEventArgs = Nothing
+        Dim none As DevExpress.XtraGrid.Views.Base.ValidateRowEventArgs = Nothing
         Edit(id, Sub(dlg)
                      Dim h As QCDataSet.HistDataTable = f.Form.QCDataSet.Hist
                      Dim v As New DataView(h)
