@@ -17,8 +17,13 @@ runner=$(ls -d "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2
 [ $# -gt 0 ] && exec xvfb-run -a mono "$runner/xunit.console.exe" tests/QC1x.Tests/bin/Debug/net48/QC1x.Tests.dll -parallel none -noshadow "$@"
 classes=$(sed -n 's/^Public Class \([A-Za-z]*Tests\)$/QC1x.Tests.\1/p' tests/QC1x.Tests/*.vb)
 status=0
+# A class passes when the runner finished it with no failed test: Mono's Windows Forms may crash in
+# a finalizer while the test domain unloads after the last test, which loses the runner's summary.
+log=$(mktemp)
 for c in $classes; do
-  xvfb-run -a mono "$runner/xunit.console.exe" tests/QC1x.Tests/bin/Debug/net48/QC1x.Tests.dll \
-    -parallel none -noshadow -class "$c" || status=1
+  timeout 900 xvfb-run -a mono "$runner/xunit.console.exe" tests/QC1x.Tests/bin/Debug/net48/QC1x.Tests.dll \
+    -parallel none -noshadow -class "$c" 2>&1 | tee "$log" || true
+  if grep -q '\[FAIL\]' "$log" || ! grep -q 'Finished: ' "$log"; then status=1; echo "FAILED: $c"; fi
 done
+rm -f "$log"
 exit $status

@@ -29,7 +29,8 @@ Partial Public Class report
 
     End Sub
     Private Sub report_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-
+        ' The main window shows the same report again: its handlers wait until loading is done.
+        Loaded1 = False
         Chart1.Application = "YOUR_DOTNETCHARTING_LICENSE_KEY"
         Chart2.Application = "YOUR_DOTNETCHARTING_LICENSE_KEY"
 

@@ -62,6 +62,8 @@ Public Class ReportTests
         Dim err As Exception = Nothing
         f.Answer = Sub(w As Form)
                        If w.GetType().Name = "report" Then
+                           ' Load lets the answering timer in (DoEvents) before it is done.
+                           If Not w.GetType().GetField("Loaded1", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(w) Then Return
                            Try
                                job(w)
                            Catch ex As Exception

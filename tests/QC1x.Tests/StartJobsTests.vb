@@ -308,7 +308,7 @@ Public Class StartJobsTests
         Focus(id)
         f.Click("BarButtonItem36")
         Assert.Equal(2, CInt(f.Scalar("SELECT COUNT(*) FROM Hist WHERE ID=" & id)))
-        Assert.Equal(11.0, CDbl(f.Scalar("SELECT Quote FROM Hist WHERE ID=" & id & " AND QuoteDate < '20240103'")))
+        Assert.Equal(11.0, CDbl(f.Scalar("SELECT Quote FROM Hist WHERE ID=" & id & " AND QuoteDate < '20240103 00:00:00'")))
     End Sub
 
     <Fact>
