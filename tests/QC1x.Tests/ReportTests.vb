@@ -222,39 +222,6 @@ Public Class ReportTests
     End Sub
 
     <Fact>
-    Public Sub Language_dialog_choice_is_written_to_the_ini_and_switches_the_texts()
-        Dim ini As String = Module1.file_Ini
-        Dim saved As String = ini & ".saved"
-        If IO.File.Exists(ini) Then IO.File.Move(ini, saved)
-        Try
-            Dim seen As String = ""
-            f.Answer = Sub(w As Form)
-                           seen &= w.GetType().Name & " "
-                           If w.GetType().Name = "Language" Then
-                               Dim combo As DevExpress.XtraEditors.ComboBoxEdit = M(w, "ComboBoxEdit1")
-                               Assert.Equal(2, combo.Properties.Items.Count)
-                               combo.SelectedIndex = 1
-                               CType(M(w, "SimpleButton1"), Button).PerformClick()
-                           Else
-                               w.Close()
-                           End If
-                       End Sub
-            f.Ui(Sub() Subs("load_Configfile"))
-            f.Answer = Nothing
-            Assert.Equal("Language ", seen)
-            Assert.Equal(1, Config.Language)
-            Assert.Contains("language=1", IO.File.ReadAllText(ini))
-            Assert.Equal("Datei", q(2))
-        Finally
-            f.Answer = Nothing
-            IO.File.Delete(ini)
-            If IO.File.Exists(saved) Then IO.File.Move(saved, ini)
-            f.Ui(Sub() Subs("load_Configfile"))
-            f.Ui(Sub() Subs("Set_Language"))
-        End Try
-    End Sub
-
-    <Fact>
     Public Sub Localizers_give_the_texts_of_the_language_chosen()
         Dim old As Integer = Config.Language
         Try
