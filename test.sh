@@ -9,6 +9,8 @@ if [ ${#need[@]} -gt 0 ]; then
   $SUDO apt-get update -q
   DEBIAN_FRONTEND=noninteractive $SUDO apt-get install -y -q "${need[@]}"
 fi
+# A default printer (CUPS file printer, PDFs into ~/PDF) for the report's print test.
+./stubs/printer.sh
 dotnet build QC1x.sln -nologo -v q
 . ./stubs/env.sh
 runner=$(ls -d "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net472 | head -1)
