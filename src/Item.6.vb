@@ -540,7 +540,7 @@ Schluss1:
                     Try
                         i_day = Mid(coll, startp, 2)
                         MoM = Mid(coll, startp + 3, 2)
-                        Po = Mid(coll, startp + 7, 4)
+                        Po = Mid(coll, startp + 6, 4)
                     Catch ex As Exception
                         LogErr("BO Hist. Download: No quotes.")
                         GoTo schluss

@@ -300,9 +300,8 @@ Partial Module Subs
 
 
     ''' <summary>
-    ''' Returns "" when the request was created, or the exception message if not. The page arrives
-    ''' in strText wrapped in double quotes. A failed GetResponse is swallowed, leaving strText ""
-    ''' and the result "".
+    ''' Returns "" when the page arrived, or the exception message if not. The page arrives
+    ''' in strText wrapped in double quotes; after a failure strText is "".
     ''' </summary>
     Public Function DL2(ByVal Urli As String, ByRef strText As String) As String
 
@@ -329,10 +328,11 @@ Partial Module Subs
                 strText = Chr(34) & sr.ReadToEnd() & Chr(34)
 
             Catch Ex As Exception
+                Err_ = Ex.Message
             End Try
             My.Application.DoEvents()
 
-            DL2 = ""
+            DL2 = Err_
         Catch ex As Exception
             LogExc(ex)
             DL2 = ex.Message

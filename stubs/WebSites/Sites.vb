@@ -246,9 +246,7 @@ Public Module Sites
         sb.Append("<table class=""historie"">" & vbLf)
         sb.Append("<tr><th>Datum</th><th>Er&ouml;ffnung</th><th>Schluss</th><th>Hoch</th><th>Tief</th><th>Volumen</th></tr>" & vbLf)
         For Each r As DayQuote In d.QuotesBetween(sec.Ticker, d1, d2)
-            ' The reader takes the year from the 8th character of the date cell, so the cell is
-            ' written "dd.MM. yyyy" (Item.Hist_Quotes).
-            sb.Append("<tr><td>&nbsp;" & r.Day.ToString("dd.MM. yyyy", Inv) & "</td>")
+            sb.Append("<tr><td>&nbsp;" & r.Day.ToString("dd.MM.yyyy", Inv) & "</td>")
             For Each v As Double In {r.Open, r.Close, r.High, r.Low}
                 sb.Append("<td class=""right"">&nbsp;" & v.ToString("0.00##", De) & "&nbsp;</td>")
             Next
