@@ -41,12 +41,9 @@ Namespace DevExpress.XtraEditors
             Dim host As New ToolStripControlHost(content) With {.Margin = Padding.Empty, .Padding = Padding.Empty, .AutoSize = False, .Size = content.Size}
             dropDown = New ToolStripDropDown With {.Padding = Padding.Empty}
             dropDown.Items.Add(host)
-            Dim dd As ToolStripDropDown = dropDown
-            AddHandler dropDown.Closed, Sub(s, e)
-                                            OnPopupClosed()
-                                            ' A popup container stays for the next drop-down; other contents go.
-                                            If Not TypeOf content Is PopupContainerControl AndAlso IsHandleCreated Then BeginInvoke(New MethodInvoker(AddressOf dd.Dispose))
-                                        End Sub
+            ' A closed drop-down is not disposed: Mono's modal loop re-enables its top-level windows
+            ' when a dialog closes, and a disposed one makes that throw.
+            AddHandler dropDown.Closed, Sub(s, e) OnPopupClosed()
             dropDown.Show(Me, New Point(0, Height))
             content.Focus()
         End Sub
@@ -72,7 +69,7 @@ Namespace DevExpress.XtraEditors
 
         ''' <summary>A list box for the drop-down, as wide as the editor, DropDownRows high.</summary>
         Friend Function NewPopupList(ByVal items As IEnumerable, ByVal selected As Integer, ByVal pick As Action(Of Integer)) As ListBox
-            Dim lb As New ListBox With {.IntegralHeight = False, .BorderStyle = BorderStyle.FixedSingle}
+            Dim lb As New ListBox With {.IntegralHeight = False, .BorderStyle = BorderStyle.FixedSingle, .Font = Font}
             For Each it As Object In items
                 lb.Items.Add(it)
             Next
