@@ -33,6 +33,7 @@ Public Class DLclass
 			' ASCII decoding turns bytes above 127 into "?". The text is wrapped in double quotes,
 			' so abc becomes "abc".
 			strTexT1 = Chr(34) & Reader.ReadToEnd & Chr(34)
+			response.Close()
 			TMP1 = ""
 
 		Catch ex As Exception

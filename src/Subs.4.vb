@@ -326,6 +326,7 @@ Partial Module Subs
                 myWebResponse = myWebRequest.GetResponse()
                 Dim sr As New System.IO.StreamReader(myWebResponse.GetResponseStream, System.Text.Encoding.Default)
                 strText = Chr(34) & sr.ReadToEnd() & Chr(34)
+                myWebResponse.Close()
 
             Catch Ex As Exception
                 Err_ = Ex.Message

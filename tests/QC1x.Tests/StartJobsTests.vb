@@ -115,9 +115,29 @@ Public Class StartFixture
                End Sub
     End Function
 
+    ''' <summary>Answers a file dialog (Mono's dialog is a form of its own, whose owner is the
+    ''' FileDialog) with the file. Its open button is not used: the dialog opens in the last folder
+    ''' of ~/.mono/mwf_config, which every run shares, and was seen refusing a file that exists.</summary>
+    Public Shared Function OpenFile(file As String) As Action(Of Form)
+        Return Sub(dlg As Form)
+                   Dim owner = dlg.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic)
+                   Dim fd As Object = If(owner Is Nothing, Nothing, owner.GetValue(dlg))
+                   If TypeOf fd Is FileDialog Then
+                       CType(fd, FileDialog).FileName = file
+                       dlg.DialogResult = DialogResult.OK
+                   ElseIf dlg.AcceptButton IsNot Nothing Then
+                       dlg.AcceptButton.PerformClick()
+                   Else
+                       dlg.Close()
+                   End If
+               End Sub
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Try
-            Ui(Sub() Form.Hide())
+            ' Disposed, not only hidden: controls left to the finalizer at unload crash Mono's X11
+            ' driver (DestroyOffscreenDrawable) after the tests have run.
+            Ui(Sub() Form.Dispose())
         Catch ex As Exception
         End Try
         Try
@@ -134,12 +154,17 @@ End Class
 
 <Collection("Start")>
 Public Class StartJobsTests
+    Implements IClassFixture(Of WebFixture)
 
     Private ReadOnly f As StartFixture
 
-    Public Sub New(fixture As StartFixture)
+    Public Sub New(fixture As StartFixture, web As WebFixture)
         f = fixture
         f.Answer = Nothing
+        ' Downloads reach the web stand-in only through the proxy settings.
+        Config.UseProxy = True
+        Config.ProxyName = "127.0.0.1"
+        Config.ProxyPort = WebFixture.Port
     End Sub
 
     Private Function NewDepot(name As String) As Integer
@@ -173,6 +198,50 @@ Public Class StartJobsTests
                  Next
              End Sub)
     End Sub
+
+    ''' <summary>Defines a quote server in the Server form's table (columns and values in pairs) and
+    ''' returns its ServerID.</summary>
+    Private Function NewServer(name As String, url As String, ParamArray columnValues As Object()) As Integer
+        f.Answer = Sub(dlg As Form)
+                       If TypeOf dlg Is Server Then
+                           Dim r As DataRow = f.Form.QCDataSet.Servers.NewRow()
+                           r("Name") = name : r("URL") = url
+                           For i As Integer = 0 To columnValues.Length - 1 Step 2
+                               r(CStr(columnValues(i))) = columnValues(i + 1)
+                           Next
+                           f.Form.QCDataSet.Servers.Rows.Add(r)
+                       End If
+                       dlg.Close()
+                   End Sub
+        f.Click("BarButtonItem13")
+        f.Answer = Nothing
+        Dim id As Integer = CInt(f.Scalar("SELECT MAX(ServerID) FROM Servers WHERE Name='" & name & "'"))
+        f.Ui(Sub() f.Form.Fill_Tables())
+        Return id
+    End Function
+
+    ''' <summary>The German quote page of the web stand-in (kurse.example, by WKN) with the markers
+    ''' of every field, as servers.def defines its server 1.</summary>
+    Private Function QuotePageServer(name As String) As Integer
+        Dim m As New List(Of Object) From {"String1", "id=""wkn"">[&wkn]<", "String2", "id=""kurs"">", "Html", 1, "Number", 1, "Thousand", ".", "Decimal", ","}
+        For Each p As String() In {({"dd_", "tag"}), ({"dm_", "monat"}), ({"dy_", "jahr"}), ({"th_", "stunde"}), ({"tm_", "minute"}),
+                                   ({"Vol_", "stueck"}), ({"Open_", "eroeffnung"}), ({"Close_", "schluss"}), ({"High_", "hoch"}), ({"Low_", "tief"})}
+            m.AddRange({p(0) & "String1", "id=""" & p(1) & """>", p(0) & "Html", 1, p(0) & "Number", 1})
+        Next
+        Return NewServer(name, "http://kurse.example/kurs?wkn=[&wkn]", m.ToArray())
+    End Function
+
+    Private Function NewQuotedItem(depotID As Integer, name As String, wkn As String, serverID As Integer) As Integer
+        f.Exec("INSERT Items (DepotID,Item,WKN,ISIN,TICKER,CurID,ServerID,Comments,Link,Link2,Hide,Skip,ExcludeFromExport) VALUES (" &
+               depotID & ",'" & name & "','" & wkn & "','','',0," & serverID & ",'','','',0,0,0)")
+        Dim id As Integer = CInt(f.Scalar("SELECT MAX(ID) FROM Items"))
+        f.Ui(Sub() f.Form.Fill_Tables())
+        Return id
+    End Function
+
+    Private Function Hist(id As Integer, column As String) As Object
+        Return f.Scalar("SELECT " & column & " FROM Hist WHERE ID=" & id)
+    End Function
 
     ' ---- Parse (the quote parser of every download) ----
 
@@ -321,7 +390,74 @@ Public Class StartJobsTests
         Assert.Contains(q(442), File.ReadAllText(Module1.file_Log))
     End Sub
 
+    ' ---- Quote download (through the web stand-in) ----
+
+    <Fact>
+    Public Sub Update_item_writes_the_quote_of_its_page()
+        ' The page of WKN 703000 shows RHM's last day of stubs/WebSites/data/quotes.csv:
+        ' 2024-06-28 14:07, open 1250.22, high 1252.23, low 1228.54, close 1235.44, volume 177960.
+        Dim server As Integer = QuotePageServer("Kurse one")
+        Dim d As Integer = NewDepot("Quote1")
+        Dim id As Integer = NewQuotedItem(d, "Rheinmetall", "703000", server)
+        SelectDepot(d)
+        Focus(id)
+        f.Click("BarButtonItem17")
+        Assert.Equal(1235.44, CDbl(Hist(id, "Quote")), 6)
+        Assert.Equal(#6/28/2024 2:07:00 PM#, CDate(Hist(id, "QuoteDate")))
+        Assert.Equal(177960L, CLng(Hist(id, "Volume")))
+        Assert.Equal(1250.22, CDbl(Hist(id, "Open1")), 6)
+        Assert.Equal(1252.23, CDbl(Hist(id, "High")), 6)
+        Assert.Equal(1228.54, CDbl(Hist(id, "Low")), 6)
+        Assert.Equal("ok", f.Form.QCDataSet.QCview.FindById(id).Status)
+    End Sub
+
+    <Fact>
+    Public Sub Update_all_writes_the_quote_of_every_item_shown()
+        ' Last days in quotes.csv: RHM (703000) 1235.44, SIE (723610) 195.08.
+        Dim server As Integer = QuotePageServer("Kurse all")
+        Dim d As Integer = NewDepot("QuoteAll")
+        Dim a As Integer = NewQuotedItem(d, "RheinmetallAll", "703000", server)
+        Dim b As Integer = NewQuotedItem(d, "SiemensAll", "723610", server)
+        SelectDepot(d)
+        f.Click("BarButtonItem18")
+        Assert.Equal(1235.44, CDbl(Hist(a, "Quote")), 6)
+        Assert.Equal(195.08, CDbl(Hist(b, "Quote")), 6)
+        Assert.Contains("SiemensAll : ok", File.ReadAllText(Module1.file_Log))
+    End Sub
+
+    <Fact>
+    Public Sub Update_item_from_a_page_without_the_markers_writes_no_quote()
+        Dim server As Integer = NewServer("No markers", "http://kurse.example/kurs?wkn=[&wkn]", "String1", "<td id=""preis"">", "Number", 1)
+        Dim d As Integer = NewDepot("NoMarkers")
+        Dim id As Integer = NewQuotedItem(d, "Unparsed", "703000", server)
+        SelectDepot(d)
+        Focus(id)
+        f.Click("BarButtonItem17")
+        Assert.Equal(0, CInt(f.Scalar("SELECT COUNT(*) FROM Hist WHERE ID=" & id)))
+        Assert.Equal(q(220) & " (" & q(81) & "): '<td id=""preis"">'", f.Form.QCDataSet.QCview.FindById(id).Status)
+    End Sub
+
     ' ---- Export, layouts ----
+
+    <Fact>
+    Public Sub Export_grid_writes_the_shown_rows_as_html_xls_and_text()
+        Dim d As Integer = NewDepot("GridExp")
+        NewItem(d, "GridOne")
+        NewItem(d, "GridTwo")
+        NewItem(NewDepot("GridOther"), "GridElsewhere")
+        SelectDepot(d)
+        Config.exportfile = Path.Combine(f.Data, "grid.csv")
+        f.Click("BarButtonItem33")
+        f.Click("BarButtonItem31")
+        f.Click("BarButtonItem32")
+        For Each ext As String In {"htm", "xls", "txt"}
+            Dim text As String = File.ReadAllText(Path.Combine(f.Data, "grid." & ext))
+            Assert.Contains("GridOne", text)
+            Assert.Contains("WGridTwo", text)
+            Assert.DoesNotContain("GridElsewhere", text)
+        Next
+        Assert.Equal(3, File.ReadAllLines(Path.Combine(f.Data, "grid.txt")).Length)
+    End Sub
 
     <Fact>
     Public Sub Export_quotes_writes_the_custom_format()
@@ -384,26 +520,72 @@ Public Class StartJobsTests
         FilePut(n, h, 1)
         FileClose(n)
 
-        ' Mono's file dialog is a form of its own: its name box gets the file and its open
-        ' button is pressed.
-        f.Answer = Sub(dlg As Form)
-                       Dim ofd As Object = f.Member("OpenFileDialog1")
-                       Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
-                       Dim box = GetType(FileDialog).GetField("fileNameComboBox", flags)
-                       Dim ok = GetType(FileDialog).GetField("openSaveButton", flags)
-                       If box IsNot Nothing AndAlso ok IsNot Nothing Then
-                           CType(box.GetValue(ofd), Control).Text = qci
-                           CType(ok.GetValue(ofd), Button).PerformClick()
-                       Else
-                           dlg.Close()
-                       End If
-                   End Sub
+        f.Answer = StartFixture.OpenFile(qci)
         f.Click("BarButtonItem21")
 
         Dim depot As Integer = CInt(f.Scalar("SELECT MAX(DepotID) FROM Depots WHERE DepotName='Old'"))
         Dim item As Integer = CInt(f.Scalar("SELECT ID FROM Items WHERE DepotID=" & depot & " AND Item='Imported'"))
         Assert.Equal(5.0, CDbl(f.Scalar("SELECT Shares FROM Trans WHERE ID=" & item)))
         Assert.Equal(21.0, CDbl(f.Scalar("SELECT Quote FROM Hist WHERE ID=" & item)))
+    End Sub
+
+    ' ---- Backup, value chart ----
+
+    <Fact>
+    Public Sub Backup_then_restore_brings_back_the_saved_portfolios()
+        Dim kept As Integer = NewDepot("BeforeBackup")
+        Config.Backup_Directory = Path.Combine(f.Data, "backup")
+        Directory.CreateDirectory(Config.Backup_Directory)
+        f.Click("BarButtonItem48")
+        Dim bak As String = Directory.GetFiles(Config.Backup_Directory, "*.bak").Single()
+        f.Exec("DELETE FROM Depots WHERE DepotID=" & kept)
+        ' First the file dialog, then the confirmation.
+        f.Answer = Sub(dlg As Form)
+                       If TypeOf dlg Is DevExpress.XtraEditors.XtraForm Then StartFixture.Accept()(dlg) Else StartFixture.OpenFile(bak)(dlg)
+                   End Sub
+        f.Click("BarButtonItem49")
+        Assert.Equal("BeforeBackup", f.Scalar("SELECT DepotName FROM Depots WHERE DepotID=" & kept))
+    End Sub
+
+    <Fact>
+    Public Sub Value_chart_shows_value_and_invested_of_the_trades_entered()
+        Dim d As Integer = NewDepot("Worth")
+        Dim id As Integer = NewItem(d, "Held")
+        Dim today As Date = Now.Date
+        Dim sqlDate = Function(x As Date) "'" & Format(x, "yyyyMMdd HH:mm:ss") & "'"
+        ' Bought 10 at 100 (fee 5) three days ago and 5 at 110 yesterday; quoted 20, 22, 25.
+        f.Exec("INSERT Trans (ID,TransDate,Type,Shares,Price,Fee) VALUES (" & id & "," & sqlDate(today.AddDays(-3).AddHours(10)) & ",1,10,100,5)")
+        f.Exec("INSERT Trans (ID,TransDate,Type,Shares,Price,Fee) VALUES (" & id & "," & sqlDate(today.AddDays(-1).AddHours(10)) & ",1,5,110,0)")
+        f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",20," & sqlDate(today.AddDays(-5).AddHours(17)) & ")")
+        f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",22," & sqlDate(today.AddDays(-2).AddHours(17)) & ")")
+        f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",25," & sqlDate(today.AddMinutes(1)) & ")")
+        f.Ui(Sub() f.Form.Fill_Tables())
+        SelectDepot(d)
+        Dim worth As New Dictionary(Of Date, Double), invested As New Dictionary(Of Date, Double)
+        f.Ui(Sub()
+                 CType(f.Member("DockPanel1"), DevExpress.XtraBars.Docking.DockPanel).Visibility = DevExpress.XtraBars.Docking.DockVisibility.Visible
+                 Dim range As DevExpress.XtraEditors.ComboBoxEdit = f.Member("ComboBoxEdit2")
+                 Dim kind As DevExpress.XtraEditors.ComboBoxEdit = f.Member("ComboBoxEdit3")
+                 range.SelectedIndex = 0                     ' 7 days
+                 If kind.SelectedIndex = 1 Then kind.SelectedIndex = 0
+                 kind.SelectedIndex = 1                      ' value & invested
+                 Dim chart As dotnetCHARTING.WinForms.Chart = f.Member("Chart2")
+                 For Each e As dotnetCHARTING.WinForms.Element In chart.SeriesCollection(0).Elements
+                     worth(e.XDateTime) = e.Close
+                 Next
+                 For Each e As dotnetCHARTING.WinForms.Element In chart.SeriesCollection(1).Elements
+                     invested(e.XDateTime) = e.Close
+                 Next
+             End Sub)
+        Assert.Equal(7, worth.Count)
+        Assert.Equal(15 * 25.0, worth(today))
+        Assert.Equal(15 * 22.0, worth(today.AddDays(-1)))
+        Assert.Equal(10 * 22.0, worth(today.AddDays(-2)))
+        Assert.Equal(10 * 20.0, worth(today.AddDays(-3)))
+        Assert.Equal(0.0, worth(today.AddDays(-4)))
+        Assert.Equal(1005.0 + 550.0, invested(today))
+        Assert.Equal(1005.0, invested(today.AddDays(-2)))
+        Assert.Equal(0.0, invested(today.AddDays(-6)))
     End Sub
 
     ' ---- Server editor and ticker ----
@@ -440,6 +622,11 @@ Public Class StartJobsTests
         Assert.Equal("First news", TickerLabel(1).Text)
         Assert.Equal("http://news.example/1", TickerLabel(1).ToolTip)
         Assert.Equal(5, CType(f.Member("Timer3"), Windows.Forms.Timer).Interval)
+        ' The ticker would go on loading the feeds during the other tests.
+        f.Ui(Sub()
+                 Config.RSS_Enabled = False
+                 f.Form.init_RSS_Timer(False)
+             End Sub)
     End Sub
 
 End Class
