@@ -28,7 +28,20 @@ Namespace DevExpress.XtraEditors
         Friend Sub New(ByVal properties As RepositoryItem)
             _properties = properties
             AddHandler properties.PropertiesChanged, Sub(s, e) ApplyProperties()
+            AddHandler DataBindings.CollectionChanged, AddressOf BindingsChanged
             MyBase.Size = New Size(100, 20)
+        End Sub
+
+        Private Sub BindingsChanged(ByVal sender As Object, ByVal e As CollectionChangeEventArgs)
+            Dim b As Binding = TryCast(e.Element, Binding)
+            If e.Action = CollectionChangeAction.Add AndAlso b IsNot Nothing Then AddHandler b.Parse, AddressOf ParseEmpty
+        End Sub
+
+        ''' <summary>An empty text bound to a column of another type is no value (DBNull), as with
+        ''' formatting bindings on .NET; Mono's Binding refuses it, and the editor (and its dialog)
+        ''' could then not be left.</summary>
+        Private Shared Sub ParseEmpty(ByVal sender As Object, ByVal e As ConvertEventArgs)
+            If TypeOf e.Value Is String AndAlso CStr(e.Value) = "" AndAlso e.DesiredType IsNot GetType(String) Then e.Value = DBNull.Value
         End Sub
 
         Public ReadOnly Property Properties As RepositoryItem
@@ -122,6 +135,17 @@ Namespace DevExpress.XtraEditors
         Protected Overrides Sub OnCreateControl()
             MyBase.OnCreateControl()
             ApplyProperties()
+        End Sub
+
+        ''' <summary>Focus given to the editor goes on to its inner control. A focus message that
+        ''' comes when that control can no longer be selected (the dialog is being closed) makes
+        ''' Mono's ContainerControl throw from the message loop; such a message is dropped.</summary>
+        Protected Overrides Sub WndProc(ByRef m As Message)
+            Const WM_SETFOCUS As Integer = &H7
+            Try
+                MyBase.WndProc(m)
+            Catch ex As ArgumentException When m.Msg = WM_SETFOCUS
+            End Try
         End Sub
 
         ''' <summary>Checks the typed value, then the Validating handlers; a failure raises

@@ -161,6 +161,14 @@ Public Class ItemTests
                End Sub
     End Function
 
+    ''' <summary>Presses the browse button of the upload field. The file dialog starts in the file's
+    ''' folder: Mono's dialog otherwise opens the last folder any run used (~/.mono/mwf_config), and
+    ''' when that folder is gone it answers the open button with a message box.</summary>
+    Private Shared Sub Browse(dlg As Object, file As String)
+        CType(M(dlg, "OpenFileDialog1"), OpenFileDialog).InitialDirectory = Path.GetDirectoryName(file)
+        CallItem(dlg, "ButtonEdit1_ButtonClick", M(dlg, "ButtonEdit1"), Nothing)
+    End Sub
+
     ' ---- Item fields ----
 
     <Fact>
@@ -177,6 +185,24 @@ Public Class ItemTests
                  End Sub)
         Assert.Equal("NEWWKN", f.Scalar("SELECT WKN FROM Items WHERE ID=" & id))
         Assert.Equal("DE0001", f.Scalar("SELECT ISIN FROM Items WHERE ID=" & id))
+    End Sub
+
+    <Fact>
+    Public Sub Stop_loss_and_stop_buy_are_saved_to_the_item()
+        Dim id As Integer = NewItem("Stops")
+        Edit(id, Sub(dlg)
+                     Page(dlg, 1)
+                     Dim sl As DevExpress.XtraEditors.TextEdit = M(dlg, "SLTextEdit")
+                     Dim sb As DevExpress.XtraEditors.TextEdit = M(dlg, "SBTextEdit")
+                     sl.Focus()
+                     sl.Text = (12.5).ToString()
+                     sb.Focus()
+                     sb.Text = (30.25).ToString()
+                     sl.Focus()
+                 End Sub)
+        Assert.Equal(12.5, CDbl(f.Scalar("SELECT SL FROM Items WHERE ID=" & id)))
+        Assert.Equal(30.25, CDbl(f.Scalar("SELECT SB FROM Items WHERE ID=" & id)))
+        Assert.Equal(12.5, f.Form.QCDataSet.Items.FindByID(id).SL)
     End Sub
 
     ' ---- Transactions and historical quotes ----
@@ -334,7 +360,7 @@ Public Class ItemTests
         Edit(id, Sub(dlg)
                      ChooseType(dlg, 1)
                      CType(M(dlg, "TextEdit2"), DevExpress.XtraEditors.TextEdit).Text = "Q report"
-                     CallItem(dlg, "ButtonEdit1_ButtonClick", M(dlg, "ButtonEdit1"), Nothing)
+                     Browse(dlg, file)
                      Press(dlg, "SimpleButton18")
                      Dim view = Grid(dlg, "GridView4")
                      Focus(view, "Name", "Q report")
@@ -343,6 +369,40 @@ Public Class ItemTests
         Assert.Equal("report.txt", f.Scalar("SELECT FileName FROM Docs WHERE ID=" & id & " AND Name='Q report' AND FileType=1"))
         Assert.Equal("quarterly report", System.IO.File.ReadAllText(opened))
         System.IO.File.Delete(opened)
+    End Sub
+
+    <Fact>
+    Public Sub Clipboard_picture_is_uploaded_as_a_document()
+        Dim id As Integer = NewItem("DocPic")
+        ' Mono 6.8's X11 clipboard gives the format "Bitmap" the atom XA_BITMAP and never reads a
+        ' reply under that atom (the image case is left open there), so ContainsImage is True while
+        ' GetImage is Nothing. Under an atom of its own the picture goes through the X selection
+        ' like any serializable format; the format's atom is put back afterwards.
+        Dim format As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
+        Dim atom As FieldInfo = If(Type.GetType("Mono.Runtime") Is Nothing, Nothing,
+                                   GetType(DataFormats.Format).GetField("id", BindingFlags.Instance Or BindingFlags.NonPublic))
+        Dim old As Integer = format.Id
+        Dim picture As New Drawing.Bitmap(4, 3)
+        picture.SetPixel(1, 1, Drawing.Color.Red)
+        Dim shown As Boolean
+        Try
+            If atom IsNot Nothing Then atom.SetValue(format, DataFormats.GetFormat("QC1x.Tests.Bitmap").Id)
+            Edit(id, Sub(dlg)
+                         Clipboard.SetImage(picture)
+                         ChooseType(dlg, 6)
+                         shown = CType(M(dlg, "PictureBox1"), PictureBox).Image IsNot Nothing
+                         CType(M(dlg, "TextEdit2"), DevExpress.XtraEditors.TextEdit).Text = "Shot"
+                         Press(dlg, "SimpleButton18")
+                     End Sub)
+        Finally
+            If atom IsNot Nothing Then atom.SetValue(format, old)
+        End Try
+        Assert.True(shown)
+        Assert.Equal("Screenshot.bmp", f.Scalar("SELECT FileName FROM Docs WHERE ID=" & id & " AND Name='Shot' AND FileType=6"))
+        Using stored As New Drawing.Bitmap(New MemoryStream(CType(f.Scalar("SELECT Doc FROM Docs WHERE ID=" & id), Byte())))
+            Assert.Equal(4, stored.Width)
+            Assert.Equal(Drawing.Color.Red.ToArgb(), stored.GetPixel(1, 1).ToArgb())
+        End Using
     End Sub
 
     <Fact>
@@ -408,7 +468,7 @@ Public Class ItemTests
         Dim enabled As Boolean = True
         Edit(id, Sub(dlg)
                      ChooseType(dlg, 2)
-                     CallItem(dlg, "ButtonEdit1_ButtonClick", M(dlg, "ButtonEdit1"), Nothing)
+                     Browse(dlg, file)
                      enabled = CType(M(dlg, "SimpleButton18"), Control).Enabled
                  End Sub, Choose(file))
         Assert.False(enabled)
