@@ -144,6 +144,12 @@ Namespace DevExpress.XtraEditors
                 ImageAlign = If(Text = "", ContentAlignment.MiddleCenter, ContentAlignment.MiddleLeft)
             End If
         End Sub
+
+        ''' <summary>Mono's button draws no text when it is lower than 22 pixels; such a button draws it here.</summary>
+        Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            If Height < 22 AndAlso Image Is Nothing Then TextRenderer.DrawText(e.Graphics, Text, Font, ClientRectangle, If(Enabled, ForeColor, SystemColors.GrayText), TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter)
+        End Sub
     End Class
 
     ''' <summary>A label that sizes itself to its text; Appearance sets colours, font and alignment.</summary>

@@ -39,21 +39,29 @@ Namespace DevExpress.XtraEditors
             If content Is Nothing Then Return
             ClosePopup()
             Dim host As New ToolStripControlHost(content) With {.Margin = Padding.Empty, .Padding = Padding.Empty, .AutoSize = False, .Size = content.Size}
-            dropDown = New ToolStripDropDown With {.Padding = Padding.Empty}
+            ' One drop-down for the editor's life, disposed with it: Mono's modal loop re-enables
+            ' the top-level windows when a dialog closes, and one disposed before that makes it throw.
+            If dropDown Is Nothing Then
+                dropDown = New ToolStripDropDown With {.Padding = Padding.Empty}
+                AddHandler dropDown.Closed, Sub(s, e) OnPopupClosed()
+            End If
+            For Each old As ToolStripItem In dropDown.Items.Cast(Of ToolStripItem)().ToArray()
+                ' A popup container stays for the next drop-down; other contents go.
+                dropDown.Items.Remove(old)
+                If Not TypeOf CType(old, ToolStripControlHost).Control Is PopupContainerControl Then old.Dispose()
+            Next
             dropDown.Items.Add(host)
-            ' A closed drop-down is not disposed: Mono's modal loop re-enables its top-level windows
-            ' when a dialog closes, and a disposed one makes that throw.
-            AddHandler dropDown.Closed, Sub(s, e) OnPopupClosed()
             dropDown.Show(Me, New Point(0, Height))
             content.Focus()
         End Sub
 
         Public Sub ClosePopup()
-            If dropDown IsNot Nothing Then
-                Dim d = dropDown
-                dropDown = Nothing
-                d.Close()
-            End If
+            If dropDown IsNot Nothing AndAlso dropDown.Visible Then dropDown.Close()
+        End Sub
+
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing AndAlso dropDown IsNot Nothing Then dropDown.Dispose() : dropDown = Nothing
+            MyBase.Dispose(disposing)
         End Sub
 
         Friend Overridable Sub OnPopupClosed()

@@ -31,6 +31,7 @@ Public Class WebFixture
     Public Sub Dispose() Implements IDisposable.Dispose
         Try
             web.Kill()
+            web.WaitForExit(5000)
         Catch ex As Exception
         End Try
     End Sub
