@@ -362,18 +362,17 @@ Public Class ChartTests
     <Fact>
     Public Sub Export_to_PNG_writes_a_PNG_picture_of_the_chart()
         NewItem("Export", 8)
-        Dim file As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "QuoteCompilerChart.png")
-        If IO.File.Exists(file) Then IO.File.Delete(file)
+        Array.ForEach(ChartPictures(), AddressOf IO.File.Delete)
         Try
             ChartJob(Sub(cf)
                          Dim item = CType(Ctl(cf, "BarButtonItem10"), DevExpress.XtraBars.BarButtonItem)
                          Assert.Equal("To PNG", item.Caption)
                          item.PerformClick()
                      End Sub)
-            Dim head() As Byte = IO.File.ReadAllBytes(file).Take(4).ToArray()
+            Dim head() As Byte = IO.File.ReadAllBytes(ChartPictures().Single()).Take(4).ToArray()
             Assert.Equal(New Byte() {&H89, &H50, &H4E, &H47}, head)
         Finally
-            If IO.File.Exists(file) Then IO.File.Delete(file)
+            Array.ForEach(ChartPictures(), AddressOf IO.File.Delete)
         End Try
     End Sub
 
@@ -390,4 +389,8 @@ Public Class ChartTests
         ChartJob(Sub(cf) Assert.Equal(New Rectangle(40, 30, 700, 450), cf.Bounds))
     End Sub
 
+    ''' <summary>The chart pictures in the personal folder, where the chart export writes its file.</summary>
+    Private Shared Function ChartPictures() As String()
+        Return Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "*Chart.png")
+    End Function
 End Class

@@ -33,7 +33,7 @@ Public Class ConfigTests
     End Sub
 
     Private Sub WriteIni(ParamArray lines As String())
-        File.WriteAllLines(Module1.file_Ini, New String() {"QuoteCompiler Ini File", ""}.Concat(lines).ToArray())
+        File.WriteAllLines(Module1.file_Ini, New String() {"[Stats]", ""}.Concat(lines).ToArray())
     End Sub
 
     <Fact>

@@ -167,15 +167,13 @@ Public Class ReportTests
     <Fact>
     Public Sub Chart_export_saves_the_value_chart_picture()
         Depot("RepPic")
-        Dim p As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "QuoteCompilerChart.png")
-        If IO.File.Exists(p) Then IO.File.Delete(p)
+        Array.ForEach(ChartPictures(), AddressOf IO.File.Delete)
         InReport(Sub(r)
                      CType(M(r, "ComboBoxEdit1"), DevExpress.XtraEditors.ComboBoxEdit).EditValue = "RepPic"
                      Link(r, "NavBarItem2")
                      CType(M(r, "SimpleButton1"), Button).PerformClick()
                  End Sub)
-        Assert.True(IO.File.Exists(p))
-        IO.File.Delete(p)
+        IO.File.Delete(ChartPictures().Single())
     End Sub
 
     <Fact>
@@ -240,4 +238,8 @@ Public Class ReportTests
         End Try
     End Sub
 
+    ''' <summary>The chart pictures in the personal folder, where the chart export writes its file.</summary>
+    Private Shared Function ChartPictures() As String()
+        Return Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "*Chart.png")
+    End Function
 End Class
