@@ -874,6 +874,39 @@ Namespace DevExpress.XtraBars
             Size = Size.Empty
         End Sub
 
+        Protected Overrides Sub OnParentChanged(ByVal e As EventArgs)
+            MyBase.OnParentChanged(e)
+            If Parent Is Nothing Then Return
+            RemoveHandler Parent.Layout, AddressOf KeepOutermost : AddHandler Parent.Layout, AddressOf KeepOutermost
+            RemoveHandler Parent.ControlAdded, AddressOf WatchDock : AddHandler Parent.ControlAdded, AddressOf WatchDock
+            For Each c As Control In Parent.Controls
+                RemoveHandler c.DockChanged, AddressOf Undocked : AddHandler c.DockChanged, AddressOf Undocked
+            Next
+        End Sub
+
+        Private Shared Sub WatchDock(ByVal sender As Object, ByVal e As ControlEventArgs)
+            RemoveHandler e.Control.DockChanged, AddressOf Undocked : AddHandler e.Control.DockChanged, AddressOf Undocked
+        End Sub
+
+        ''' <summary>Mono puts an undocked control back to its last own bounds without moving its
+        ''' window, which a later message then reports at its docked place; moving it once puts the
+        ''' window where the control is.</summary>
+        Private Shared Sub Undocked(ByVal sender As Object, ByVal e As EventArgs)
+            Dim c As Control = CType(sender, Control)
+            If c.Dock = DockStyle.None AndAlso c.IsHandleCreated Then c.Top += 1 : c.Top -= 1
+        End Sub
+
+        ''' <summary>The edges stay behind the form's other controls (the docking manager's
+        ''' TopZIndexControls), so they are docked first and a control sent to the back later (the
+        ''' ticker label) is docked inside them.</summary>
+        Private Shared Sub KeepOutermost(ByVal sender As Object, ByVal e As LayoutEventArgs)
+            Dim p As Control = CType(sender, Control)
+            If p.Controls.Count = 0 OrElse TypeOf p.Controls(p.Controls.Count - 1) Is BarDockControl Then Return
+            For Each d As BarDockControl In p.Controls.OfType(Of BarDockControl)().ToArray()
+                d.SendToBack()
+            Next
+        End Sub
+
         ''' <summary>Sizes the edge to its visible bars.</summary>
         Friend Sub Relayout()
             Dim total As Integer = 0
