@@ -93,19 +93,7 @@ Public Class DatabaseTests
 
         f.Exec("DELETE FROM Hist WHERE ID=" & id)
         f.Exec("UPDATE Items SET Item='Changed' WHERE ID=" & id)
-        ' Mono's file dialog gets the backup in its name box and its open button pressed; the
-        ' confirmation that follows is accepted.
-        f.Answer = Sub(dlg As Form)
-                       Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
-                       Dim owner = dlg.GetType().GetField("owner", flags)
-                       If owner IsNot Nothing AndAlso TypeOf owner.GetValue(dlg) Is FileDialog Then
-                           Dim fd As Object = owner.GetValue(dlg)
-                           CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(fd), Control).Text = bak
-                           CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(fd), Button).PerformClick()
-                       Else
-                           StartFixture.Accept()(dlg)
-                       End If
-                   End Sub
+        f.Answer = StartFixture.OpenFile(bak)
         f.Ui(Sub() RunSubs("QCrestore"))
 
         Assert.Equal(2, CInt(f.Scalar("SELECT COUNT(*) FROM Hist WHERE ID=" & id)))

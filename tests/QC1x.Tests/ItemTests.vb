@@ -67,8 +67,6 @@ Public Class ItemTests
         CType(M(form, button), Button).PerformClick()
     End Sub
 
-    Private current As Form
-
     Private Function NewItem(name As String, Optional extra As String = "") As Integer
         f.Answer = StartFixture.Accept("D" & name)
         f.Click("BarButtonItem9")
@@ -102,7 +100,6 @@ Public Class ItemTests
                        If TypeOf dlg Is Item Then
                            If done Then Return
                            done = True
-                           current = dlg
                            ' Run from the dialog's own message loop, not inside the timer that
                            ' answers dialogs, so that dialogs the job opens are answered too.
                            dlg.BeginInvoke(Sub()
@@ -148,27 +145,6 @@ Public Class ItemTests
     Private Shared Function All(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) New Control() {x}.Concat(All(x)))
     End Function
-
-    ''' <summary>Mono's file dialog is a form of its own: its name box gets the file and its open
-    ''' button is pressed.</summary>
-    Private Function Choose(file As String) As Action(Of Form)
-        Return Sub(dlg As Form)
-                   Dim ofd As Object = M(current, "OpenFileDialog1")
-                   Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
-                   Dim box = GetType(FileDialog).GetField("fileNameComboBox", flags)
-                   Dim ok = GetType(FileDialog).GetField("openSaveButton", flags)
-                   CType(box.GetValue(ofd), Control).Text = file
-                   CType(ok.GetValue(ofd), Button).PerformClick()
-               End Sub
-    End Function
-
-    ''' <summary>Presses the browse button of the upload field. The file dialog starts in the file's
-    ''' folder: Mono's dialog otherwise opens the last folder any run used (~/.mono/mwf_config), and
-    ''' when that folder is gone it answers the open button with a message box.</summary>
-    Private Shared Sub Browse(dlg As Object, file As String)
-        CType(M(dlg, "OpenFileDialog1"), OpenFileDialog).InitialDirectory = Path.GetDirectoryName(file)
-        CallItem(dlg, "ButtonEdit1_ButtonClick", M(dlg, "ButtonEdit1"), Nothing)
-    End Sub
 
     ' ---- Item fields ----
 
@@ -361,12 +337,12 @@ Public Class ItemTests
         Edit(id, Sub(dlg)
                      ChooseType(dlg, 1)
                      CType(M(dlg, "TextEdit2"), DevExpress.XtraEditors.TextEdit).Text = "Q report"
-                     Browse(dlg, file)
+                     CallItem(dlg, "ButtonEdit1_ButtonClick", M(dlg, "ButtonEdit1"), Nothing)
                      Press(dlg, "SimpleButton18")
                      Dim view = Grid(dlg, "GridView4")
                      Focus(view, "Name", "Q report")
                      CType(dlg, Item).GET_Document(view)
-                 End Sub, Choose(file))
+                 End Sub, StartFixture.OpenFile(file))
         Assert.Equal("report.txt", f.Scalar("SELECT FileName FROM Docs WHERE ID=" & id & " AND Name='Q report' AND FileType=1"))
         Assert.Equal("quarterly report", System.IO.File.ReadAllText(opened))
         System.IO.File.Delete(opened)
@@ -469,9 +445,9 @@ Public Class ItemTests
         Dim enabled As Boolean = True
         Edit(id, Sub(dlg)
                      ChooseType(dlg, 2)
-                     Browse(dlg, file)
+                     CallItem(dlg, "ButtonEdit1_ButtonClick", M(dlg, "ButtonEdit1"), Nothing)
                      enabled = CType(M(dlg, "SimpleButton18"), Control).Enabled
-                 End Sub, Choose(file))
+                 End Sub, StartFixture.OpenFile(file))
         Assert.False(enabled)
         Assert.Contains(q(625), System.IO.File.ReadAllText(Module1.file_Log))
     End Sub
