@@ -42,8 +42,8 @@ Namespace DevExpress.XtraBars
             End Set
         End Property
 
-        ''' <summary>The value the editor shows. Setting it raises no event of the repository item
-        ''' (only the user's edits do).</summary>
+        ''' <summary>The value the editor shows. Setting it raises the repository item's events only
+        ''' in the open editor (the form's active control), as the user's edits do.</summary>
         Public Property EditValue As Object
             Get
                 Return _editValue
@@ -83,7 +83,9 @@ Namespace DevExpress.XtraBars
                 Dim host As ToolStripControlHost = TryCast(v, ToolStripControlHost)
                 If host Is Nothing OrElse host.Control Is source Then Continue For
                 Dim ed As BaseEdit = TryCast(host.Control, BaseEdit)
-                If ed IsNot Nothing Then SetSilently(ed, _editValue)
+                If ed Is Nothing Then Continue For
+                Dim open As Boolean = ed.ContainsFocus OrElse (ed.FindForm() IsNot Nothing AndAlso ed.FindForm().ActiveControl Is ed)
+                If open Then ed.ChangeValue(_editValue, True) Else SetSilently(ed, _editValue)
             Next
         End Sub
 

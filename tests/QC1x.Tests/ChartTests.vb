@@ -320,6 +320,32 @@ Public Class ChartTests
                  End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Clearing_the_benchmark_takes_its_line_off_the_chart()
+        Dim bench As Integer = NewItem("Index", 5)
+        NewItem("Share", 6)
+        Config.Chart_Linear = False
+        ChartJob(Sub(cf)
+                     Dim item = CType(Ctl(cf, "BarEditItem4"), DevExpress.XtraBars.BarEditItem)
+                     Dim views = CType(GetType(DevExpress.XtraBars.BarItem).GetField("Views", Flags).GetValue(item), List(Of ToolStripItem))
+                     Dim ed = CType(CType(views(0), ToolStripControlHost).Control, DevExpress.XtraEditors.BaseEdit)
+                     ' The user picks the benchmark in the open look-up, then presses its clear button.
+                     ed.Focus()
+                     ed.EditValue = bench
+                     Assert.NotNull(Find(cf, q(567) & " [%] (Index)"))
+                     Dim lookup = CType(Ctl(cf, "RepositoryItemGridLookUpEdit1"), DevExpress.XtraEditors.Repository.RepositoryItemGridLookUpEdit)
+                     Dim clear As Control = Nothing
+                     For Each c As Control In ed.Controls
+                         For Each b As Control In c.Controls
+                             If b.Tag Is lookup.Buttons(1) Then clear = b
+                         Next
+                     Next
+                     Press(clear)
+                     Assert.Null(Find(cf, q(567) & " [%] (Index)"))
+                     Assert.False(lookup.Buttons(1).Enabled)
+                 End Sub)
+    End Sub
+
     ' ---- C-7: custom lines ----
 
     <Fact>
