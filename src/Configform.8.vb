@@ -226,7 +226,7 @@ Partial Public Class Configform
                                         fieldContent = Replace(fieldContent, ".", Application.CurrentCulture.NumberFormat.NumberDecimalSeparator)     'umrechnen falls kommadarstellung fehlt
                                         Try
                                             temp = CDbl(fieldContent)
-                                            tmp2q.value = CSng(temp)
+                                            tmp2q.value = CDbl(temp)
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -234,7 +234,7 @@ Partial Public Class Configform
                                     Case "[&Quote.Int]"
                                         Try
                                             temp = CLng(fieldContent)
-                                            tmp2q.value = CSng(temp)
+                                            tmp2q.value = CDbl(temp)
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -251,7 +251,7 @@ Partial Public Class Configform
                                             ' number. Leading zeros still count, because the text
                                             ' itself is appended.
                                             temp = CLng(fieldContent)
-                                            tmp2q.value = CSng(Val(Str(tmp2q.value) & "." & fieldContent))
+                                            tmp2q.value = CDbl(Val(Str(tmp2q.value) & "." & fieldContent))
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -261,7 +261,7 @@ Partial Public Class Configform
                                         fieldContent = Replace(fieldContent, ".", Application.CurrentCulture.NumberFormat.NumberDecimalSeparator)     'umrechnen falls kommadarstellung fehlt
                                         Try
                                             temp = CDbl(fieldContent)
-                                            tmp2q.Open = CSng(temp)
+                                            tmp2q.Open = CDbl(temp)
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -269,7 +269,7 @@ Partial Public Class Configform
                                     Case "[&Open.Int]"
                                         Try
                                             temp = CLng(fieldContent)
-                                            tmp2q.Open = CSng(temp)
+                                            tmp2q.Open = CDbl(temp)
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -278,7 +278,7 @@ Partial Public Class Configform
                                     Case "[&Open.Frac]"
                                         Try
                                             temp = CLng(fieldContent)
-                                            tmp2q.Open = CSng(Val(Str(tmp2q.Open) & "." & fieldContent))
+                                            tmp2q.Open = CDbl(Val(Str(tmp2q.Open) & "." & fieldContent))
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -288,7 +288,7 @@ Partial Public Class Configform
                                         fieldContent = Replace(fieldContent, ".", Application.CurrentCulture.NumberFormat.NumberDecimalSeparator)     'umrechnen falls kommadarstellung fehlt
                                         Try
                                             temp = CDbl(fieldContent)
-                                            tmp2q.Close = CSng(temp)
+                                            tmp2q.Close = CDbl(temp)
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -296,7 +296,7 @@ Partial Public Class Configform
                                     Case "[&Close.Int]"
                                         Try
                                             temp = CLng(fieldContent)
-                                            tmp2q.Close = CSng(temp)
+                                            tmp2q.Close = CDbl(temp)
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -305,7 +305,7 @@ Partial Public Class Configform
                                     Case "[&Close.Frac]"
                                         Try
                                             temp = CLng(fieldContent)
-                                            tmp2q.Close = CSng(Val(Str(tmp2q.Close) & "." & fieldContent))
+                                            tmp2q.Close = CDbl(Val(Str(tmp2q.Close) & "." & fieldContent))
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -315,7 +315,7 @@ Partial Public Class Configform
                                         fieldContent = Replace(fieldContent, ".", Application.CurrentCulture.NumberFormat.NumberDecimalSeparator)     'umrechnen falls kommadarstellung fehlt
                                         Try
                                             temp = CDbl(fieldContent)
-                                            tmp2q.High = CSng(temp)
+                                            tmp2q.High = CDbl(temp)
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -323,7 +323,7 @@ Partial Public Class Configform
                                     Case "[&High.Int]"
                                         Try
                                             temp = CLng(fieldContent)
-                                            tmp2q.High = CSng(temp)
+                                            tmp2q.High = CDbl(temp)
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -332,7 +332,7 @@ Partial Public Class Configform
                                     Case "[&High.Frac]"
                                         Try
                                             temp = CLng(fieldContent)
-                                            tmp2q.High = CSng(Val(Str(tmp2q.High) & "." & fieldContent))
+                                            tmp2q.High = CDbl(Val(Str(tmp2q.High) & "." & fieldContent))
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -342,7 +342,7 @@ Partial Public Class Configform
                                         fieldContent = Replace(fieldContent, ".", Application.CurrentCulture.NumberFormat.NumberDecimalSeparator)     'umrechnen falls kommadarstellung fehlt
                                         Try
                                             temp = CDbl(fieldContent)
-                                            tmp2q.Low = CSng(temp)
+                                            tmp2q.Low = CDbl(temp)
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -350,7 +350,7 @@ Partial Public Class Configform
                                     Case "[&Low.Int]"
                                         Try
                                             temp = CLng(fieldContent)
-                                            tmp2q.Low = CSng(temp)
+                                            tmp2q.Low = CDbl(temp)
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -359,7 +359,7 @@ Partial Public Class Configform
                                     Case "[&Low.Frac]"
                                         Try
                                             temp = CLng(fieldContent)
-                                            tmp2q.Low = CSng(Val(Str(tmp2q.Low) & "." & fieldContent))
+                                            tmp2q.Low = CDbl(Val(Str(tmp2q.Low) & "." & fieldContent))
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste

@@ -181,12 +181,12 @@ Public Module Module1
     ''' <summary>Quote record of a .qch file; also one quote of the import and export (-1 = none).</summary>
     Public Structure HistType
         Public Value_date As Date
-        Public value As Single
+        Public value As Double
         Public volume As Single
-        Public Open As Single
-        Public Close As Single
-        Public High As Single
-        Public Low As Single
+        Public Open As Double
+        Public Close As Double
+        Public High As Double
+        Public Low As Double
     End Structure
 #End Region
 

@@ -459,17 +459,17 @@ Public Class StartJobsTests
         Assert.Equal(3, File.ReadAllLines(Path.Combine(f.Data, "grid.txt")).Length)
     End Sub
 
-    <Fact>
-    Public Sub Export_quotes_writes_the_custom_format()
-        Dim d As Integer = NewDepot("Exp")
-        Dim id As Integer = NewItem(d, "ExpItem")
-        f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",42.5,'20240105 12:00:00')")
+    ''' <summary>Exports the quote of a new item in its own portfolio in the Custom 1 format; returns the file's text.</summary>
+    Private Function ExportQuote(depot As String, name As String, quote As String, format As String) As String
+        Dim d As Integer = NewDepot(depot)
+        Dim id As Integer = NewItem(d, name)
+        f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & "," & quote & ",'20240105 12:00:00')")
         f.Ui(Sub() f.Form.Fill_Tables())
         SelectDepot(d)
-        Dim file As String = Path.Combine(f.Data, "quotes.txt")
+        Dim file As String = Path.Combine(f.Data, name & ".txt")
         Config.exportfile = file
         Config.exporttype = 1
-        Config.exportformat_custom1 = "[&Name];[&WKN];[&Quote]"
+        Config.exportformat_custom1 = format
         Config.exportheader_custom1 = ""
         Config.exportfooter_custom1 = ""
         Config.exportall = False
@@ -477,7 +477,17 @@ Public Class StartJobsTests
         Config.exportseparate = False
         Config.exportlaunch_custom1 = 0
         f.Click("BarButtonItem34")
-        Assert.Contains("ExpItem;WExpItem;" & Format(42.5, "0.0000"), System.IO.File.ReadAllText(file))
+        Return System.IO.File.ReadAllText(file)
+    End Function
+
+    <Fact>
+    Public Sub Export_quotes_writes_the_custom_format()
+        Assert.Contains("ExpItem;WExpItem;" & Format(42.5, "0.0000"), ExportQuote("Exp", "ExpItem", "42.5", "[&Name];[&WKN];[&Quote]"))
+    End Sub
+
+    <Fact>
+    Public Sub Export_quotes_writes_the_fraction_digits_of_the_quote()
+        Assert.Contains("1235,44;", ExportQuote("ExpFrac", "FracItem", "1235.44", "[&Quote.Int],[&Quote.Frac];"))
     End Sub
 
     <Fact>
