@@ -386,6 +386,19 @@ Public Class ConfigformTests
     End Sub
 
     <Fact>
+    Public Sub Import_mode_1_with_quote_parts_stores_each_row_under_its_item()
+        Dim depot As Integer = NewDepot("ImpParts1")
+        Dim basf As Integer = NewItem(depot, "BASF11")
+        Dim siemens As Integer = NewItem(depot, "723610")
+        f.Ui(Sub() f.Form.Fill_Tables())
+        SetImport(ImportFile("BASF11;""44,50"";01.07.2024", "723610;""196,20"";01.07.2024", "BASF11;""46,00"";01.07.2027"), "[&WKN];""[&Quote.Int],[&Quote.Frac]"";[&Date]")
+        f.Click("BarButtonItem29")
+        Assert.Equal(90.5, CDbl(f.Scalar("SELECT SUM(Quote) FROM Hist WHERE ID=" & basf)))
+        Assert.Equal(196.2, CDbl(f.Scalar("SELECT Quote FROM Hist WHERE ID=" & siemens)))
+        Assert.Equal(#7/1/2024#, CDate(f.Scalar("SELECT QuoteDate FROM Hist WHERE ID=" & siemens)))
+    End Sub
+
+    <Fact>
     Public Sub Import_mode_2_makes_one_item_per_security_in_a_new_depot()
         SetImport(ImportFile("NEWA;2024-03-14;1.5", "NEWA;2024-03-15;2.5", "NEWB;2024-03-15;4"), "[&WKN];[&Date];[&Quote]")
         f.Click("BarButtonItem46")
