@@ -316,7 +316,8 @@ END_SL_SB:
 
     Private Sub Start_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' The key is marked handled even if neither grid view has focus.
-        If e.Control And e.KeyValue = Keys.C Then
+        ' KeyCode, not KeyValue: Mono's KeyValue keeps the modifier bits (Ctrl+C is not Keys.C there).
+        If e.Control And e.KeyCode = Keys.C Then
             If GridView1.IsFocusedView Then
                 set_Clipboard(GridView1.GetFocusedDisplayText())
             End If

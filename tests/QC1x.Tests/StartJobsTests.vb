@@ -190,6 +190,15 @@ Public Class StartJobsTests
         Return id
     End Function
 
+    ''' <summary>A new item in a portfolio of its own, shown and focused in the main grid.</summary>
+    Private Function ShowNewItem(name As String) As Integer
+        Dim d As Integer = NewDepot(name)
+        Dim id As Integer = NewItem(d, name)
+        SelectDepot(d)
+        Focus(id)
+        Return id
+    End Function
+
     Private Sub Focus(id As Integer)
         f.Ui(Sub()
                  Dim view As DevExpress.XtraGrid.Views.Grid.GridView = f.Member("GridView1")
@@ -586,6 +595,24 @@ Public Class StartJobsTests
         Assert.Equal(1005.0 + 550.0, invested(today))
         Assert.Equal(1005.0, invested(today.AddDays(-2)))
         Assert.Equal(0.0, invested(today.AddDays(-6)))
+    End Sub
+
+    ' ---- Main grid ----
+
+    <Fact>
+    Public Sub Ctrl_C_puts_the_focused_cell_on_the_clipboard()
+        ShowNewItem("CopyMe")
+        Dim text As String = Nothing
+        f.Ui(Sub()
+                 Dim view As DevExpress.XtraGrid.Views.Grid.GridView = f.Member("GridView1")
+                 view.FocusedColumn = view.Columns("Item")
+                 view.Focus()
+                 Clipboard.Clear()
+             End Sub)
+        ' The key as the form sees it first (KeyPreview).
+        f.Ui(Sub() f.CallPrivate("OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.C)))
+        f.Ui(Sub() text = Clipboard.GetText())
+        Assert.Equal("CopyMe", text)
     End Sub
 
     ' ---- Server editor and ticker ----
