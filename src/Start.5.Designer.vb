@@ -1450,7 +1450,6 @@ Partial Class Start
         Me.GridView1.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.colDepotID, Me.colID, Me.colItem, Me.colWKN, Me.colISIN, Me.colTICKER, Me.colQuote, Me.colQuoteDate, Me.colLast, Me.colLastx, Me.colCurID, Me.colCurRate, Me.colChange, Me.colChangeId, Me.colIntraday, Me.colIntradayPro, Me.colUpdated, Me.colVolume, Me.colOpen1, Me.colClose1, Me.colLow, Me.colHigh, Me.colW52Low, Me.colW52High, Me.colMin, Me.colMax, Me.colVolatility, Me.colSL, Me.colSB, Me.colQuantity, Me.colPaid, Me.colInvest, Me.colInvestX, Me.colValue, Me.colValueX, Me.colDividends, Me.colDividendsX, Me.colFees, Me.colFeesX, Me.colGain, Me.colGainPro, Me.colAPR, Me.colPlusminus, Me.colPlusminusPro, Me.colStatus, Me.colServerID, Me.colComments, Me.colLink, Me.colHide, Me.colExcludeFromExport, Me.colSkip, Me.colStockExchange, Me.colCategoryTypeID, Me.colCategoryRegionID, Me.colCategorySectorID, Me.colCategoryCustomID, Me.colDocs1, Me.colLink2, Me.colShare})
         Me.GridView1.GridControl = Me.GridControl1
         Me.GridView1.Name = "GridView1"
-        Me.GridView1.OptionsBehavior.Editable = False
         Me.GridView1.OptionsPrint.AutoWidth = False
         Me.GridView1.OptionsView.ShowFooter = True
         Me.GridView1.OptionsView.ShowGroupPanel = True
@@ -1460,16 +1459,19 @@ Partial Class Start
         Me.colDepotID.ColumnEdit = Me.DepotLookUpEdit
         Me.colDepotID.FieldName = "DepotID"
         Me.colDepotID.Name = "colDepotID"
+        Me.colDepotID.OptionsColumn.AllowEdit = False
         '
         'colID
         '
         Me.colID.FieldName = "ID"
         Me.colID.Name = "colID"
+        Me.colID.OptionsColumn.AllowEdit = False
         '
         'colItem
         '
         Me.colItem.FieldName = "Item"
         Me.colItem.Name = "colItem"
+        Me.colItem.OptionsColumn.AllowEdit = False
         Me.colItem.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Count
         Me.colItem.Visible = True
         Me.colItem.VisibleIndex = 0
@@ -1478,6 +1480,7 @@ Partial Class Start
         '
         Me.colWKN.FieldName = "WKN"
         Me.colWKN.Name = "colWKN"
+        Me.colWKN.OptionsColumn.AllowEdit = False
         Me.colWKN.Visible = True
         Me.colWKN.VisibleIndex = 1
         '
@@ -1485,11 +1488,13 @@ Partial Class Start
         '
         Me.colISIN.FieldName = "ISIN"
         Me.colISIN.Name = "colISIN"
+        Me.colISIN.OptionsColumn.AllowEdit = False
         '
         'colTICKER
         '
         Me.colTICKER.FieldName = "TICKER"
         Me.colTICKER.Name = "colTICKER"
+        Me.colTICKER.OptionsColumn.AllowEdit = False
         '
         'colQuote
         '
@@ -1497,6 +1502,7 @@ Partial Class Start
         Me.colQuote.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colQuote.FieldName = "Quote"
         Me.colQuote.Name = "colQuote"
+        Me.colQuote.OptionsColumn.AllowEdit = False
         Me.colQuote.Visible = True
         Me.colQuote.VisibleIndex = 2
         '
@@ -1506,6 +1512,7 @@ Partial Class Start
         Me.colQuoteDate.DisplayFormat.FormatType = DevExpress.Utils.FormatType.DateTime
         Me.colQuoteDate.FieldName = "QuoteDate"
         Me.colQuoteDate.Name = "colQuoteDate"
+        Me.colQuoteDate.OptionsColumn.AllowEdit = False
         Me.colQuoteDate.Visible = True
         Me.colQuoteDate.VisibleIndex = 3
         '
@@ -1515,6 +1522,7 @@ Partial Class Start
         Me.colLast.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colLast.FieldName = "Last"
         Me.colLast.Name = "colLast"
+        Me.colLast.OptionsColumn.AllowEdit = False
         '
         'colLastx
         '
@@ -1522,12 +1530,14 @@ Partial Class Start
         Me.colLastx.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colLastx.FieldName = "Lastx"
         Me.colLastx.Name = "colLastx"
+        Me.colLastx.OptionsColumn.AllowEdit = False
         '
         'colCurID
         '
         Me.colCurID.ColumnEdit = Me.CurrencyLookUpEdit
         Me.colCurID.FieldName = "CurID"
         Me.colCurID.Name = "colCurID"
+        Me.colCurID.OptionsColumn.AllowEdit = False
         Me.colCurID.Visible = True
         Me.colCurID.VisibleIndex = 4
         '
@@ -1537,6 +1547,7 @@ Partial Class Start
         Me.colCurRate.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colCurRate.FieldName = "CurRate"
         Me.colCurRate.Name = "colCurRate"
+        Me.colCurRate.OptionsColumn.AllowEdit = False
         '
         'colChange
         '
@@ -1544,6 +1555,7 @@ Partial Class Start
         Me.colChange.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colChange.FieldName = "Change"
         Me.colChange.Name = "colChange"
+        Me.colChange.OptionsColumn.AllowEdit = False
         '
         'colChangeId
         '
@@ -1551,6 +1563,7 @@ Partial Class Start
         Me.colChangeId.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colChangeId.FieldName = "ChangeId"
         Me.colChangeId.Name = "colChangeId"
+        Me.colChangeId.OptionsColumn.AllowEdit = False
         '
         'colIntraday
         '
@@ -1558,6 +1571,7 @@ Partial Class Start
         Me.colIntraday.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colIntraday.FieldName = "Intraday"
         Me.colIntraday.Name = "colIntraday"
+        Me.colIntraday.OptionsColumn.AllowEdit = False
         '
         'colIntradayPro
         '
@@ -1565,6 +1579,7 @@ Partial Class Start
         Me.colIntradayPro.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colIntradayPro.FieldName = "IntradayPro"
         Me.colIntradayPro.Name = "colIntradayPro"
+        Me.colIntradayPro.OptionsColumn.AllowEdit = False
         Me.colIntradayPro.Visible = True
         Me.colIntradayPro.VisibleIndex = 5
         '
@@ -1572,6 +1587,7 @@ Partial Class Start
         '
         Me.colUpdated.FieldName = "Updated"
         Me.colUpdated.Name = "colUpdated"
+        Me.colUpdated.OptionsColumn.AllowEdit = False
         '
         'colVolume
         '
@@ -1579,6 +1595,7 @@ Partial Class Start
         Me.colVolume.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colVolume.FieldName = "Volume"
         Me.colVolume.Name = "colVolume"
+        Me.colVolume.OptionsColumn.AllowEdit = False
         '
         'colOpen1
         '
@@ -1586,6 +1603,7 @@ Partial Class Start
         Me.colOpen1.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colOpen1.FieldName = "Open1"
         Me.colOpen1.Name = "colOpen1"
+        Me.colOpen1.OptionsColumn.AllowEdit = False
         '
         'colClose1
         '
@@ -1593,6 +1611,7 @@ Partial Class Start
         Me.colClose1.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colClose1.FieldName = "Close1"
         Me.colClose1.Name = "colClose1"
+        Me.colClose1.OptionsColumn.AllowEdit = False
         '
         'colLow
         '
@@ -1600,6 +1619,7 @@ Partial Class Start
         Me.colLow.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colLow.FieldName = "Low"
         Me.colLow.Name = "colLow"
+        Me.colLow.OptionsColumn.AllowEdit = False
         '
         'colHigh
         '
@@ -1607,6 +1627,7 @@ Partial Class Start
         Me.colHigh.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colHigh.FieldName = "High"
         Me.colHigh.Name = "colHigh"
+        Me.colHigh.OptionsColumn.AllowEdit = False
         '
         'colW52Low
         '
@@ -1614,6 +1635,7 @@ Partial Class Start
         Me.colW52Low.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colW52Low.FieldName = "W52Low"
         Me.colW52Low.Name = "colW52Low"
+        Me.colW52Low.OptionsColumn.AllowEdit = False
         '
         'colW52High
         '
@@ -1621,6 +1643,7 @@ Partial Class Start
         Me.colW52High.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colW52High.FieldName = "W52High"
         Me.colW52High.Name = "colW52High"
+        Me.colW52High.OptionsColumn.AllowEdit = False
         '
         'colMin
         '
@@ -1628,6 +1651,7 @@ Partial Class Start
         Me.colMin.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colMin.FieldName = "Min"
         Me.colMin.Name = "colMin"
+        Me.colMin.OptionsColumn.AllowEdit = False
         '
         'colMax
         '
@@ -1635,6 +1659,7 @@ Partial Class Start
         Me.colMax.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colMax.FieldName = "Max"
         Me.colMax.Name = "colMax"
+        Me.colMax.OptionsColumn.AllowEdit = False
         '
         'colVolatility
         '
@@ -1642,6 +1667,7 @@ Partial Class Start
         Me.colVolatility.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colVolatility.FieldName = "Volatility"
         Me.colVolatility.Name = "colVolatility"
+        Me.colVolatility.OptionsColumn.AllowEdit = False
         '
         'colSL
         '
@@ -1649,6 +1675,7 @@ Partial Class Start
         Me.colSL.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colSL.FieldName = "SL"
         Me.colSL.Name = "colSL"
+        Me.colSL.OptionsColumn.AllowEdit = False
         '
         'colSB
         '
@@ -1656,6 +1683,7 @@ Partial Class Start
         Me.colSB.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colSB.FieldName = "SB"
         Me.colSB.Name = "colSB"
+        Me.colSB.OptionsColumn.AllowEdit = False
         '
         'colQuantity
         '
@@ -1663,6 +1691,7 @@ Partial Class Start
         Me.colQuantity.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colQuantity.FieldName = "Quantity"
         Me.colQuantity.Name = "colQuantity"
+        Me.colQuantity.OptionsColumn.AllowEdit = False
         Me.colQuantity.Visible = True
         Me.colQuantity.VisibleIndex = 6
         '
@@ -1672,6 +1701,7 @@ Partial Class Start
         Me.colPaid.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colPaid.FieldName = "Paid"
         Me.colPaid.Name = "colPaid"
+        Me.colPaid.OptionsColumn.AllowEdit = False
         '
         'colInvest
         '
@@ -1679,6 +1709,7 @@ Partial Class Start
         Me.colInvest.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colInvest.FieldName = "Invest"
         Me.colInvest.Name = "colInvest"
+        Me.colInvest.OptionsColumn.AllowEdit = False
         Me.colInvest.SummaryItem.DisplayFormat = "{0:n2}"
         Me.colInvest.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
         Me.colInvest.Visible = True
@@ -1690,6 +1721,7 @@ Partial Class Start
         Me.colInvestX.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colInvestX.FieldName = "InvestX"
         Me.colInvestX.Name = "colInvestX"
+        Me.colInvestX.OptionsColumn.AllowEdit = False
         '
         'colValue
         '
@@ -1697,6 +1729,7 @@ Partial Class Start
         Me.colValue.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colValue.FieldName = "Value"
         Me.colValue.Name = "colValue"
+        Me.colValue.OptionsColumn.AllowEdit = False
         Me.colValue.SummaryItem.DisplayFormat = "{0:n2}"
         Me.colValue.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
         Me.colValue.Visible = True
@@ -1708,6 +1741,7 @@ Partial Class Start
         Me.colValueX.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colValueX.FieldName = "ValueX"
         Me.colValueX.Name = "colValueX"
+        Me.colValueX.OptionsColumn.AllowEdit = False
         '
         'colDividends
         '
@@ -1715,6 +1749,7 @@ Partial Class Start
         Me.colDividends.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colDividends.FieldName = "Dividends"
         Me.colDividends.Name = "colDividends"
+        Me.colDividends.OptionsColumn.AllowEdit = False
         '
         'colDividendsX
         '
@@ -1722,6 +1757,7 @@ Partial Class Start
         Me.colDividendsX.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colDividendsX.FieldName = "DividendsX"
         Me.colDividendsX.Name = "colDividendsX"
+        Me.colDividendsX.OptionsColumn.AllowEdit = False
         '
         'colFees
         '
@@ -1729,6 +1765,7 @@ Partial Class Start
         Me.colFees.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colFees.FieldName = "Fees"
         Me.colFees.Name = "colFees"
+        Me.colFees.OptionsColumn.AllowEdit = False
         '
         'colFeesX
         '
@@ -1736,6 +1773,7 @@ Partial Class Start
         Me.colFeesX.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colFeesX.FieldName = "FeesX"
         Me.colFeesX.Name = "colFeesX"
+        Me.colFeesX.OptionsColumn.AllowEdit = False
         '
         'colGain
         '
@@ -1743,6 +1781,7 @@ Partial Class Start
         Me.colGain.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colGain.FieldName = "Gain"
         Me.colGain.Name = "colGain"
+        Me.colGain.OptionsColumn.AllowEdit = False
         Me.colGain.SummaryItem.DisplayFormat = "{0:n2}"
         Me.colGain.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
         Me.colGain.Visible = True
@@ -1754,6 +1793,7 @@ Partial Class Start
         Me.colGainPro.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colGainPro.FieldName = "GainPro"
         Me.colGainPro.Name = "colGainPro"
+        Me.colGainPro.OptionsColumn.AllowEdit = False
         Me.colGainPro.SummaryItem.DisplayFormat = "{0:n2}"
         Me.colGainPro.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Custom
         Me.colGainPro.Visible = True
@@ -1765,6 +1805,7 @@ Partial Class Start
         Me.colAPR.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colAPR.FieldName = "APR"
         Me.colAPR.Name = "colAPR"
+        Me.colAPR.OptionsColumn.AllowEdit = False
         '
         'colPlusminus
         '
@@ -1772,6 +1813,7 @@ Partial Class Start
         Me.colPlusminus.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colPlusminus.FieldName = "Plusminus"
         Me.colPlusminus.Name = "colPlusminus"
+        Me.colPlusminus.OptionsColumn.AllowEdit = False
         '
         'colPlusminusPro
         '
@@ -1779,11 +1821,13 @@ Partial Class Start
         Me.colPlusminusPro.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colPlusminusPro.FieldName = "PlusminusPro"
         Me.colPlusminusPro.Name = "colPlusminusPro"
+        Me.colPlusminusPro.OptionsColumn.AllowEdit = False
         '
         'colStatus
         '
         Me.colStatus.FieldName = "Status"
         Me.colStatus.Name = "colStatus"
+        Me.colStatus.OptionsColumn.AllowEdit = False
         Me.colStatus.Visible = True
         Me.colStatus.VisibleIndex = 11
         '
@@ -1792,61 +1836,72 @@ Partial Class Start
         Me.colServerID.ColumnEdit = Me.ServersLookUpEdit
         Me.colServerID.FieldName = "ServerID"
         Me.colServerID.Name = "colServerID"
+        Me.colServerID.OptionsColumn.AllowEdit = False
         '
         'colComments
         '
         Me.colComments.FieldName = "Comments"
         Me.colComments.Name = "colComments"
+        Me.colComments.OptionsColumn.AllowEdit = False
         '
         'colLink
         '
         Me.colLink.ColumnEdit = Me.RepositoryItemHyperLinkEdit1
         Me.colLink.FieldName = "Link"
         Me.colLink.Name = "colLink"
+        Me.colLink.OptionsColumn.AllowEdit = False
         '
         'colHide
         '
         Me.colHide.FieldName = "Hide"
         Me.colHide.Name = "colHide"
+        Me.colHide.OptionsColumn.AllowEdit = False
         '
         'colExcludeFromExport
         '
         Me.colExcludeFromExport.FieldName = "ExcludeFromExport"
         Me.colExcludeFromExport.Name = "colExcludeFromExport"
+        Me.colExcludeFromExport.OptionsColumn.AllowEdit = False
         '
         'colSkip
         '
         Me.colSkip.FieldName = "Skip"
         Me.colSkip.Name = "colSkip"
+        Me.colSkip.OptionsColumn.AllowEdit = False
         '
         'colStockExchange
         '
         Me.colStockExchange.FieldName = "StockExchange"
         Me.colStockExchange.Name = "colStockExchange"
+        Me.colStockExchange.OptionsColumn.AllowEdit = False
         '
         'colCategoryTypeID
         '
         Me.colCategoryTypeID.ColumnEdit = Me.CategoryTypeLookUpEdit
         Me.colCategoryTypeID.FieldName = "CategoryTypeID"
         Me.colCategoryTypeID.Name = "colCategoryTypeID"
+        Me.colCategoryTypeID.OptionsColumn.AllowEdit = False
         '
         'colCategoryRegionID
         '
         Me.colCategoryRegionID.ColumnEdit = Me.CategoryRegionLookUpEdit
         Me.colCategoryRegionID.FieldName = "CategoryRegionID"
         Me.colCategoryRegionID.Name = "colCategoryRegionID"
+        Me.colCategoryRegionID.OptionsColumn.AllowEdit = False
         '
         'colCategorySectorID
         '
         Me.colCategorySectorID.ColumnEdit = Me.CategorySectorLookUpEdit
         Me.colCategorySectorID.FieldName = "CategorySectorID"
         Me.colCategorySectorID.Name = "colCategorySectorID"
+        Me.colCategorySectorID.OptionsColumn.AllowEdit = False
         '
         'colCategoryCustomID
         '
         Me.colCategoryCustomID.ColumnEdit = Me.CategoryCustomLookUpEdit
         Me.colCategoryCustomID.FieldName = "CategoryCustomID"
         Me.colCategoryCustomID.Name = "colCategoryCustomID"
+        Me.colCategoryCustomID.OptionsColumn.AllowEdit = False
         '
         'colDocs1
         '
@@ -1862,6 +1917,7 @@ Partial Class Start
         Me.colLink2.ColumnEdit = Me.RepositoryItemHyperLinkEdit1
         Me.colLink2.FieldName = "Link2"
         Me.colLink2.Name = "colLink2"
+        Me.colLink2.OptionsColumn.AllowEdit = False
         '
         'colShare
         '
@@ -1869,6 +1925,7 @@ Partial Class Start
         Me.colShare.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colShare.FieldName = "Share"
         Me.colShare.Name = "colShare"
+        Me.colShare.OptionsColumn.AllowEdit = False
         Me.colShare.UnboundType = DevExpress.Data.UnboundColumnType.Decimal
         Me.colShare.Visible = True
         Me.colShare.VisibleIndex = 13

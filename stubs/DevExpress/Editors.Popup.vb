@@ -598,6 +598,8 @@ Namespace DevExpress.XtraEditors
             Dim c As PopupContainerControl = Properties.PopupControl
             If c Is Nothing Then Return Nothing
             If c.Parent IsNot Nothing Then c.Parent.Controls.Remove(c)
+            ' At the drop-down's corner (Mono's host keeps the place the control had on its form).
+            c.Location = Point.Empty
             c.Visible = True
             Return c
         End Function

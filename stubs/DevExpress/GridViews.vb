@@ -131,6 +131,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private pendingEdit As DataRowView
         Private parseOverride As Object
         Private parseOverrideCell As Point = New Point(-1, -1)
+        Private popupEditor As DevExpress.XtraEditors.PopupContainerEdit
 
         Public Sub New()
             _columns = New GridColumnCollection(Me)
@@ -1299,6 +1300,10 @@ Namespace DevExpress.XtraGrid.Views.Base
                 c.ColumnEdit.RaiseClick(c.ColumnEdit, EventArgs.Empty)
                 Return
             End If
+            If TypeOf c.ColumnEdit Is RepositoryItemPopupContainerEdit Then
+                If IsDataRow(e.RowIndex) AndAlso _optionsBehavior.Editable AndAlso c.OptionsColumn.AllowEdit AndAlso Not c.OptionsColumn.ReadOnly Then ShowPopupEditor(e.RowIndex, c)
+                Return
+            End If
             Dim buttons = CellButtons(c)
             If buttons Is Nothing OrElse Not IsDataRow(e.RowIndex) Then Return
             Dim cell = dgv.GetCellDisplayRectangle(e.ColumnIndex, e.RowIndex, False)
@@ -1385,6 +1390,21 @@ Namespace DevExpress.XtraGrid.Views.Base
             AddHandler lb.KeyDown, Sub(s, e) If e.KeyCode = Keys.Enter Then pick()
             dd.Show(dgv, New Point(cell.Left, cell.Bottom))
             lb.Focus()
+        End Sub
+
+        ''' <summary>The column's popup container editor, in place over the cell (hidden), opens its
+        ''' drop-down under the cell.</summary>
+        Private Sub ShowPopupEditor(ByVal rowIndex As Integer, ByVal c As GridColumn)
+            Dim gc = FindGridColumn(c)
+            If gc Is Nothing Then Return
+            If popupEditor Is Nothing OrElse popupEditor.Properties IsNot c.ColumnEdit Then
+                If popupEditor IsNot Nothing Then popupEditor.Dispose()
+                popupEditor = DirectCast(c.ColumnEdit.CreateEditor(), DevExpress.XtraEditors.PopupContainerEdit)
+                popupEditor.Visible = False
+                dgv.Controls.Add(popupEditor)
+            End If
+            popupEditor.Bounds = dgv.GetCellDisplayRectangle(gc.Index, rowIndex, False)
+            popupEditor.ShowPopup()
         End Sub
 
         Private Sub Grid_CellValidating(ByVal sender As Object, ByVal e As DataGridViewCellValidatingEventArgs)

@@ -615,6 +615,26 @@ Public Class StartJobsTests
         Assert.Equal("CopyMe", text)
     End Sub
 
+    <Fact>
+    Public Sub Documents_cell_opens_the_popup_with_the_items_documents()
+        Dim id As Integer = ShowNewItem("Papers")
+        f.Exec("INSERT Docs (DocDate,ID,Name,FileName,FileType) VALUES ('20240102 10:00:00'," & id & ",'Report','report.txt',1)")
+        f.Ui(Sub() f.Form.Fill_Tables())
+        Focus(id)
+        f.Ui(Sub()
+                 Dim view As DevExpress.XtraGrid.Views.Grid.GridView = f.Member("GridView1")
+                 Dim grid As DataGridView = view.GridControl.Controls(0).Controls.OfType(Of DataGridView)().First()
+                 Dim col As Integer = grid.Columns("colDocs1").Index
+                 Dim cell As Drawing.Rectangle = grid.GetCellDisplayRectangle(col, view.FocusedRowHandle, False)
+                 GetType(DataGridView).GetMethod("OnCellMouseClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid,
+                     {New DataGridViewCellMouseEventArgs(col, view.FocusedRowHandle, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, cell.X + 5, cell.Y + 5, 0))})
+             End Sub)
+        Dim popup As Control = f.Member("PopupContainerControl1")
+        Assert.True(popup.Visible AndAlso popup.Parent IsNot Nothing AndAlso popup.Parent.Visible)
+        Assert.True(popup.Parent.ClientRectangle.Contains(popup.Bounds))
+        Assert.Equal(1, CType(f.Member("GridView6"), DevExpress.XtraGrid.Views.Grid.GridView).RowCount)
+    End Sub
+
     ' ---- Server editor and ticker ----
 
     <Fact>
