@@ -43,6 +43,9 @@ Namespace DevExpress.XtraGrid.Localization
         PopupFilterBlanks = 37
         PopupFilterCustom = 38
         PopupFilterNonBlanks = 39
+        ' The column menu's items the program names by number.
+        MenuColumnRemoveColumn = 85
+        MenuColumnClearSorting = 91
     End Enum
 
     Public Class GridLocalizer
@@ -58,9 +61,9 @@ Namespace DevExpress.XtraGrid.Localization
             End Set
         End Property
 
-        ''' <summary>The text of an id: its name, split into words.</summary>
+        ''' <summary>The text of an id: its name, split into words (a column menu's item without "Menu Column").</summary>
         Public Overridable Function GetLocalizedString(ByVal id As GridStringId) As String
-            Dim name = id.ToString()
+            Dim name = id.ToString().Replace("MenuColumn", "")
             Dim sb As New System.Text.StringBuilder()
             For i = 0 To name.Length - 1
                 If i > 0 AndAlso Char.IsUpper(name(i)) AndAlso Char.IsLower(name(i - 1)) Then sb.Append(" "c)

@@ -132,6 +132,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private parseOverride As Object
         Private parseOverrideCell As Point = New Point(-1, -1)
         Private popupEditor As DevExpress.XtraEditors.PopupContainerEdit
+        Private columnMenu As ContextMenuStrip
 
         Public Sub New()
             _columns = New GridColumnCollection(Me)
@@ -817,10 +818,14 @@ Namespace DevExpress.XtraGrid.Views.Base
 #Region "Best fit, layout"
         ''' <summary>Sets each visible column's width to its widest text (header or cells).</summary>
         Public Sub BestFitColumns()
+            BestFit(visibleOrder.ToList())
+        End Sub
+
+        Private Sub BestFit(ByVal cols As List(Of GridColumn))
             Dim f = If(dgv IsNot Nothing, dgv.Font, Control.DefaultFont)
             Dim hf = If(HeaderAppearance IsNot Nothing AndAlso HeaderAppearance.Font IsNot Nothing, HeaderAppearance.Font, f)
             Dim n = Math.Min(DataRowCount, 2000)
-            For Each c In visibleOrder.ToList()
+            For Each c In cols
                 If c.OptionsColumn.FixedWidth Then Continue For
                 Dim w = TextRenderer.MeasureText(c.GetCaption(), hf).Width + 20
                 For h = 0 To n - 1
@@ -1054,7 +1059,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             AddHandler dgv.Scroll, Sub(s, e) InvalidateFooter()
             AddHandler dgv.DoubleClick, Sub(s, e) OnDoubleClick(e)
             AddHandler dgv.KeyDown, AddressOf Grid_KeyDown
-            AddHandler dgv.MouseUp, Sub(s, e) If GridControl IsNot Nothing Then GridControl.ForwardMouseUp(dgv, e)
+            AddHandler dgv.MouseUp, AddressOf Grid_MouseUp
             AddHandler dgv.Click, Sub(s, e) If GridControl IsNot Nothing Then GridControl.ForwardClick(e)
             AddHandler dgv.Enter, Sub(s, e) If GridControl IsNot Nothing Then GridControl.SetFocusedView(Me)
             AddHandler dgv.DataBindingComplete, Sub(s, e) ScheduleGridSync()
@@ -1568,6 +1573,39 @@ Namespace DevExpress.XtraGrid.Views.Base
                 Next
             End If
             c.SortOrder = order
+        End Sub
+
+        ''' <summary>The right button on a column header opens the column's menu; elsewhere the grid
+        ''' control raises MouseUp.</summary>
+        Private Sub Grid_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs)
+            Dim hit = dgv.HitTest(e.X, e.Y)
+            If e.Button = MouseButtons.Right AndAlso hit.Type = DataGridViewHitTestType.ColumnHeader AndAlso ColumnAt(hit.ColumnIndex) IsNot Nothing Then
+                ShowColumnMenu(ColumnAt(hit.ColumnIndex), e.Location)
+            ElseIf GridControl IsNot Nothing Then
+                GridControl.ForwardMouseUp(dgv, e)
+            End If
+        End Sub
+
+        ''' <summary>The column menu: sorting, best fit and hiding the column, captions from
+        ''' GridLocalizer.Active (the view has no column chooser).</summary>
+        Private Sub ShowColumnMenu(ByVal c As GridColumn, ByVal location As Point)
+            If columnMenu Is Nothing Then columnMenu = New ContextMenuStrip()
+            columnMenu.Items.Clear()
+            Dim add = Sub(id As Localization.GridStringId, enabled As Boolean, job As Action)
+                          columnMenu.Items.Add(Localization.GridLocalizer.Active.GetLocalizedString(id), Nothing, Sub(s, e) job()).Enabled = enabled
+                      End Sub
+            Dim sort = Sub(order As DevExpress.Data.ColumnSortOrder)
+                           ClearSorting()
+                           c.SortOrder = order
+                       End Sub
+            add(Localization.GridStringId.MenuColumnSortAscending, Not IsUnbound(c), Sub() sort(DevExpress.Data.ColumnSortOrder.Ascending))
+            add(Localization.GridStringId.MenuColumnSortDescending, Not IsUnbound(c), Sub() sort(DevExpress.Data.ColumnSortOrder.Descending))
+            add(Localization.GridStringId.MenuColumnClearSorting, c.SortOrder <> DevExpress.Data.ColumnSortOrder.None, Sub() c.SortOrder = DevExpress.Data.ColumnSortOrder.None)
+            columnMenu.Items.Add(New ToolStripSeparator())
+            add(Localization.GridStringId.MenuColumnRemoveColumn, True, Sub() c.Visible = False)
+            add(Localization.GridStringId.MenuColumnBestFit, Not c.OptionsColumn.FixedWidth, Sub() BestFit(New List(Of GridColumn) From {c}))
+            add(Localization.GridStringId.MenuColumnBestFitAllColumns, True, AddressOf BestFitColumns)
+            columnMenu.Show(dgv, location)
         End Sub
 
         Private Sub Grid_ColumnWidthChanged(ByVal sender As Object, ByVal e As DataGridViewColumnEventArgs)
