@@ -190,6 +190,15 @@ Public Class StartJobsTests
         Return id
     End Function
 
+    ''' <summary>A new item in a portfolio of its own, shown and focused in the main grid.</summary>
+    Private Function ShowNewItem(name As String) As Integer
+        Dim d As Integer = NewDepot(name)
+        Dim id As Integer = NewItem(d, name)
+        SelectDepot(d)
+        Focus(id)
+        Return id
+    End Function
+
     Private Sub Focus(id As Integer)
         f.Ui(Sub()
                  Dim view As DevExpress.XtraGrid.Views.Grid.GridView = f.Member("GridView1")
@@ -596,6 +605,44 @@ Public Class StartJobsTests
         Assert.Equal(1005.0 + 550.0, invested(today))
         Assert.Equal(1005.0, invested(today.AddDays(-2)))
         Assert.Equal(0.0, invested(today.AddDays(-6)))
+    End Sub
+
+    ' ---- Main grid ----
+
+    <Fact>
+    Public Sub Ctrl_C_puts_the_focused_cell_on_the_clipboard()
+        ShowNewItem("CopyMe")
+        Dim text As String = Nothing
+        f.Ui(Sub()
+                 Dim view As DevExpress.XtraGrid.Views.Grid.GridView = f.Member("GridView1")
+                 view.FocusedColumn = view.Columns("Item")
+                 view.Focus()
+                 Clipboard.Clear()
+             End Sub)
+        ' The key as the form sees it first (KeyPreview).
+        f.Ui(Sub() f.CallPrivate("OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.C)))
+        f.Ui(Sub() text = Clipboard.GetText())
+        Assert.Equal("CopyMe", text)
+    End Sub
+
+    <Fact>
+    Public Sub Documents_cell_opens_the_popup_with_the_items_documents()
+        Dim id As Integer = ShowNewItem("Papers")
+        f.Exec("INSERT Docs (DocDate,ID,Name,FileName,FileType) VALUES ('20240102 10:00:00'," & id & ",'Report','report.txt',1)")
+        f.Ui(Sub() f.Form.Fill_Tables())
+        Focus(id)
+        f.Ui(Sub()
+                 Dim view As DevExpress.XtraGrid.Views.Grid.GridView = f.Member("GridView1")
+                 Dim grid As DataGridView = view.GridControl.Controls(0).Controls.OfType(Of DataGridView)().First()
+                 Dim col As Integer = grid.Columns("colDocs1").Index
+                 Dim cell As Drawing.Rectangle = grid.GetCellDisplayRectangle(col, view.FocusedRowHandle, False)
+                 GetType(DataGridView).GetMethod("OnCellMouseClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid,
+                     {New DataGridViewCellMouseEventArgs(col, view.FocusedRowHandle, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, cell.X + 5, cell.Y + 5, 0))})
+             End Sub)
+        Dim popup As Control = f.Member("PopupContainerControl1")
+        Assert.True(popup.Visible AndAlso popup.Parent IsNot Nothing AndAlso popup.Parent.Visible)
+        Assert.True(popup.Parent.ClientRectangle.Contains(popup.Bounds))
+        Assert.Equal(1, CType(f.Member("GridView6"), DevExpress.XtraGrid.Views.Grid.GridView).RowCount)
     End Sub
 
     ' ---- Server editor and ticker ----
