@@ -671,7 +671,10 @@ Namespace DevExpress.XtraPrinting
             AddHandler doc.BeginPrint, Sub(s, e) page = 0
             AddHandler doc.PrintPage,
                 Sub(s, e)
-                    e.Graphics.PageUnit = GraphicsUnit.Display
+                    ' In points scaled to hundredths of an inch: Mono's printer graphics draws text in points
+                    ' whatever the page unit, so any other unit scales text and lines differently.
+                    e.Graphics.PageUnit = GraphicsUnit.Point
+                    e.Graphics.ScaleTransform(0.72F, 0.72F)
                     Layout.DrawPage(e.Graphics, page)
                     page += 1
                     e.HasMorePages = page < Layout.Pages.Count

@@ -197,27 +197,39 @@ Public Class ReportTests
     End Sub
 
     <Fact>
-    Public Sub Print_preview_prints_the_pie_chart_on_the_default_printer()
-        Depot("RepPrintPie")
+    Public Sub Print_preview_prints_the_transactions_with_every_column_on_the_default_printer()
+        ' A long name makes the table as wide as the page; the last column, the currency rate, gets a value of its own.
+        Const name As String = "RepPrintEveryColumnOfTheTransactionsOnThePage"
+        Depot(name)
+        f.Exec("UPDATE Trans SET CurrencyRate=1.37 WHERE ID IN (SELECT ID FROM Items WHERE Item LIKE '" & name & "%')")
         ' A file printer (CUPS with cups-pdf) writes the job to ~/PDF; without a printer Print is off.
         Dim pdfs As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "PDF")
-        Dim before As Integer = If(Directory.Exists(pdfs), Directory.GetFiles(pdfs).Length, 0)
+        Dim before As String() = If(Directory.Exists(pdfs), Directory.GetFiles(pdfs), {})
         Dim printers As Integer = Drawing.Printing.PrinterSettings.InstalledPrinters.Count
         InReport(Sub(r)
-                     Link(r, "NavBarItem6")
-                     CType(M(r, "ComboBoxEdit4"), DevExpress.XtraEditors.ComboBoxEdit).EditValue = "RepPrintPie"
+                     CType(M(r, "DateEdit1"), DevExpress.XtraEditors.DateEdit).EditValue = New Date(2024, 1, 1)
                      Link(r, "NavBarItem5")
+                     CType(M(r, "ComboBoxEdit3"), DevExpress.XtraEditors.ComboBoxEdit).EditValue = name
                      Dim print As DevExpress.XtraBars.BarItem = M(r, "PrintPreviewBarItem9")
                      Assert.Equal(printers > 0, print.Enabled)
                      print.PerformClick()
                  End Sub)
         If printers = 0 Then Return
+        Dim text As String = ""
         For i As Integer = 1 To 100
-            If Directory.Exists(pdfs) AndAlso Directory.GetFiles(pdfs).Length > before Then Exit For
+            If Directory.Exists(pdfs) Then text = String.Join(vbLf, Directory.GetFiles(pdfs).Except(before).Select(AddressOf PdfText))
+            If text.Contains("RepPrintEvery") Then Exit For
             Threading.Thread.Sleep(100)
         Next
-        Assert.True(Directory.GetFiles(pdfs).Length > before)
+        Assert.Contains(Format(1.37, "n"), text)
     End Sub
+
+    ''' <summary>A PDF's text as pdftotext (poppler-utils) lays it out: text off the page is left out.</summary>
+    Private Shared Function PdfText(pdf As String) As String
+        Using p As Process = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+            Return p.StandardOutput.ReadToEnd()
+        End Using
+    End Function
 
     <Fact>
     Public Sub Localizers_give_the_texts_of_the_language_chosen()
