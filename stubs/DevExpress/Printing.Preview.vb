@@ -1,10 +1,12 @@
 ' Stand-in for DevExpress.XtraPrinting.Preview (the preview's bar manager and bar items): each item
 ' runs its PrintingSystemCommand on the manager's PrintControl, is enabled when that control can run
-' it, and the status items show the page and zoom. Written from the program's designers.
+' it, and the status items show the page and zoom; the captions come from the active preview
+' localizer. Written from the program's designers.
 Imports System.ComponentModel
 Imports DevExpress.XtraBars
 Imports DevExpress.XtraEditors.Repository
 Imports DevExpress.XtraPrinting.Control
+Imports DevExpress.XtraPrinting.Localization
 
 Namespace DevExpress.XtraPrinting.Preview
 
@@ -96,6 +98,16 @@ Namespace DevExpress.XtraPrinting.Preview
         Private _printControl As PrintControl
         Private updating As Boolean
 
+        ''' <summary>The localizer's ids of the commands' captions.</summary>
+        Private Shared ReadOnly CaptionIds As New Dictionary(Of PrintingSystemCommand, PreviewStringId) From {
+            {PrintingSystemCommand.Print, PreviewStringId.Print}, {PrintingSystemCommand.PageSetup, PreviewStringId.PageSetup},
+            {PrintingSystemCommand.ZoomIn, PreviewStringId.ZoomIn}, {PrintingSystemCommand.ZoomOut, PreviewStringId.ZoomOut},
+            {PrintingSystemCommand.ShowFirstPage, PreviewStringId.FirstPage}, {PrintingSystemCommand.ShowPrevPage, PreviewStringId.PreviousPage},
+            {PrintingSystemCommand.ShowNextPage, PreviewStringId.NextPage}, {PrintingSystemCommand.ShowLastPage, PreviewStringId.LastPage},
+            {PrintingSystemCommand.ExportFile, PreviewStringId.ExportDocument}, {PrintingSystemCommand.SendFile, PreviewStringId.SendEmail},
+            {PrintingSystemCommand.Open, PreviewStringId.Open}, {PrintingSystemCommand.Save, PreviewStringId.Save},
+            {PrintingSystemCommand.ClosePreview, PreviewStringId.Close}}
+
         Public Sub New()
         End Sub
 
@@ -167,17 +179,19 @@ Namespace DevExpress.XtraPrinting.Preview
             If percent > 0 Then _printControl.Zoom = CSng(percent / 100)
         End Sub
 
-        ''' <summary>Enables the items whose command can run and shows page and zoom.</summary>
+        ''' <summary>Enables the items whose command can run, names them in the active localizer's words and shows page and zoom.</summary>
         Friend Sub UpdateItems()
             If updating Then Return
             updating = True
             Try
                 Dim pc As PrintControl = _printControl
                 Dim hasDoc As Boolean = pc IsNot Nothing AndAlso pc.PrintingSystem IsNot Nothing AndAlso pc.PrintingSystem.HasDocument
+                Dim loc As PreviewLocalizer = PreviewLocalizer.Active
                 For Each it As BarItem In Items
                     If TypeOf it Is PrintPreviewBarItem Then
                         Dim cmd As PrintingSystemCommand = CType(it, PrintPreviewBarItem).Command
                         it.Enabled = hasDoc AndAlso (pc.CanExec(cmd) OrElse cmd = PrintingSystemCommand.ExportFile)
+                        If CaptionIds.ContainsKey(cmd) Then it.Caption = loc.GetLocalizedString(CaptionIds(cmd))
                     ElseIf TypeOf it Is PrintPreviewBarCheckItem Then
                         it.Enabled = hasDoc AndAlso pc.CanExec(CType(it, PrintPreviewBarCheckItem).Command)
                     ElseIf TypeOf it Is PrintPreviewSubItem Then
@@ -188,7 +202,7 @@ Namespace DevExpress.XtraPrinting.Preview
                     ElseIf TypeOf it Is PrintPreviewStaticItem AndAlso pc IsNot Nothing Then
                         Dim st As PrintPreviewStaticItem = CType(it, PrintPreviewStaticItem)
                         Select Case st.Type
-                            Case "PageOfPages" : st.Caption = If(hasDoc, String.Format("{0} / {1}", pc.SelectedPageIndex + 1, pc.PageCount), "")
+                            Case "PageOfPages" : st.Caption = If(hasDoc, String.Format(loc.GetLocalizedString(PreviewStringId.PageOfPages), pc.SelectedPageIndex + 1, pc.PageCount), "")
                             Case "ZoomFactor" : st.Caption = CInt(pc.Zoom * 100) & "%"
                         End Select
                     End If
@@ -205,7 +219,7 @@ Namespace DevExpress.XtraPrinting.Preview
 
         Friend Shared Function Create(ByVal ps As PrintingSystem) As Form
             Dim f As New PreviewForm()
-            f.Text = "Preview"
+            f.Text = PreviewLocalizer.Active.GetLocalizedString(PreviewStringId.PrintPreview)
             f.Size = New Size(800, 700)
             Dim pc As New PrintControl() With {.Dock = DockStyle.Fill}
             f.Controls.Add(pc)

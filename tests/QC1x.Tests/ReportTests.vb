@@ -242,8 +242,12 @@ Public Class ReportTests
                 Assert.Equal(If(lang = 1, "Heute", "Today"), loc.GetLocalizedString(DevExpress.XtraEditors.Controls.StringId.DateEditToday))
                 Assert.Equal(If(lang = 1, "Abbrechen", "Cancel"), loc.GetLocalizedString(DevExpress.XtraEditors.Controls.StringId.Cancel))
                 Assert.Equal(lang = 1, TypeOf DevExpress.XtraGrid.Localization.GridLocalizer.Active Is GermanGridLocalizer)
+                ' The print preview's bar asks the preview localizer.
+                InReport(Sub(r)
+                             Link(r, "NavBarItem5")
+                             Assert.Equal(If(lang = 1, "Drucken", "Print"), CType(M(r, "PrintPreviewBarItem8"), DevExpress.XtraBars.BarItem).Caption)
+                         End Sub)
             Next
-            Assert.Equal("Drucken", New GermanPrintLocalizer().GetLocalizedString(CType(48, DevExpress.XtraPrinting.Localization.PreviewStringId)))
         Finally
             Config.Language = old
             f.Ui(Sub() Subs("Set_Language"))
