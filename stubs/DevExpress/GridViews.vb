@@ -585,9 +585,14 @@ Namespace DevExpress.XtraGrid.Views.Base
             End Get
         End Property
 
+        ''' <summary>Deletes a row. An open cell editor is closed without storing its text first (the
+        ''' text would go into the row that takes the deleted one's place); the new-item row shows again.</summary>
         Public Sub DeleteRow(ByVal rowHandle As Integer)
             If Not IsDataRow(rowHandle) Then Return
+            If dgv IsNot Nothing AndAlso dgv.IsCurrentCellInEditMode Then dgv.CancelEdit()
+            If dataView(rowHandle) Is pendingEdit Then pendingEdit = Nothing
             dataView(rowHandle).Delete()
+            RestoreNewItemRow()
         End Sub
 
         Public Function GetRowCellValue(ByVal rowHandle As Integer, ByVal column As GridColumn) As Object
@@ -1044,7 +1049,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             AddHandler dgv.CellValidating, AddressOf Grid_CellValidating
             AddHandler dgv.CellParsing, AddressOf Grid_CellParsing
             AddHandler dgv.CellValueChanged, AddressOf Grid_CellValueChanged
-            AddHandler dgv.RowLeave, AddressOf Grid_RowLeave
             AddHandler dgv.Leave, AddressOf Grid_Leave
             AddHandler dgv.DataError, AddressOf Grid_DataError
             AddHandler dgv.ColumnHeaderMouseClick, AddressOf Grid_ColumnHeaderMouseClick
@@ -1434,18 +1438,32 @@ Namespace DevExpress.XtraGrid.Views.Base
             If Not syncing AndAlso IsDataRow(e.RowIndex) Then pendingEdit = dataView(e.RowIndex)
         End Sub
 
-        ''' <summary>Leaving a row: an untouched new row is dropped, an edited one is validated
-        ''' (ValidateRow) and stored (RowUpdated), or, when not valid, shows its error and keeps the focus.</summary>
-        Private Sub Grid_RowLeave(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
-            If syncing OrElse Not IsDataRow(e.RowIndex) Then Return
-            Dim drv = dataView(e.RowIndex)
-            If drv.IsNew AndAlso drv IsNot pendingEdit Then
+        ''' <summary>The grid moves its current cell from row to the row target (moves within a row
+        ''' leave nothing): an untouched new row is dropped, an edited one is validated (ValidateRow)
+        ''' and stored (RowUpdated), or, when not valid, shows its error and keeps the focus (False).
+        ''' This is done before Mono's grid moves, with its current cell taken off the row, as the
+        ''' rows change under it; target then names the row where the target row is now.</summary>
+        Friend Function LeaveRow(ByVal row As Integer, ByRef target As Integer, ByVal column As Integer) As Boolean
+            If syncing OrElse Not IsDataRow(row) Then Return True
+            If dgv.IsCurrentCellInEditMode AndAlso Not dgv.EndEdit() Then Return False
+            Dim drv = dataView(row)
+            If drv IsNot pendingEdit AndAlso Not drv.IsNew Then Return True
+            Dim targetRow = If(IsDataRow(target), dataView(target).Row, Nothing)
+            dgv.CurrentCell = Nothing
+            If drv IsNot pendingEdit Then
                 drv.CancelEdit()
                 RestoreNewItemRow()
-                Return
+            ElseIf Not CommitRow(drv, row) Then
+                Return False
             End If
-            If drv Is pendingEdit Then CommitRow(drv, e.RowIndex)
-        End Sub
+            For i = 0 To DataRowCount - 1
+                If dataView(i).Row Is targetRow Then target = i : Exit For
+            Next
+            target = Math.Min(target, dgv.Rows.Count - 1)
+            _focusedColumn = ColumnAt(column)
+            SetFocus(If(target < DataRowCount, target, Global.DevExpress.XtraGrid.GridControl.NewItemRowHandle))
+            Return target >= 0
+        End Function
 
         Private Sub Grid_Leave(ByVal sender As Object, ByVal e As EventArgs)
             If pendingEdit Is Nothing Then Return
@@ -1455,7 +1473,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             pendingEdit = Nothing
         End Sub
 
-        Private Sub CommitRow(ByVal drv As DataRowView, ByVal rowIndex As Integer)
+        Private Function CommitRow(ByVal drv As DataRowView, ByVal rowIndex As Integer) As Boolean
             Dim args As New ValidateRowEventArgs(drv)
             RaiseEvent ValidateRow(Me, args)
             If Not args.Valid Then
@@ -1466,7 +1484,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                                Next
                            End Sub
                 If dgv.IsHandleCreated Then dgv.BeginInvoke(back) Else back()
-                Return
+                Return False
             End If
             If rowIndex < dgv.Rows.Count Then dgv.Rows(rowIndex).ErrorText = ""
             pendingEdit = Nothing
@@ -1474,13 +1492,14 @@ Namespace DevExpress.XtraGrid.Views.Base
                 drv.EndEdit()
             Catch ex As Exception
                 RaiseEvent InvalidValueException(Me, New InvalidValueExceptionEventArgs(ex.Message, Nothing))
-                Return
+                Return False
             End Try
             RestoreNewItemRow()
-            If drv.Row.RowState = DataRowState.Detached Then Return
+            If drv.Row.RowState = DataRowState.Detached Then Return True
             Dim raise = Sub() RaiseEvent RowUpdated(Me, New RowObjectEventArgs(drv))
             If dgv.IsHandleCreated Then dgv.BeginInvoke(raise) Else raise()
-        End Sub
+            Return True
+        End Function
 
         Private Sub Grid_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
             OnKeyDown(e)
@@ -1508,6 +1527,9 @@ Namespace DevExpress.XtraGrid.Views.Base
             dataView.AddNew()
             Dim h = dataView.Count - 1
             If h < dgv.Rows.Count AndAlso col < dgv.Columns.Count Then dgv.CurrentCell = dgv(col, h)
+            ' The grid stands on the focus: the move back to it that the added row asked for would
+            ' take the user's next moves in the row (Tab) back to this column.
+            _focusedColumn = ColumnAt(col) : gridSyncPending = False
         End Sub
 
         ''' <summary>Shows the new-item row again (after the added row was stored or dropped). Mono's
@@ -1581,11 +1603,25 @@ Namespace DevExpress.XtraGrid.Views.Base
             Inherits DataGridView
 
             Private ReadOnly owner As ColumnView
+            Private leaving As Boolean
 
             Public Sub New(ByVal owner As ColumnView)
                 Me.owner = owner
                 DoubleBuffered = True
             End Sub
+
+            ''' <summary>A move to another row leaves the row first (the view's LeaveRow).</summary>
+            Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, ByVal setAnchorCellAddress As Boolean, ByVal validateCurrentCell As Boolean, ByVal throughMouseClick As Boolean) As Boolean
+                If Not leaving AndAlso CurrentCell IsNot Nothing AndAlso rowIndex >= 0 AndAlso rowIndex <> CurrentCell.RowIndex Then
+                    leaving = True
+                    Try
+                        If Not owner.LeaveRow(CurrentCell.RowIndex, rowIndex, columnIndex) Then Return False
+                    Finally
+                        leaving = False
+                    End Try
+                End If
+                Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+            End Function
 
             ''' <summary>Entering the new-item row: the view adds the row itself (Mono's grid, left
             ''' to itself, adds a bound row twice and stores the first one empty). While the grid has

@@ -164,6 +164,25 @@ Public Class ConfigformTests
     End Sub
 
     <Fact>
+    Public Sub New_rate_typed_into_the_sorted_rate_history_is_stored()
+        f.Exec("INSERT Currencies (Currency,Symbol) VALUES ('NZD','NZD')")
+        Dim cur As Integer = CInt(f.Scalar("SELECT CurID FROM Currencies WHERE Currency='NZD'"))
+        f.Exec("INSERT INTO CurHist (CurID,QuoteDate,Quote) VALUES (" & cur & ",'20000101 00:00:00',0.6)")
+        Settings(Sub(cf)
+                     Ctl(cf, "XtraTabControl1").SelectedTabPageIndex = 2
+                     Dim v6 As GridView = Ctl(cf, "GridView6")
+                     v6.FocusedRowHandle = RowOf(v6, Ctl(cf, "colCurrency1"), "NZD")
+                     Dim rates As TabControl = CType(Ctl(cf, "CurrenciesGridControl1"), Control).Controls.OfType(Of TabControl)().First()
+                     rates.SelectedIndex = rates.TabCount - 1
+                     Application.DoEvents()
+                     Dim grid As DataGridView = StartFixture.Grids(rates.SelectedTab).First()
+                     grid.CurrentCell = grid(StartFixture.Column(grid, Ctl(cf, "colQuoteDate")), grid.NewRowIndex)
+                     StartFixture.TypeRow(grid, Format(#6/1/2020#, "d"), (0.85).ToString())
+                 End Sub)
+        Assert.Equal(0.85, CDbl(f.Scalar("SELECT Quote FROM CurHist WHERE CurID=" & cur & " AND QuoteDate='20200601 00:00:00'")))
+    End Sub
+
+    <Fact>
     Public Sub Base_currency_is_stored_in_row_0_and_read_by_the_default_instance()
         Settings(Sub(cf)
                      Dim box As Control = Ctl(cf, "TextEdit35")
@@ -240,6 +259,25 @@ Public Class ConfigformTests
                      CallPrivate(cf, "RepositoryItemButtonEdit2_ButtonClick")
                  End Sub, ok:=False, answer:=StartFixture.Accept())
         Assert.Equal(0, CInt(f.Scalar("SELECT COUNT(*) FROM CategoryType WHERE CategoryType='Bonds'")))
+    End Sub
+
+    <Fact>
+    Public Sub Deleting_a_category_while_its_cell_is_edited_leaves_the_next_one()
+        f.Exec("INSERT CategoryType (CategoryType) VALUES ('DelA')")
+        f.Exec("INSERT CategoryType (CategoryType) VALUES ('DelB')")
+        Settings(Sub(cf)
+                     Ctl(cf, "XtraTabControl1").SelectedTabPageIndex = 6
+                     Application.DoEvents()
+                     Dim grid As DataGridView = StartFixture.Grids(Ctl(cf, "CategoryTypeGridControl")).First()
+                     Dim row As Integer = RowOf(Ctl(cf, "GridView2"), Ctl(cf, "colCategoryType"), "DelA")
+                     StartFixture.Click(grid, 0, row)
+                     ' The delete button of the focused cell: the click opens the cell's editor too.
+                     StartFixture.Click(grid, 0, row, 9)
+                     StartFixture.Click(grid, 0, 0)
+                     Application.DoEvents()
+                 End Sub, ok:=False, answer:=StartFixture.Accept())
+        Assert.Equal(0, CInt(f.Scalar("SELECT COUNT(*) FROM CategoryType WHERE CategoryType='DelA'")))
+        Assert.Equal(1, CInt(f.Scalar("SELECT COUNT(*) FROM CategoryType WHERE CategoryType='DelB'")))
     End Sub
 
     ' ---- Maintenance ----

@@ -85,6 +85,14 @@ Public Class ItemTests
         Return id
     End Function
 
+    ''' <summary>A new item with two closing quotes: 10 on 2 January 2024, 11 on 3 January.</summary>
+    Private Function NewItemWithQuotes(name As String) As Integer
+        Dim id As Integer = NewItem(name)
+        f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",10,'20240102 17:30:00')")
+        f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",11,'20240103 17:30:00')")
+        Return id
+    End Function
+
     ''' <summary>Opens the item dialog on the item, runs job while it is shown, then closes it
     ''' (other dialogs opened meanwhile go to answer, or are closed).</summary>
     Private Sub Edit(id As Integer, job As Action(Of Form), Optional answer As Action(Of Form) = Nothing)
@@ -208,9 +216,7 @@ Public Class ItemTests
 
     <Fact>
     Public Sub Historical_quotes_added_edited_and_deleted_are_saved_on_close()
-        Dim id As Integer = NewItem("Hist")
-        f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",10,'20240102 17:30:00')")
-        f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",11,'20240103 17:30:00')")
+        Dim id As Integer = NewItemWithQuotes("Hist")
         Edit(id, Sub(dlg)
                      Page(dlg, 4)
                      Dim view = Grid(dlg, "GridView1")
@@ -226,6 +232,39 @@ Public Class ItemTests
         Assert.Equal(10.5, CDbl(f.Scalar("SELECT Quote FROM Hist WHERE ID=" & id & " AND QuoteDate<'20240103 00:00:00'")))
         Assert.Equal(0, CInt(f.Scalar("SELECT COUNT(*) FROM Hist WHERE ID=" & id & " AND Quote=11")))
         Assert.Equal(12.0, CDbl(f.Scalar("SELECT Quote FROM Hist WHERE ID=" & id & " AND QuoteDate>'20240104 00:00:00'")))
+    End Sub
+
+    <Fact>
+    Public Sub New_transaction_is_typed_cell_by_cell_and_saved_when_its_row_is_left()
+        Dim id As Integer = NewItem("Typed")
+        f.Exec("INSERT Trans (ID,TransDate,Type,Shares,Price,Fee) VALUES (" & id & ",'20240102 10:00:00',1,5,10,1)")
+        Edit(id, Sub(dlg)
+                     Page(dlg, 3)
+                     Dim cells As DataGridView = StartFixture.Grids(M(dlg, "GridControl2")).First()
+                     cells.CurrentCell = cells(StartFixture.Column(cells, M(dlg, "colShares")), cells.NewRowIndex)
+                     StartFixture.TypeRow(cells, "8", (12.5).ToString(), "2")
+                 End Sub)
+        Assert.Equal(12.5, CDbl(f.Scalar("SELECT Price FROM Trans WHERE ID=" & id & " AND Shares=8 AND Fee=2")))
+    End Sub
+
+    <Fact>
+    Public Sub Untouched_new_quote_row_is_dropped_when_left_or_deleted()
+        Dim id As Integer = NewItemWithQuotes("Untouched")
+        Edit(id, Sub(dlg)
+                     Page(dlg, 4)
+                     Dim cells As DataGridView = StartFixture.Grids(M(dlg, "GridControl1")).First()
+                     Dim view = Grid(dlg, "GridView1")
+                     StartFixture.Click(cells, 1, cells.NewRowIndex)
+                     StartFixture.Click(cells, 1, 0)
+                     Assert.Equal(2, view.DataRowCount)
+                     Assert.Equal(0, view.FocusedRowHandle)
+                     Assert.Equal(0, cells.CurrentCell.RowIndex)
+                     StartFixture.Click(cells, 1, cells.NewRowIndex)
+                     Press(dlg, "SimpleButton5")
+                     Application.DoEvents()
+                     Assert.Equal(2, cells.NewRowIndex)
+                 End Sub)
+        Assert.Equal(2, CInt(f.Scalar("SELECT COUNT(*) FROM Hist WHERE ID=" & id)))
     End Sub
 
     <Fact>

@@ -133,6 +133,46 @@ Public Class StartFixture
                End Sub
     End Function
 
+    ' ---- A user at a grid: the DataGridViews a grid control shows its views in, clicks, keys, typing ----
+
+    Public Shared Function Grids(c As Control) As IEnumerable(Of DataGridView)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) If(TypeOf x Is DataGridView, New DataGridView() {x}, Grids(x)))
+    End Function
+
+    ''' <summary>The grid column showing a view's column (its Tag).</summary>
+    Public Shared Function Column(grid As DataGridView, viewColumn As Object) As Integer
+        Return grid.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Tag Is viewColumn).Index
+    End Function
+
+    ''' <summary>A left click into a cell, dx pixels from its right edge (the middle when 0); what the
+    ''' click leaves to the message loop runs before the user's next step, as it does for a user.</summary>
+    Public Shared Sub Click(grid As DataGridView, column As Integer, row As Integer, Optional dx As Integer = 0)
+        Dim r As Drawing.Rectangle = grid.GetCellDisplayRectangle(column, row, False)
+        Dim e As New MouseEventArgs(MouseButtons.Left, 1, If(dx = 0, r.X + r.Width \ 2, r.Right - dx), r.Y + r.Height \ 2, 0)
+        For Each name As String In New String() {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+            GetType(DataGridView).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, New Object() {e})
+            Application.DoEvents()
+        Next
+    End Sub
+
+    ''' <summary>A key the grid handles itself (Tab, Enter, arrows), as its key handling gets it (and
+    ''' then the message loop, as with Click).</summary>
+    Public Shared Sub Key(grid As DataGridView, k As Keys)
+        GetType(DataGridView).GetMethod("ProcessDataGridViewKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, New Object() {New KeyEventArgs(k)})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Types a row from the current cell on, cell by cell (each cell's editor opens and
+    ''' takes its text, Tab goes to the next cell), and leaves the row with the Up key.</summary>
+    Public Shared Sub TypeRow(grid As DataGridView, ParamArray texts As String())
+        For i As Integer = 0 To texts.Length - 1
+            If i > 0 Then Key(grid, Keys.Tab)
+            grid.BeginEdit(True)
+            grid.EditingControl.Text = texts(i)
+        Next
+        Key(grid, Keys.Up)
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Try
             ' Disposed, not only hidden: controls left to the finalizer at unload crash Mono's X11
