@@ -210,7 +210,8 @@ Namespace DevExpress.XtraTab
 
         Protected Overrides Sub OnControlRemoved(ByVal e As ControlEventArgs)
             MyBase.OnControlRemoved(e)
-            RaisePageChanged()
+            ' Mono moves the selected index only after the page has gone: until then it may point past the last page.
+            If SelectedIndex < TabCount Then RaisePageChanged()
         End Sub
 
         ''' <summary>Raises SelectedPageChanged once for each change of the selected page.</summary>

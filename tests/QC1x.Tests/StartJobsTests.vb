@@ -306,6 +306,8 @@ Public Class StartJobsTests
         f.Answer = StartFixture.Accept("Renamed")
         f.Click("BarButtonItem10")
         Assert.Equal("Renamed", f.Scalar("SELECT DepotName FROM Depots WHERE DepotID=" & id))
+        ' The tabs are rebuilt with the renamed one selected: one tab per portfolio plus the overview.
+        Assert.Equal(CInt(f.Scalar("SELECT COUNT(*) FROM Depots")) + 1, CType(f.Member("XtraTabControl1"), DevExpress.XtraTab.XtraTabControl).TabPages.Count)
     End Sub
 
     <Fact>
