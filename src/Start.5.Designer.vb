@@ -1427,6 +1427,7 @@ Partial Class Start
         Me.XtraTabPage1.Name = "XtraTabPage1"
         Me.XtraTabPage1.Size = New System.Drawing.Size(650, 0)
         Me.XtraTabPage1.Text = "XtraTabPage1"
+        Me.XtraTabPage1.Tooltip = "0"
         '
         'GridControl1
         '

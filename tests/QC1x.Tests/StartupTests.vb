@@ -170,6 +170,19 @@ Public Class StartupTests
     End Sub
 
     <Fact>
+    Public Sub Start_with_a_portfolio_tab_saved_selects_it_and_logs_no_error()
+        RunStart(Function(frm) 0)
+        AddPortfolioWithItem()
+        Config.Portfolio = 1
+        GetType(Start).Assembly.GetType("QC1x.Subs").GetMethod("save_Configfile").Invoke(Nothing, Nothing)
+
+        Dim tab As String = RunStart(Function(frm) CType(Member(frm, "XtraTabControl1"), DevExpress.XtraTab.XtraTabControl).SelectedTabPage.Text)
+
+        Assert.Equal("Main", tab)
+        Assert.DoesNotContain(" - EXC - ", File.ReadAllText(Module1.file_Log))
+    End Sub
+
+    <Fact>
     Public Sub A_data_file_the_server_no_longer_knows_is_attached_with_its_data()
         RunStart(Function(frm) 0)
         AddPortfolioWithItem()
