@@ -43,7 +43,15 @@ Namespace DevExpress.XtraEditors
             ' the top-level windows when a dialog closes, and one disposed before that makes it throw.
             If dropDown Is Nothing Then
                 dropDown = New ToolStripDropDown With {.Padding = Padding.Empty}
-                AddHandler dropDown.Closed, Sub(s, e) OnPopupClosed()
+                AddHandler dropDown.Closed, Sub(s, e)
+                                                ' Mono's drop-down keeps the keyboard after Close: it lets it go, and after a
+                                                ' pick or a key the editor takes the keys again (Up/Down step its value).
+                                                GetType(ToolStrip).GetProperty("KeyboardActive", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)?.SetValue(dropDown, False)
+                                                If e.CloseReason = ToolStripDropDownCloseReason.CloseCalled OrElse e.CloseReason = ToolStripDropDownCloseReason.Keyboard Then Box.Focus()
+                                                OnPopupClosed()
+                                            End Sub
+                ' Mono's drop-down takes the arrow keys for its own items: they go to the list.
+                AddHandler dropDown.PreviewKeyDown, Sub(s, e) e.IsInputKey = e.KeyCode = Keys.Up OrElse e.KeyCode = Keys.Down
             End If
             For Each old As ToolStripItem In dropDown.Items.Cast(Of ToolStripItem)().ToArray()
                 ' A popup container stays for the next drop-down; other contents go.
@@ -352,7 +360,7 @@ Namespace DevExpress.XtraEditors
                 Next
             End If
             If cols.Count = 0 Then cols.Add(New LookUpColumnInfo(If(LookUp.DisplayMember = "", LookUp.ValueMember, LookUp.DisplayMember), "", 0))
-            Dim lv As New ListView With {.View = View.Details, .FullRowSelect = True, .MultiSelect = False, .HideSelection = False, .HeaderStyle = If(cols.Count > 1, ColumnHeaderStyle.Nonclickable, ColumnHeaderStyle.None)}
+            Dim lv As New ListView With {.Font = Font, .View = View.Details, .FullRowSelect = True, .MultiSelect = False, .HideSelection = False, .HeaderStyle = If(cols.Count > 1, ColumnHeaderStyle.Nonclickable, ColumnHeaderStyle.None)}
             Dim total As Integer = 0
             For Each c As LookUpColumnInfo In cols
                 Dim w As Integer = If(c.Width > 0, c.Width * 2, 100)
@@ -369,7 +377,8 @@ Namespace DevExpress.XtraEditors
                 lv.Items.Add(New ListViewItem(texts.ToArray()))
             Next
             lv.Width = Math.Max(Width, total + 22)
-            lv.Height = Math.Min(Math.Max(list.Count, 1), Math.Max(LookUp.DropDownRows, 1)) * 18 + If(cols.Count > 1, 28, 8)
+            ' Rows as high as Mono draws them in the editor's font.
+            lv.Height = Math.Min(Math.Max(list.Count, 1), Math.Max(LookUp.DropDownRows, 1)) * If(lv.Items.Count > 0, lv.GetItemRect(0).Height, 18) + If(cols.Count > 1, 28, 8)
             Dim sel As Integer = RowIndex(list)
             If sel >= 0 Then lv.Items(sel).Selected = True : lv.Items(sel).Focused = True : lv.EnsureVisible(sel)
             Dim done As Action = Sub()
@@ -442,7 +451,9 @@ Namespace DevExpress.XtraEditors
             Dim loc As Localizer = Localizer.Active
             Dim today As New Button With {.Text = loc.GetLocalizedString(StringId.DateEditToday), .AutoSize = True}
             Dim clear As New Button With {.Text = loc.GetLocalizedString(StringId.DateEditClear), .AutoSize = True}
-            Dim pnl As New Panel With {.BorderStyle = BorderStyle.FixedSingle}
+            ' The font Mono's drop-down gives its contents: the calendar takes its size from it here, before
+            ' the panel is sized to the calendar and its buttons.
+            Dim pnl As New Panel With {.BorderStyle = BorderStyle.FixedSingle, .Font = SystemFonts.MessageBoxFont}
             pnl.Controls.Add(cal)
             Dim y As Integer = cal.Height + 4
             today.Location = New Point(4, y)

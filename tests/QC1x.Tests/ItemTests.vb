@@ -229,6 +229,22 @@ Public Class ItemTests
     End Sub
 
     <Fact>
+    Public Sub Source_look_up_shows_all_four_entries()
+        Dim id As Integer = NewItem("Src")
+        Dim shown As Boolean = False
+        Edit(id, Sub(dlg)
+                     Page(dlg, 4)
+                     Dim src As DevExpress.XtraEditors.LookUpEdit = M(dlg, "LookUpEdit2")
+                     src.ShowPopup()
+                     Dim dropDown As ToolStripDropDown = GetType(DevExpress.XtraEditors.PopupBaseEdit).GetField("dropDown", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(src)
+                     Dim list As ListView = CType(dropDown.Items(0), ToolStripControlHost).Control
+                     shown = list.Items.Count = 4 AndAlso list.GetItemRect(3).Bottom <= list.ClientSize.Height
+                     src.ClosePopup()
+                 End Sub)
+        Assert.True(shown)
+    End Sub
+
+    <Fact>
     Public Sub Delete_intraday_keeps_the_last_quote_of_each_day_and_refills_the_grid()
         Dim id As Integer = NewItem("Intraday")
         f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",10,'20240102 10:00:00')")
