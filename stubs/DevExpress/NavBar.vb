@@ -199,7 +199,7 @@ Namespace DevExpress.XtraNavBar
             Dim w As Integer = ClientSize.Width
             For Each g As NavBarGroup In Groups
                 Dim grp As NavBarGroup = g
-                Dim header As New Button With {.Text = g.Caption, .Bounds = New Rectangle(0, y, w, 24), .Anchor = AnchorStyles.Left Or AnchorStyles.Right Or AnchorStyles.Top, .FlatStyle = FlatStyle.System}
+                Dim header As New Button With {.Text = g.Caption, .Bounds = New Rectangle(0, y, w, 24), .Anchor = AnchorStyles.Left Or AnchorStyles.Right Or AnchorStyles.Top, .FlatStyle = FlatStyle.System, .UseMnemonic = False}
                 AddHandler header.Click, Sub(s, e)
                                              ActiveGroup = grp
                                              grp.Expanded = Not grp.Expanded
@@ -219,7 +219,7 @@ Namespace DevExpress.XtraNavBar
                 ElseIf g.Expanded Then
                     For Each l As NavBarItemLink In g.ItemLinks
                         Dim link As NavBarItemLink = l
-                        Dim ll As New LinkLabel With {.Text = l.Caption, .Bounds = New Rectangle(12, y + 2, w - 14, 20), .Anchor = AnchorStyles.Left Or AnchorStyles.Right Or AnchorStyles.Top}
+                        Dim ll As New LinkLabel With {.Text = l.Caption, .UseMnemonic = False, .Bounds = New Rectangle(12, y + 2, w - 14, 20), .Anchor = AnchorStyles.Left Or AnchorStyles.Right Or AnchorStyles.Top}
                         AddHandler ll.LinkClicked, Sub(s, e) link.Item.RaiseLinkClicked(link)
                         generated.Add(ll)
                         Controls.Add(ll)
