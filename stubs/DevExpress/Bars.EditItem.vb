@@ -37,6 +37,7 @@ Namespace DevExpress.XtraBars
                         owner.Items.Remove(host)
                         owner.Items.Insert(at, CreateView(link, LinkPlace.Toolbar))
                     End If
+                    host.Dispose()
                     old.Dispose()
                 Next
             End Set

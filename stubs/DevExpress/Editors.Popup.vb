@@ -54,9 +54,10 @@ Namespace DevExpress.XtraEditors
                 AddHandler dropDown.PreviewKeyDown, Sub(s, e) e.IsInputKey = e.KeyCode = Keys.Up OrElse e.KeyCode = Keys.Down
             End If
             For Each old As ToolStripItem In dropDown.Items.Cast(Of ToolStripItem)().ToArray()
-                ' A popup container stays for the next drop-down; other contents go.
+                ' A popup container stays for the next drop-down; other contents go. The host left
+                ' with its container is kept from the finalizer: Mono's would dispose the container there.
                 dropDown.Items.Remove(old)
-                If Not TypeOf CType(old, ToolStripControlHost).Control Is PopupContainerControl Then old.Dispose()
+                If Not TypeOf CType(old, ToolStripControlHost).Control Is PopupContainerControl Then old.Dispose() Else GC.SuppressFinalize(old)
             Next
             dropDown.Items.Add(host)
             dropDown.Show(Me, New Point(0, Height))

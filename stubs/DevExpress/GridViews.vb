@@ -122,6 +122,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         ' display
         Private _host As Panel
         Private dgv As ViewGrid
+        Private choicesDropDown As ToolStripDropDown
         Private footer As FooterPanel
         Private filterLabel As Label
         Private syncing As Boolean
@@ -1363,7 +1364,17 @@ Namespace DevExpress.XtraGrid.Views.Base
             Next
             lb.Size = New Size(Math.Max(cell.Width, 120), Math.Max(1, Math.Min(choices.Count, 10)) * (lb.ItemHeight + 2) + 8)
             Dim hostItem As New ToolStripControlHost(lb) With {.Margin = Padding.Empty, .Padding = Padding.Empty, .AutoSize = False, .Size = lb.Size}
-            Dim dd As New ToolStripDropDown() With {.Padding = Padding.Empty}
+            ' One drop-down for the view's life, disposed with its grid on the UI thread; the last list
+            ' goes when the next one comes (a control host left to Mono's finalizer kills the process).
+            If choicesDropDown Is Nothing Then
+                choicesDropDown = New ToolStripDropDown() With {.Padding = Padding.Empty}
+                AddHandler dgv.Disposed, Sub(s, e) choicesDropDown.Dispose()
+            End If
+            Dim dd As ToolStripDropDown = choicesDropDown
+            For Each old As ToolStripItem In dd.Items.Cast(Of ToolStripItem)().ToArray()
+                dd.Items.Remove(old)
+                old.Dispose()
+            Next
             dd.Items.Add(hostItem)
             Dim pick = Sub()
                            If lb.SelectedIndex < 0 Then Return

@@ -245,6 +245,24 @@ Public Class ItemTests
     End Sub
 
     <Fact>
+    Public Sub Item_editor_opened_and_closed_many_times_leaves_no_control_host_to_the_finalizer()
+        Dim id As Integer = NewItem("Gc")
+        For i As Integer = 1 To 5
+            Edit(id, Sub(dlg)
+                         Page(dlg, 4)
+                         For Each name As String In {"LookUpEdit2", "DateEdit1"}
+                             CType(M(dlg, name), DevExpress.XtraEditors.PopupBaseEdit).ShowPopup()
+                             CType(M(dlg, name), DevExpress.XtraEditors.PopupBaseEdit).ClosePopup()
+                         Next
+                     End Sub)
+        Next
+        ' Mono disposes a control host's control on the finalizer thread, which kills the process.
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+        Edit(id, Sub(dlg) Page(dlg, 4))
+    End Sub
+
+    <Fact>
     Public Sub Delete_intraday_keeps_the_last_quote_of_each_day_and_refills_the_grid()
         Dim id As Integer = NewItem("Intraday")
         f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",10,'20240102 10:00:00')")
