@@ -268,6 +268,40 @@ Public Class ItemTests
     End Sub
 
     <Fact>
+    Public Sub Source_look_up_shows_all_four_entries()
+        Dim id As Integer = NewItem("Src")
+        Dim shown As Boolean = False
+        Edit(id, Sub(dlg)
+                     Page(dlg, 4)
+                     Dim src As DevExpress.XtraEditors.LookUpEdit = M(dlg, "LookUpEdit2")
+                     src.ShowPopup()
+                     Dim dropDown As ToolStripDropDown = GetType(DevExpress.XtraEditors.PopupBaseEdit).GetField("dropDown", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(src)
+                     Dim list As ListView = CType(dropDown.Items(0), ToolStripControlHost).Control
+                     shown = list.Items.Count = 4 AndAlso list.GetItemRect(3).Bottom <= list.ClientSize.Height
+                     src.ClosePopup()
+                 End Sub)
+        Assert.True(shown)
+    End Sub
+
+    <Fact>
+    Public Sub Item_editor_opened_and_closed_many_times_leaves_no_control_host_to_the_finalizer()
+        Dim id As Integer = NewItem("Gc")
+        For i As Integer = 1 To 5
+            Edit(id, Sub(dlg)
+                         Page(dlg, 4)
+                         For Each name As String In {"LookUpEdit2", "DateEdit1"}
+                             CType(M(dlg, name), DevExpress.XtraEditors.PopupBaseEdit).ShowPopup()
+                             CType(M(dlg, name), DevExpress.XtraEditors.PopupBaseEdit).ClosePopup()
+                         Next
+                     End Sub)
+        Next
+        ' Mono disposes a control host's control on the finalizer thread, which kills the process.
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+        Edit(id, Sub(dlg) Page(dlg, 4))
+    End Sub
+
+    <Fact>
     Public Sub Delete_intraday_keeps_the_last_quote_of_each_day_and_refills_the_grid()
         Dim id As Integer = NewItem("Intraday")
         f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",10,'20240102 10:00:00')")
