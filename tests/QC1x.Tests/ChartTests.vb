@@ -66,17 +66,9 @@ Public Class ChartTests
     End Function
 
     Private Sub Reload(id As Integer, depot As Integer)
-        f.Ui(Sub()
-                 f.Form.Fill_Tables()
-                 Dim tabs As DevExpress.XtraTab.XtraTabControl = f.Member("XtraTabControl1")
-                 For t As Integer = 0 To tabs.TabPages.Count - 1
-                     If tabs.TabPages(t).Tooltip = CStr(depot) Then tabs.SelectedTabPageIndex = t
-                 Next
-                 Dim view As DevExpress.XtraGrid.Views.Grid.GridView = f.Member("GridView1")
-                 For r As Integer = 0 To view.RowCount - 1
-                     If CInt(view.GetRowCellValue(r, view.Columns("ID"))) = id Then view.FocusedRowHandle = r
-                 Next
-             End Sub)
+        f.Ui(Sub() f.Form.Fill_Tables())
+        f.SelectDepot(depot)
+        f.FocusItem(id)
     End Sub
 
     ' ---- the window ----

@@ -97,13 +97,8 @@ Public Class ConfigformTests
     End Function
 
     Private Sub SelectDepot(depotID As Integer)
-        f.Ui(Sub()
-                 f.Form.Fill_Tables()
-                 Dim tabs As DevExpress.XtraTab.XtraTabControl = f.Member("XtraTabControl1")
-                 For i As Integer = 0 To tabs.TabPages.Count - 1
-                     If tabs.TabPages(i).Tooltip = CStr(depotID) Then tabs.SelectedTabPageIndex = i
-                 Next
-             End Sub)
+        f.Ui(Sub() f.Form.Fill_Tables())
+        f.SelectDepot(depotID)
     End Sub
 
     Private Function LogText() As String
@@ -400,12 +395,7 @@ Public Class ConfigformTests
         Dim depot As Integer = NewDepot("Imp0")
         Dim item As Integer = NewItem(depot, "IMPF")
         SelectDepot(depot)
-        f.Ui(Sub()
-                 Dim view As GridView = f.Member("GridView1")
-                 For r As Integer = 0 To view.RowCount - 1
-                     If CInt(view.GetRowCellValue(r, view.Columns("ID"))) = item Then view.FocusedRowHandle = r
-                 Next
-             End Sub)
+        f.FocusItem(item)
         SetImport(ImportFile("OTHER;2024-03-14;10.5", "OTHER;2024-03-15;11.5"), "[&WKN];[&Date];[&Quote]")
         f.Click("BarButtonItem28")
         Assert.Equal(22.0, CDbl(f.Scalar("SELECT SUM(Quote) FROM Hist WHERE ID=" & item)))

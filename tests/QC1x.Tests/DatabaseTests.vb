@@ -132,11 +132,8 @@ Public Class DatabaseTests
         f.Ui(Sub() f.Form.Fill_Tables())
 
         Dim cells As New Dictionary(Of String, Double)
+        f.SelectDepot(depot)
         f.Ui(Sub()
-                 Dim tabs As DevExpress.XtraTab.XtraTabControl = f.Member("XtraTabControl1")
-                 For i As Integer = 0 To tabs.TabPages.Count - 1
-                     If tabs.TabPages(i).Tooltip = CStr(depot) Then tabs.SelectedTabPageIndex = i
-                 Next
                  Dim view As DevExpress.XtraGrid.Views.Grid.GridView = f.Member("GridView1")
                  For r As Integer = 0 To view.RowCount - 1
                      If CInt(view.GetRowCellValue(r, view.Columns("ID"))) = id Then

@@ -76,12 +76,7 @@ Public Class ItemTests
                depot & ",'" & name & "','W" & name & "','I" & name & "','T" & name & "',0,0,0,0" & If(extra = "", "", "," & extra) & ")")
         Dim id As Integer = CInt(f.Scalar("SELECT MAX(ID) FROM Items"))
         f.Ui(Sub() f.Form.Fill_Tables())
-        f.Ui(Sub()
-                 Dim tabs As DevExpress.XtraTab.XtraTabControl = f.Member("XtraTabControl1")
-                 For i As Integer = 0 To tabs.TabPages.Count - 1
-                     If tabs.TabPages(i).Tooltip = CStr(depot) Then tabs.SelectedTabPageIndex = i
-                 Next
-             End Sub)
+        f.SelectDepot(depot)
         Return id
     End Function
 
@@ -96,12 +91,7 @@ Public Class ItemTests
     ''' <summary>Opens the item dialog on the item, runs job while it is shown, then closes it
     ''' (other dialogs opened meanwhile go to answer, or are closed).</summary>
     Private Sub Edit(id As Integer, job As Action(Of Form), Optional answer As Action(Of Form) = Nothing)
-        f.Ui(Sub()
-                 Dim view As DevExpress.XtraGrid.Views.Grid.GridView = f.Member("GridView1")
-                 For r As Integer = 0 To view.RowCount - 1
-                     If CInt(view.GetRowCellValue(r, view.Columns("ID"))) = id Then view.FocusedRowHandle = r
-                 Next
-             End Sub)
+        f.FocusItem(id)
         Dim done As Boolean = False
         Dim failed As Exception = Nothing
         f.Answer = Sub(dlg As Form)

@@ -48,12 +48,7 @@ Public Class ReportTests
             f.Exec("INSERT Hist (ID,QuoteDate,Quote) VALUES (" & id & ",'" & tradeDate & " 18:00:00'," & it.Quote & ")")
         Next
         f.Ui(Sub() f.Form.Fill_Tables())
-        Dim tabs As DevExpress.XtraTab.XtraTabControl = f.Member("XtraTabControl1")
-        f.Ui(Sub()
-                 For i As Integer = 0 To tabs.TabPages.Count - 1
-                     If tabs.TabPages(i).Tooltip = CStr(d) Then tabs.SelectedTabPageIndex = i
-                 Next
-             End Sub)
+        f.SelectDepot(d)
         Return d
     End Function
 

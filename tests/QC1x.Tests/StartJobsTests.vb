@@ -78,6 +78,26 @@ Public Class StartFixture
         Return GetType(Start).GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(Form)
     End Function
 
+    ''' <summary>Selects the portfolio's tab in the main window.</summary>
+    Public Sub SelectDepot(depotID As Integer)
+        Ui(Sub()
+                 Dim tabs As DevExpress.XtraTab.XtraTabControl = Member("XtraTabControl1")
+                 For i As Integer = 0 To tabs.TabPages.Count - 1
+                     If tabs.TabPages(i).Tooltip = CStr(depotID) Then tabs.SelectedTabPageIndex = i
+                 Next
+             End Sub)
+    End Sub
+
+    ''' <summary>Focuses the item's row in the main grid.</summary>
+    Public Sub FocusItem(id As Integer)
+        Ui(Sub()
+                 Dim view As DevExpress.XtraGrid.Views.Grid.GridView = Member("GridView1")
+                 For r As Integer = 0 To view.RowCount - 1
+                     If CInt(view.GetRowCellValue(r, view.Columns("ID"))) = id Then view.FocusedRowHandle = r
+                 Next
+             End Sub)
+    End Sub
+
     Public Function CallPrivate(name As String, ParamArray args As Object()) As Object
         Return GetType(Start).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(Form, args)
     End Function
@@ -214,15 +234,6 @@ Public Class StartJobsTests
         Return CInt(f.Scalar("SELECT MAX(DepotID) FROM Depots"))
     End Function
 
-    Private Sub SelectDepot(depotID As Integer)
-        f.Ui(Sub()
-                 Dim tabs As DevExpress.XtraTab.XtraTabControl = f.Member("XtraTabControl1")
-                 For i As Integer = 0 To tabs.TabPages.Count - 1
-                     If tabs.TabPages(i).Tooltip = CStr(depotID) Then tabs.SelectedTabPageIndex = i
-                 Next
-             End Sub)
-    End Sub
-
     Private Function NewItem(depotID As Integer, name As String) As Integer
         f.Exec("INSERT Items (DepotID,Item,WKN,CurID,Hide,Skip,ExcludeFromExport) VALUES (" & depotID & ",'" & name & "','W" & name & "',0,0,0,0)")
         Dim id As Integer = CInt(f.Scalar("SELECT MAX(ID) FROM Items"))
@@ -234,19 +245,11 @@ Public Class StartJobsTests
     Private Function ShowNewItem(name As String) As Integer
         Dim d As Integer = NewDepot(name)
         Dim id As Integer = NewItem(d, name)
-        SelectDepot(d)
-        Focus(id)
+        f.SelectDepot(d)
+        f.FocusItem(id)
         Return id
     End Function
 
-    Private Sub Focus(id As Integer)
-        f.Ui(Sub()
-                 Dim view As DevExpress.XtraGrid.Views.Grid.GridView = f.Member("GridView1")
-                 For r As Integer = 0 To view.RowCount - 1
-                     If CInt(view.GetRowCellValue(r, view.Columns("ID"))) = id Then view.FocusedRowHandle = r
-                 Next
-             End Sub)
-    End Sub
 
     ''' <summary>Defines a quote server in the Server form's table (columns and values in pairs) and
     ''' returns its ServerID.</summary>
@@ -351,7 +354,7 @@ Public Class StartJobsTests
     <Fact>
     Public Sub Rename_portfolio_changes_the_selected_one()
         Dim id As Integer = NewDepot("Old")
-        SelectDepot(id)
+        f.SelectDepot(id)
         f.Answer = StartFixture.Accept("Renamed")
         f.Click("BarButtonItem10")
         Assert.Equal("Renamed", f.Scalar("SELECT DepotName FROM Depots WHERE DepotID=" & id))
@@ -364,7 +367,7 @@ Public Class StartJobsTests
         Dim a As Integer = NewDepot("Left")
         Dim b As Integer = NewDepot("Right")
         Dim posA As Integer = CInt(f.Scalar("SELECT Pos FROM Depots WHERE DepotID=" & a))
-        SelectDepot(a)
+        f.SelectDepot(a)
         f.Click("BarButtonItem40")
         Assert.Equal(posA + 1, CInt(f.Scalar("SELECT Pos FROM Depots WHERE DepotID=" & a)))
         Assert.Equal(posA, CInt(f.Scalar("SELECT Pos FROM Depots WHERE DepotID=" & b)))
@@ -374,7 +377,7 @@ Public Class StartJobsTests
     Public Sub Delete_portfolio_removes_it_with_its_items()
         Dim id As Integer = NewDepot("Gone")
         NewItem(id, "GoneItem")
-        SelectDepot(id)
+        f.SelectDepot(id)
         f.Answer = StartFixture.Accept()
         f.Click("BarButtonItem11")
         Assert.Equal(0, CInt(f.Scalar("SELECT COUNT(*) FROM Depots WHERE DepotID=" & id)))
@@ -386,7 +389,7 @@ Public Class StartJobsTests
     <Fact>
     Public Sub New_item_is_added_to_the_selected_portfolio()
         Dim id As Integer = NewDepot("Items")
-        SelectDepot(id)
+        f.SelectDepot(id)
         f.Click("BarButtonItem12")
         Assert.Equal(1, CInt(f.Scalar("SELECT COUNT(*) FROM Items WHERE DepotID=" & id)))
         Assert.Equal(0, CInt(f.Scalar("SELECT COUNT(*) FROM Items WHERE Item='QCnew'")))
@@ -398,8 +401,8 @@ Public Class StartJobsTests
         Dim id As Integer = NewItem(d, "Orig")
         f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",10,'20240102 10:00:00')")
         f.Ui(Sub() f.Form.Fill_Tables())
-        SelectDepot(d)
-        Focus(id)
+        f.SelectDepot(d)
+        f.FocusItem(id)
         f.Click("BarButtonItem39")
         Assert.Equal(2, CInt(f.Scalar("SELECT COUNT(*) FROM Items WHERE Item='Orig'")))
         Assert.Equal(2, CInt(f.Scalar("SELECT COUNT(*) FROM Hist INNER JOIN Items ON Hist.ID=Items.ID WHERE Items.Item='Orig'")))
@@ -409,8 +412,8 @@ Public Class StartJobsTests
     Public Sub Delete_item_removes_the_focused_item()
         Dim d As Integer = NewDepot("Del")
         Dim id As Integer = NewItem(d, "DelMe")
-        SelectDepot(d)
-        Focus(id)
+        f.SelectDepot(d)
+        f.FocusItem(id)
         f.Answer = StartFixture.Accept()
         f.Click("BarButtonItem15")
         Assert.Equal(0, CInt(f.Scalar("SELECT COUNT(*) FROM Items WHERE ID=" & id)))
@@ -424,8 +427,8 @@ Public Class StartJobsTests
         f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",11,'20240102 17:30:00')")
         f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",12,'20240103 09:00:00')")
         f.Ui(Sub() f.Form.Fill_Tables())
-        SelectDepot(d)
-        Focus(id)
+        f.SelectDepot(d)
+        f.FocusItem(id)
         f.Click("BarButtonItem36")
         Assert.Equal(2, CInt(f.Scalar("SELECT COUNT(*) FROM Hist WHERE ID=" & id)))
         Assert.Equal(11.0, CDbl(f.Scalar("SELECT Quote FROM Hist WHERE ID=" & id & " AND QuoteDate < '20240103 00:00:00'")))
@@ -434,7 +437,7 @@ Public Class StartJobsTests
     <Fact>
     Public Sub Thin_intraday_without_a_focused_row_logs_and_changes_nothing()
         Dim d As Integer = NewDepot("NoFocus")
-        SelectDepot(d)
+        f.SelectDepot(d)
         Dim rows As Integer = CInt(f.Scalar("SELECT COUNT(*) FROM Hist"))
         f.Click("BarButtonItem36")
         Assert.Equal(rows, CInt(f.Scalar("SELECT COUNT(*) FROM Hist")))
@@ -450,8 +453,8 @@ Public Class StartJobsTests
         Dim server As Integer = QuotePageServer("Kurse one")
         Dim d As Integer = NewDepot("Quote1")
         Dim id As Integer = NewQuotedItem(d, "Rheinmetall", "703000", server)
-        SelectDepot(d)
-        Focus(id)
+        f.SelectDepot(d)
+        f.FocusItem(id)
         f.Click("BarButtonItem17")
         Assert.Equal(1235.44, CDbl(Hist(id, "Quote")), 6)
         Assert.Equal(#6/28/2024 2:07:00 PM#, CDate(Hist(id, "QuoteDate")))
@@ -469,7 +472,7 @@ Public Class StartJobsTests
         Dim d As Integer = NewDepot("QuoteAll")
         Dim a As Integer = NewQuotedItem(d, "RheinmetallAll", "703000", server)
         Dim b As Integer = NewQuotedItem(d, "SiemensAll", "723610", server)
-        SelectDepot(d)
+        f.SelectDepot(d)
         f.Click("BarButtonItem18")
         Assert.Equal(1235.44, CDbl(Hist(a, "Quote")), 6)
         Assert.Equal(195.08, CDbl(Hist(b, "Quote")), 6)
@@ -481,8 +484,8 @@ Public Class StartJobsTests
         Dim server As Integer = NewServer("No markers", "http://kurse.example/kurs?wkn=[&wkn]", "String1", "<td id=""preis"">", "Number", 1)
         Dim d As Integer = NewDepot("NoMarkers")
         Dim id As Integer = NewQuotedItem(d, "Unparsed", "703000", server)
-        SelectDepot(d)
-        Focus(id)
+        f.SelectDepot(d)
+        f.FocusItem(id)
         f.Click("BarButtonItem17")
         Assert.Equal(0, CInt(f.Scalar("SELECT COUNT(*) FROM Hist WHERE ID=" & id)))
         Assert.Equal(q(220) & " (" & q(81) & "): '<td id=""preis"">'", f.Form.QCDataSet.QCview.FindById(id).Status)
@@ -496,7 +499,7 @@ Public Class StartJobsTests
         NewItem(d, "GridOne")
         NewItem(d, "GridTwo")
         NewItem(NewDepot("GridOther"), "GridElsewhere")
-        SelectDepot(d)
+        f.SelectDepot(d)
         Config.exportfile = Path.Combine(f.Data, "grid.csv")
         f.Click("BarButtonItem33")
         f.Click("BarButtonItem31")
@@ -516,7 +519,7 @@ Public Class StartJobsTests
         Dim id As Integer = NewItem(d, name)
         f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & "," & quote & ",'20240105 12:00:00')")
         f.Ui(Sub() f.Form.Fill_Tables())
-        SelectDepot(d)
+        f.SelectDepot(d)
         Dim file As String = Path.Combine(f.Data, name & ".txt")
         Config.exportfile = file
         Config.exporttype = 1
@@ -621,7 +624,7 @@ Public Class StartJobsTests
         f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",22," & sqlDate(today.AddDays(-2).AddHours(17)) & ")")
         f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",25," & sqlDate(today.AddMinutes(1)) & ")")
         f.Ui(Sub() f.Form.Fill_Tables())
-        SelectDepot(d)
+        f.SelectDepot(d)
         Dim worth As New Dictionary(Of Date, Double), invested As New Dictionary(Of Date, Double)
         f.Ui(Sub()
                  CType(f.Member("DockPanel1"), DevExpress.XtraBars.Docking.DockPanel).Visibility = DevExpress.XtraBars.Docking.DockVisibility.Visible
@@ -672,7 +675,7 @@ Public Class StartJobsTests
         Dim id As Integer = ShowNewItem("Papers")
         f.Exec("INSERT Docs (DocDate,ID,Name,FileName,FileType) VALUES ('20240102 10:00:00'," & id & ",'Report','report.txt',1)")
         f.Ui(Sub() f.Form.Fill_Tables())
-        Focus(id)
+        f.FocusItem(id)
         f.Ui(Sub()
                  Dim view As DevExpress.XtraGrid.Views.Grid.GridView = f.Member("GridView1")
                  Dim grid As DataGridView = view.GridControl.Controls(0).Controls.OfType(Of DataGridView)().First()

@@ -55,17 +55,9 @@ Public Class WebTests
         f.Exec("INSERT Items (DepotID,Item,WKN,ISIN,TICKER,CurID,Hide,Skip,ExcludeFromExport," & columns & ") VALUES (" &
                depot & ",'" & name & "','" & wkn & "','" & isin & "','" & ticker & "',0,0,0,0," & values & ")")
         Dim id As Integer = CInt(f.Scalar("SELECT MAX(ID) FROM Items"))
-        f.Ui(Sub()
-                 f.Form.Fill_Tables()
-                 Dim tabs As DevExpress.XtraTab.XtraTabControl = f.Member("XtraTabControl1")
-                 For i As Integer = 0 To tabs.TabPages.Count - 1
-                     If tabs.TabPages(i).Tooltip = CStr(depot) Then tabs.SelectedTabPageIndex = i
-                 Next
-                 Dim view As DevExpress.XtraGrid.Views.Grid.GridView = f.Member("GridView1")
-                 For r As Integer = 0 To view.RowCount - 1
-                     If CInt(view.GetRowCellValue(r, view.Columns("ID"))) = id Then view.FocusedRowHandle = r
-                 Next
-             End Sub)
+        f.Ui(Sub() f.Form.Fill_Tables())
+        f.SelectDepot(depot)
+        f.FocusItem(id)
         Return id
     End Function
 
