@@ -595,8 +595,8 @@ Partial Public Class Chart
 
 
     ''' <summary>
-    ''' Removes the last drawn point. When the series has no points left, the series itself is
-    ''' removed.
+    ''' Removes the last drawn point. A series with no points left stays as a new line's series:
+    ''' the next click draws on it, and the next new line drops and reuses it.
     ''' </summary>
     Private Sub SimpleButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton3.Click
         KeyClick()
@@ -607,8 +607,6 @@ Partial Public Class Chart
             ElementCount = ElementCount - 1
 
             If ElementCount = 0 Then
-
-                customSeriesList.RemoveAt(customSeriesCount - 1)
 
                 customSeriescollection = customSeriesList
 

@@ -13,12 +13,14 @@ Partial Public Class Item
 
     ''' <summary>
     ''' Transactions, history and items are written back first. Only after that does the main window
-    ''' reload the item by Index and redraw the chart, so both see the edited values.
+    ''' get every item's documents back, reload the item by Index and redraw the chart, so both see
+    ''' the edited values.
     ''' </summary>
     Private Sub Item_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         UpdateTrans()
         UpdateHist()
         UpdateItems()
+        Start.DocsTableAdapter1.Fill(Start.QCDataSet.Docs)
         Start.FillQCID(Index)
         Start.DrawChartNow()
     End Sub

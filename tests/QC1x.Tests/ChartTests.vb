@@ -341,7 +341,7 @@ Public Class ChartTests
     ' ---- C-7: custom lines ----
 
     <Fact>
-    Public Sub Custom_line_takes_clicked_points_and_undo_removes_them()
+    Public Sub Custom_line_takes_clicked_points_undo_removes_them_and_drawing_goes_on()
         NewItem("Draw", 7)
         ChartJob(Sub(cf)
                      Dim c = Graph(cf)
@@ -350,9 +350,9 @@ Public Class ChartTests
                      Assert.Same(Cursors.Cross, Field(cf, "CURS"))
                      c.GetChartBitmap()
                      Dim click As MethodInfo = GetType(Control).GetMethod("OnMouseClick", Flags)
-                     For Each p As Point In {New Point(c.Width \ 3, c.Height \ 3), New Point(c.Width \ 2, c.Height \ 2)}
-                         click.Invoke(c, New Object() {New MouseEventArgs(MouseButtons.Left, 1, p.X, p.Y, 0)})
-                     Next
+                     Dim at = Sub(p As Point) click.Invoke(c, New Object() {New MouseEventArgs(MouseButtons.Left, 1, p.X, p.Y, 0)})
+                     at(New Point(c.Width \ 3, c.Height \ 3))
+                     at(New Point(c.Width \ 2, c.Height \ 2))
                      Dim line As Series = Find(cf, q(529) & " 0")
                      Assert.Equal(2, line.Elements.Count)
                      ' The higher, earlier click gives the earlier date and the larger value,
@@ -367,8 +367,15 @@ Public Class ChartTests
                      Assert.Equal(1, line.Elements.Count)
                      Press(undo)
                      Assert.Equal(0, line.Elements.Count)
-                     Assert.Equal(0, CType(Field(cf, "customSeriesList"), SeriesCollection).Count)
                      Assert.False(CType(undo, Control).Enabled)
+
+                     ' The emptied line takes the next click; a new line after it leaves it as it is.
+                     at(New Point(c.Width \ 2, c.Height \ 2))
+                     Assert.Equal(1, line.Elements.Count)
+                     Press(Ctl(cf, "SimpleButton2"))
+                     at(New Point(c.Width \ 3, c.Height \ 3))
+                     Assert.Equal(1, Find(cf, q(529) & " 1").Elements.Count)
+                     Assert.Equal(1, line.Elements.Count)
 
                      Press(Ctl(cf, "SimpleButton1"))
                      Assert.Equal(0, Field(cf, "Zeiger"))

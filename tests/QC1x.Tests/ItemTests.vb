@@ -459,6 +459,27 @@ Public Class ItemTests
     End Sub
 
     <Fact>
+    Public Sub Documents_stay_counted_in_the_main_grid_after_another_items_editor_closes()
+        Dim id As Integer = NewItem("DocKept")
+        f.Exec("INSERT Items (DepotID,Item,WKN,CurID,Hide,Skip,ExcludeFromExport) SELECT DepotID,'DocOther','WDocOther',0,0,0,0 FROM Items WHERE ID=" & id)
+        Dim other As Integer = CInt(f.Scalar("SELECT MAX(ID) FROM Items"))
+        f.Ui(Sub() f.Form.Fill_Tables())
+        f.SelectDepot(CInt(f.Scalar("SELECT DepotID FROM Items WHERE ID=" & id)))
+        Edit(id, Sub(dlg)
+                     ChooseType(dlg, 7)
+                     CType(M(dlg, "TextEdit2"), DevExpress.XtraEditors.TextEdit).Text = "Kept"
+                     CType(M(dlg, "MemoExEdit1"), DevExpress.XtraEditors.MemoExEdit).EditValue = "Hold"
+                     Press(dlg, "SimpleButton18")
+                 End Sub)
+        Edit(other, Sub(dlg)
+                    End Sub)
+        f.FocusItem(id)
+        Dim count As Object = Nothing
+        f.Ui(Sub() count = CType(f.Member("GridView1"), DevExpress.XtraGrid.Views.Grid.GridView).GetFocusedRowCellValue(f.Member("colDocs1")))
+        Assert.Equal(1, CInt(count))
+    End Sub
+
+    <Fact>
     Public Sub Link_is_uploaded_and_the_document_deleted()
         Dim id As Integer = NewItem("DocLink")
         Dim count As Integer
