@@ -1292,14 +1292,19 @@ Namespace DevExpress.XtraGrid.Views.Base
             Dim c = ColumnAt(e.ColumnIndex)
             If c Is Nothing Then Return
             Dim buttons = CellButtons(c)
+            Dim text = TryCast(e.FormattedValue, String)
+            ' Mono's text cell draws "&" as a mnemonic: it is given the text with each "&" doubled.
+            Dim prefixed = text IsNot Nothing AndAlso text.Contains("&") AndAlso TypeOf dgv(e.ColumnIndex, e.RowIndex) Is DataGridViewTextBoxCell
+            If buttons Is Nothing AndAlso Not prefixed Then Return
+            Dim shown = If(prefixed, New DataGridViewCellPaintingEventArgs(dgv, e.Graphics, e.ClipBounds, e.CellBounds, e.RowIndex, e.ColumnIndex, e.State, e.Value, text.Replace("&", "&&"), e.ErrorText, e.CellStyle, e.AdvancedBorderStyle, e.PaintParts), e)
+            shown.Paint(e.ClipBounds, DataGridViewPaintParts.All)
+            e.Handled = True
             If buttons Is Nothing Then Return
-            e.Paint(e.ClipBounds, DataGridViewPaintParts.All)
             Dim rects = ButtonRects(c, e.CellBounds, buttons.Count)
             For i = 0 To buttons.Count - 1
                 ControlPaint.DrawButton(e.Graphics, rects(i), If(buttons(i).Enabled, ButtonState.Normal, ButtonState.Inactive))
                 TextRenderer.DrawText(e.Graphics, buttons(i).GlyphText, dgv.Font, rects(i), SystemColors.ControlText, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter)
             Next
-            e.Handled = True
         End Sub
 
         Private Sub Grid_CellMouseClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs)
@@ -1570,12 +1575,12 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         ''' <summary>Shows the new-item row again (after the added row was stored or dropped). Mono's
         ''' DataView reports a stored new row as added once more, and its grid then shows it twice:
-        ''' the grid reads its rows again.</summary>
+        ''' the grid reads its rows again, its current cell kept on the focus.</summary>
         Private Sub RestoreNewItemRow()
             If dgv Is Nothing OrElse dgv.AllowUserToAddRows Then Return
             Dim show = Sub()
                            If dataView Is Nothing Then Return
-                           If dgv.Rows.Count <> dataView.Count AndAlso dgv.BindingContext IsNot Nothing Then DirectCast(dgv.BindingContext(dataView), CurrencyManager).Refresh()
+                           If dgv.Rows.Count <> dataView.Count AndAlso dgv.BindingContext IsNot Nothing Then BeginDataChange() : DirectCast(dgv.BindingContext(dataView), CurrencyManager).Refresh()
                            dgv.AllowUserToAddRows = AllowNewRows AndAlso _optionsBehavior.Editable AndAlso dataView.AllowNew
                        End Sub
             If dgv.IsHandleCreated Then dgv.BeginInvoke(show) Else show()

@@ -238,6 +238,23 @@ Public Class ItemTests
     End Sub
 
     <Fact>
+    Public Sub Click_on_another_row_after_a_new_transaction_keeps_the_clicked_cell()
+        Dim id As Integer = NewItem("Clicked")
+        f.Exec("INSERT Trans (ID,TransDate,Type,Shares,Price,Fee) VALUES (" & id & ",'20240102 10:00:00',1,5,10,1)")
+        Edit(id, Sub(dlg)
+                     Page(dlg, 3)
+                     Dim cells As DataGridView = StartFixture.Grids(M(dlg, "GridControl2")).First()
+                     Dim shares As Integer = StartFixture.Column(cells, M(dlg, "colShares"))
+                     StartFixture.Click(cells, shares, cells.NewRowIndex)
+                     cells.BeginEdit(True)
+                     cells.EditingControl.Text = "8"
+                     StartFixture.Click(cells, shares, 0)
+                     Assert.Equal(shares, cells.CurrentCell.ColumnIndex)
+                     Assert.Equal(5.0, CDbl(cells.CurrentCell.Value))
+                 End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Untouched_new_quote_row_is_dropped_when_left_or_deleted()
         Dim id As Integer = NewItemWithQuotes("Untouched")
         Edit(id, Sub(dlg)
