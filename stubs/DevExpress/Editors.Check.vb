@@ -155,11 +155,13 @@ Namespace DevExpress.XtraEditors
             MyBase.ApplyProperties()
         End Sub
 
-        ''' <summary>Places the buttons in Properties.Columns columns (all in one row when 0).</summary>
+        ''' <summary>Places the buttons in Properties.Columns columns; 0 works them out from the size: one
+        ''' column when the editor is higher than wide, else as many as the widest caption leaves room for.</summary>
         Private Sub LayoutButtons()
             Dim n As Integer = panel.Controls.Count
             If n = 0 Then Return
-            Dim cols As Integer = If(Properties.Columns > 0, Properties.Columns, n)
+            Dim cols As Integer = Properties.Columns
+            If cols <= 0 Then cols = If(panel.ClientSize.Height > panel.ClientSize.Width, 1, Math.Max(1, Math.Min(n, (panel.ClientSize.Width - 4) \ panel.Controls.Cast(Of Control)().Max(Function(c) c.PreferredSize.Width))))
             Dim rows As Integer = CInt(Math.Ceiling(n / cols))
             Dim w As Integer = Math.Max(1, (panel.ClientSize.Width - 4) \ cols)
             Dim h As Integer = Math.Max(1, (panel.ClientSize.Height - 2) \ rows)

@@ -150,6 +150,7 @@ Namespace DevExpress.XtraTab
             End Get
             Set(ByVal value As XtraTabPage)
                 SelectedTab = value
+                RaisePageChanged()
             End Set
         End Property
 
@@ -159,6 +160,7 @@ Namespace DevExpress.XtraTab
             End Get
             Set(ByVal value As Integer)
                 SelectedIndex = value
+                RaisePageChanged()
             End Set
         End Property
 

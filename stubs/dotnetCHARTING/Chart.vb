@@ -36,6 +36,7 @@ Namespace dotnetCHARTING.WinForms
             Public Ticks As New List(Of Double)
             Public Minor As New List(Of Double)
             Public Format As String = "N0"
+            Public MinorFormat As String
 
             Public Function ToPx(ByVal v As Double, ByVal plot As Rectangle) As Single
                 Dim f0 As Double = If(Log, Math.Log10(Min), Min)
@@ -421,7 +422,7 @@ Namespace dotnetCHARTING.WinForms
                         If minorText <> "" Then
                             Dim h As Single = mf.GetHeight(g)
                             If labelYs.All(Function(ly) Math.Abs(ly - y) > h) Then
-                                Dim t As String = FillTemplate(minorText, Nothing, Nothing, v, ys.Format)
+                                Dim t As String = FillTemplate(minorText, Nothing, Nothing, v, If(ys.MinorFormat, ys.Format))
                                 Dim sz As SizeF = g.MeasureString(t, mf)
                                 g.DrawString(t, mf, minorBrush, plot.Left - sz.Width - 4, y - sz.Height / 2)
                                 labelYs.Add(y)
@@ -592,9 +593,19 @@ Namespace dotnetCHARTING.WinForms
                     If ys.Ticks.All(Function(t) Math.Abs(t - mv) > ms * 0.001) Then ys.Minor.Add(mv)
                     mv += ms
                 End While
+                ys.MinorFormat = StepFormat(ms)
             End If
-            ys.Format = "N" & Math.Max(0, Math.Min(6, CInt(Math.Ceiling(-Math.Log10(stp) - 0.000001))))
+            ys.Format = StepFormat(stp)
             Return ys
+        End Function
+
+        ''' <summary>The number format that writes every multiple of a step exactly (up to 6 decimals).</summary>
+        Private Shared Function StepFormat(ByVal stp As Double) As String
+            Dim d As Integer = 0
+            While d < 6 AndAlso Math.Abs(Math.Round(stp, d) - stp) > stp * 0.0001
+                d += 1
+            End While
+            Return "N" & d
         End Function
 
         Private Shared Function NiceStep(ByVal raw As Double) As Double

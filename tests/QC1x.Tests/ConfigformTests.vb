@@ -374,6 +374,19 @@ Public Class ConfigformTests
         Assert.Contains("CEXP=" & Format(42.5, "0.0000"), System.IO.File.ReadAllText(file))
     End Sub
 
+    <Fact>
+    Public Sub Clicking_the_Quicken_tab_after_Custom_1_was_loaded_saves_Quicken()
+        Config.exporttype = 1
+        Settings(Sub(cf)
+                     Ctl(cf, "XtraTabControl1").SelectedTabPageIndex = 3
+                     Application.DoEvents()
+                     Dim formats As TabControl = Ctl(cf, "XtraTabControl2")
+                     Dim r As Drawing.Rectangle = formats.GetTabRect(0)
+                     GetType(Control).GetMethod("OnMouseDown", Flags).Invoke(formats, New Object() {New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0)})
+                 End Sub)
+        Assert.Equal(0, Config.exporttype)
+    End Sub
+
     ' ---- Import ----
 
     Private Function ImportFile(ParamArray rows As String()) As String
