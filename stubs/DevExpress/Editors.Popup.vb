@@ -45,9 +45,14 @@ Namespace DevExpress.XtraEditors
                 dropDown = New ToolStripDropDown With {.Padding = Padding.Empty}
                 AddHandler dropDown.Closed, Sub(s, e)
                                                 ' Mono's drop-down keeps the keyboard after Close: it lets it go, and after a
-                                                ' pick or a key the editor takes the keys again (Up/Down step its value).
+                                                ' pick or a key the editor takes the keys again (Up/Down step its value); a
+                                                ' hidden one (a grid's in-place editor) gives them to its grid, also after a click.
                                                 GetType(ToolStrip).GetProperty("KeyboardActive", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)?.SetValue(dropDown, False)
-                                                If e.CloseReason = ToolStripDropDownCloseReason.CloseCalled OrElse e.CloseReason = ToolStripDropDownCloseReason.Keyboard Then Box.Focus()
+                                                If Not Visible Then
+                                                    If e.CloseReason <> ToolStripDropDownCloseReason.AppFocusChange Then Parent?.Focus()
+                                                ElseIf e.CloseReason = ToolStripDropDownCloseReason.CloseCalled OrElse e.CloseReason = ToolStripDropDownCloseReason.Keyboard Then
+                                                    Box.Focus()
+                                                End If
                                                 OnPopupClosed()
                                             End Sub
                 ' Mono's drop-down takes the arrow keys for its own items: they go to the list.

@@ -1383,6 +1383,13 @@ Namespace DevExpress.XtraGrid.Views.Base
             If choicesDropDown Is Nothing Then
                 choicesDropDown = New ToolStripDropDown() With {.Padding = Padding.Empty}
                 AddHandler dgv.Disposed, Sub(s, e) choicesDropDown.Dispose()
+                ' Mono's drop-down keeps the keyboard after Close: it lets it go, and after a pick or
+                ' a key the grid takes the keys again. Up/Down/Enter go to the list, not its items.
+                AddHandler choicesDropDown.Closed, Sub(s, e)
+                                                       GetType(ToolStrip).GetProperty("KeyboardActive", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)?.SetValue(choicesDropDown, False)
+                                                       If e.CloseReason = ToolStripDropDownCloseReason.CloseCalled OrElse e.CloseReason = ToolStripDropDownCloseReason.Keyboard Then dgv.Focus()
+                                                   End Sub
+                AddHandler choicesDropDown.PreviewKeyDown, Sub(s, e) e.IsInputKey = e.KeyCode = Keys.Up OrElse e.KeyCode = Keys.Down OrElse e.KeyCode = Keys.Enter
             End If
             Dim dd As ToolStripDropDown = choicesDropDown
             For Each old As ToolStripItem In dd.Items.Cast(Of ToolStripItem)().ToArray()
@@ -1690,6 +1697,15 @@ Namespace DevExpress.XtraGrid.Views.Base
                     End Try
                 End If
                 Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+            End Function
+
+            ''' <summary>Escape cancels an edit: Mono's grid leaves the focus on its hidden editor, so
+            ''' the grid takes it back.</summary>
+            Protected Overrides Function ProcessDataGridViewKey(ByVal e As KeyEventArgs) As Boolean
+                Dim cancel = e.KeyCode = Keys.Escape AndAlso IsCurrentCellInEditMode
+                Dim done = MyBase.ProcessDataGridViewKey(e)
+                If cancel Then Focus()
+                Return done
             End Function
 
             ''' <summary>Entering the new-item row: the view adds the row itself (Mono's grid, left

@@ -527,4 +527,40 @@ Public Class ItemTests
         Assert.Contains(q(631) & ": no address here", File.ReadAllText(Module1.file_Log))
     End Sub
 
+    <Fact>
+    Public Sub Type_picked_from_the_cell_list_gives_the_keys_back_to_the_grid()
+        Dim id As Integer = NewItem("Picked")
+        f.Exec("INSERT Trans (ID,TransDate,Type,Shares,Price,Fee) VALUES (" & id & ",'20240102 10:00:00',1,5,10,1)")
+        Dim focused As Boolean = False
+        Edit(id, Sub(dlg)
+                     Page(dlg, 3)
+                     Dim cells As DataGridView = StartFixture.Grids(M(dlg, "GridControl2")).First()
+                     cells.CurrentCell = cells(StartFixture.Column(cells, M(dlg, "colType")), 0)
+                     cells.BeginEdit(True)
+                     Dim dropDown As ToolStripDropDown = GetType(DevExpress.XtraGrid.Views.Base.ColumnView).GetField("choicesDropDown", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Grid(dlg, "GridView3"))
+                     Dim list As ListBox = CType(dropDown.Items(0), ToolStripControlHost).Control
+                     list.SelectedIndex = 1
+                     GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(list, {EventArgs.Empty})
+                     Application.DoEvents()
+                     focused = cells.Focused
+                 End Sub)
+        Assert.True(focused)
+    End Sub
+
+    <Fact>
+    Public Sub Escape_in_a_cell_gives_the_keys_back_to_the_grid()
+        Dim id As Integer = NewItemWithQuotes("Escaped")
+        Dim focused As Boolean = False
+        Edit(id, Sub(dlg)
+                     Page(dlg, 4)
+                     Dim cells As DataGridView = StartFixture.Grids(M(dlg, "GridControl1")).First()
+                     cells.CurrentCell = cells(StartFixture.Column(cells, M(dlg, "colQuote")), 0)
+                     cells.BeginEdit(True)
+                     cells.EditingControl.Text = "50"
+                     StartFixture.Key(cells, Keys.Escape)
+                     focused = cells.Focused
+                 End Sub)
+        Assert.True(focused)
+    End Sub
+
 End Class

@@ -690,6 +690,22 @@ Public Class StartJobsTests
         Assert.Equal(1, CType(f.Member("GridView6"), DevExpress.XtraGrid.Views.Grid.GridView).RowCount)
     End Sub
 
+    <Fact>
+    Public Sub Documents_popup_closed_gives_the_keys_back_to_the_grid()
+        ShowNewItem("Closed")
+        Dim focused As Boolean = False
+        f.Ui(Sub()
+                 Dim view As DevExpress.XtraGrid.Views.Grid.GridView = f.Member("GridView1")
+                 Dim grid As DataGridView = StartFixture.Grids(view.GridControl).First()
+                 StartFixture.Click(grid, grid.Columns("colDocs1").Index, view.FocusedRowHandle)
+                 ' Escape closes the drop-down.
+                 CType(CType(f.Member("PopupContainerControl1"), Control).Parent, ToolStripDropDown).Close(ToolStripDropDownCloseReason.Keyboard)
+                 Application.DoEvents()
+                 focused = grid.Focused
+             End Sub)
+        Assert.True(focused)
+    End Sub
+
     ' ---- Server editor and ticker ----
 
     <Fact>
