@@ -1383,11 +1383,11 @@ Namespace DevExpress.XtraGrid.Views.Base
             If choicesDropDown Is Nothing Then
                 choicesDropDown = New ToolStripDropDown() With {.Padding = Padding.Empty}
                 AddHandler dgv.Disposed, Sub(s, e) choicesDropDown.Dispose()
-                ' Mono's drop-down keeps the keyboard after Close: it lets it go, and after a pick or
-                ' a key the grid takes the keys again. Up/Down/Enter go to the list, not its items.
+                ' Mono's drop-down keeps the keyboard after Close: it lets it go, and after a pick, a
+                ' key or a click the grid takes the keys again. Up/Down/Enter go to the list, not its items.
                 AddHandler choicesDropDown.Closed, Sub(s, e)
                                                        GetType(ToolStrip).GetProperty("KeyboardActive", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)?.SetValue(choicesDropDown, False)
-                                                       If e.CloseReason = ToolStripDropDownCloseReason.CloseCalled OrElse e.CloseReason = ToolStripDropDownCloseReason.Keyboard Then dgv.Focus()
+                                                       If e.CloseReason <> ToolStripDropDownCloseReason.AppFocusChange Then dgv.Focus()
                                                    End Sub
                 AddHandler choicesDropDown.PreviewKeyDown, Sub(s, e) e.IsInputKey = e.KeyCode = Keys.Up OrElse e.KeyCode = Keys.Down OrElse e.KeyCode = Keys.Enter
             End If
