@@ -1701,9 +1701,9 @@ Namespace DevExpress.XtraGrid.Views.Base
 
             ''' <summary>Escape cancels an edit: Mono's grid leaves the focus on its hidden editor, so
             ''' the grid takes it back.</summary>
-            Protected Overrides Function ProcessDataGridViewKey(ByVal e As KeyEventArgs) As Boolean
-                Dim cancel = e.KeyCode = Keys.Escape AndAlso IsCurrentCellInEditMode
-                Dim done = MyBase.ProcessDataGridViewKey(e)
+            Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean
+                Dim cancel = keyData = Keys.Escape AndAlso IsCurrentCellInEditMode
+                Dim done = MyBase.ProcessDialogKey(keyData)
                 If cancel Then Focus()
                 Return done
             End Function

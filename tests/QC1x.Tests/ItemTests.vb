@@ -557,7 +557,8 @@ Public Class ItemTests
                      cells.CurrentCell = cells(StartFixture.Column(cells, M(dlg, "colQuote")), 0)
                      cells.BeginEdit(True)
                      cells.EditingControl.Text = "50"
-                     StartFixture.Key(cells, Keys.Escape)
+                     ' The editor gets the key first and hands it to the grid.
+                     GetType(Control).GetMethod("ProcessDialogKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(cells.EditingControl, {Keys.Escape})
                      focused = cells.Focused
                  End Sub)
         Assert.True(focused)
