@@ -20,11 +20,18 @@ runner=$(ls -d "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2
 classes=$(sed -n 's/^Public Class \([A-Za-z]*Tests\)$/QC1x.Tests.\1/p' tests/QC1x.Tests/*.vb)
 status=0
 # A class passes when the runner finished it with no failed test: Mono's Windows Forms may crash in
-# a finalizer while the test domain unloads after the last test, which loses the runner's summary.
+# a finalizer, or keep failing on a disposed form, while the test domain unloads after the last test,
+# which loses the runner's summary; a run that finished is stopped after a minute.
 log=$(mktemp)
 for c in $classes; do
   timeout 900 xvfb-run -a mono "$runner/xunit.console.exe" tests/QC1x.Tests/bin/Debug/net48/QC1x.Tests.dll \
-    -parallel none -noshadow -class "$c" 2>&1 | tee "$log" || true
+    -parallel none -noshadow -class "$c" > "$log" 2>&1 &
+  run=$!
+  tail -n +1 -f --pid=$run "$log" &
+  until ! kill -0 $run 2>/dev/null || grep -q 'Finished: ' "$log"; do sleep 2; done
+  for i in $(seq 30); do kill -0 $run 2>/dev/null || break; sleep 2; done
+  kill -- -$run 2>/dev/null || true   # timeout leads its own process group
+  wait || true
   if grep -q '\[FAIL\]' "$log" || ! grep -q 'Finished: ' "$log"; then status=1; echo "FAILED: $c"; fi
 done
 rm -f "$log"
