@@ -13,8 +13,7 @@ Partial Public Class Item
 
     ''' <summary>
     ''' Transactions, history and items are written back first. Only after that does the main window
-    ''' get every item's documents back, reload the item by Index and redraw the chart, so both see
-    ''' the edited values.
+    ''' reload the item by Index and redraw the chart, so both see the edited values.
     ''' </summary>
     Private Sub Item_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         UpdateTrans()
