@@ -130,6 +130,9 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private clearCurrentRequested As Boolean
         Private columnsDirty As Boolean = True
         Private pendingEdit As DataRowView
+        ' The row the new-item row added (StartNewRow) until it is stored or dropped: Mono's grid
+        ' ends its edit when a value is refused, which puts it into the table early.
+        Private startedRow As DataRow
         Private parseOverride As Object
         Private parseOverrideCell As Point = New Point(-1, -1)
         Private popupEditor As DevExpress.XtraEditors.PopupContainerEdit
@@ -468,6 +471,10 @@ Namespace DevExpress.XtraGrid.Views.Base
             If e.ListChangedType = ListChangedType.ItemAdded AndAlso IsDataRow(e.NewIndex) AndAlso dataView(e.NewIndex).IsNew Then
                 SetFocus(e.NewIndex)
                 RaiseEvent InitNewRow(Me, New DevExpress.XtraGrid.Views.Grid.InitNewRowEventArgs(e.NewIndex))
+            ElseIf e.ListChangedType = ListChangedType.ItemAdded AndAlso IsDataRow(e.NewIndex) AndAlso dataView(e.NewIndex).Row Is startedRow AndAlso dgv IsNot Nothing AndAlso dgv.IsHandleCreated Then
+                ' A refused value put the started row into the table: Mono's grid shows it once more
+                ' at its end, hidden until the row is stored or dropped (RestoreNewItemRow).
+                dgv.BeginInvoke(Sub() If dgv.Rows.Count > dataView.Count Then dgv.Rows(dgv.Rows.Count - 1).Visible = False)
             End If
             InvalidateFooter()
         End Sub
@@ -1495,12 +1502,11 @@ Namespace DevExpress.XtraGrid.Views.Base
             If syncing OrElse Not IsDataRow(row) Then Return True
             If dgv.IsCurrentCellInEditMode AndAlso Not dgv.EndEdit() Then Return False
             Dim drv = dataView(row)
-            If drv IsNot pendingEdit AndAlso Not drv.IsNew Then Return True
+            If drv IsNot pendingEdit AndAlso Not drv.IsNew AndAlso drv.Row IsNot startedRow Then Return True
             Dim targetRow = If(IsDataRow(target), dataView(target).Row, Nothing)
             dgv.CurrentCell = Nothing
             If drv IsNot pendingEdit Then
-                drv.CancelEdit()
-                RestoreNewItemRow()
+                DropRow(drv)
             ElseIf Not CommitRow(drv, row) Then
                 Return False
             End If
@@ -1514,6 +1520,9 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Function
 
         Private Sub Grid_Leave(ByVal sender As Object, ByVal e As EventArgs)
+            ' Still editing: the grid refused the value when it was left.
+            If dgv.IsCurrentCellInEditMode Then dgv.CancelRefusedEdit()
+            DropUntouchedStartedRow()
             If pendingEdit Is Nothing Then Return
             For i = 0 To DataRowCount - 1
                 If dataView(i) Is pendingEdit Then CommitRow(pendingEdit, i) : Return
@@ -1536,6 +1545,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             End If
             If rowIndex < dgv.Rows.Count Then dgv.Rows(rowIndex).ErrorText = ""
             pendingEdit = Nothing
+            If drv.Row Is startedRow Then startedRow = Nothing
             Try
                 drv.EndEdit()
             Catch ex As Exception
@@ -1551,12 +1561,16 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         Private Sub Grid_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
             OnKeyDown(e)
-            If e.Handled OrElse e.KeyCode <> Keys.Escape OrElse dgv.IsCurrentCellInEditMode OrElse pendingEdit Is Nothing Then Return
-            ' Escape on an edited row gives the row back its stored values.
-            Dim drv = pendingEdit
+            If Not e.Handled AndAlso e.KeyCode = Keys.Escape AndAlso Not dgv.IsCurrentCellInEditMode Then CancelRowEdit()
+        End Sub
+
+        ''' <summary>Escape on a row that is not in a cell edit gives an edited row back its stored
+        ''' values; the started row is dropped.</summary>
+        Friend Sub CancelRowEdit()
+            Dim drv = If(pendingEdit, StartedRowInTable())
+            If drv Is Nothing Then Return
             pendingEdit = Nothing
-            drv.CancelEdit()
-            RestoreNewItemRow()
+            DropRow(drv)
             If dgv.CurrentRow IsNot Nothing Then dgv.CurrentRow.ErrorText = ""
             dgv.Invalidate()
         End Sub
@@ -1572,7 +1586,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             Finally
                 syncing = False
             End Try
-            dataView.AddNew()
+            startedRow = dataView.AddNew().Row
             Dim h = dataView.Count - 1
             If h < dgv.Rows.Count AndAlso col < dgv.Columns.Count Then dgv.CurrentCell = dgv(col, h)
             ' The grid stands on the focus: the move back to it that the added row asked for would
@@ -1592,6 +1606,31 @@ Namespace DevExpress.XtraGrid.Views.Base
                        End Sub
             If dgv.IsHandleCreated Then dgv.BeginInvoke(show) Else show()
         End Sub
+
+        ''' <summary>Escape or leaving an untouched row: its edit is cancelled; the row the new-item
+        ''' row started is dropped, also when it already went into the table.</summary>
+        Private Sub DropRow(ByVal drv As DataRowView)
+            drv.CancelEdit()
+            If drv.Row Is startedRow Then
+                startedRow = Nothing
+                If drv.Row.RowState = DataRowState.Added Then drv.Row.Delete()
+            End If
+            RestoreNewItemRow()
+        End Sub
+
+        ''' <summary>Escape ended a refused value: the started row, untouched, goes as a new row goes.</summary>
+        Friend Sub DropUntouchedStartedRow()
+            If pendingEdit Is Nothing AndAlso StartedRowInTable() IsNot Nothing Then DropRow(StartedRowInTable())
+        End Sub
+
+        ''' <summary>The started row once a refused value put it into the table (else Nothing).</summary>
+        Private Function StartedRowInTable() As DataRowView
+            If startedRow Is Nothing OrElse startedRow.RowState <> DataRowState.Added Then Return Nothing
+            For i = 0 To DataRowCount - 1
+                If dataView(i).Row Is startedRow Then Return dataView(i)
+            Next
+            Return Nothing
+        End Function
 
         Private Sub Grid_DataError(ByVal sender As Object, ByVal e As DataGridViewDataErrorEventArgs)
             e.ThrowException = False
@@ -1705,13 +1744,46 @@ Namespace DevExpress.XtraGrid.Views.Base
             End Function
 
             ''' <summary>Escape cancels an edit: Mono's grid leaves the focus on its hidden editor, so
-            ''' the grid takes it back.</summary>
+            ''' the grid takes it back. Escape on a row not in a cell edit cancels the row's edit.</summary>
             Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean
                 Dim cancel = keyData = Keys.Escape AndAlso IsCurrentCellInEditMode
+                ' Before the form sees the key (its KeyPreview may close it and store the rows).
+                If keyData = Keys.Escape AndAlso Not cancel Then owner.CancelRowEdit()
                 Dim done = MyBase.ProcessDialogKey(keyData)
-                If cancel Then Focus()
+                If cancel Then
+                    CancelRefusedEdit()
+                    owner.DropUntouchedStartedRow()
+                    Focus()
+                End If
                 Return done
             End Function
+
+            ''' <summary>Ends an edit whose value the grid refused (Escape, or the grid left with it):
+            ''' the cell's value and its error go.</summary>
+            Friend Sub CancelRefusedEdit()
+                If IsCurrentCellInEditMode Then CancelEdit()
+                If CurrentCell IsNot Nothing Then CurrentCell.ErrorText = ""
+                HideErrorTip()
+            End Sub
+
+            ''' <summary>Enter moves to the next row only from an edited cell (it ends the edit); on a
+            ''' row that is not edited it is left to the view's KeyDown (the main grid opens its item).</summary>
+            Protected Overrides Function ProcessDataGridViewKey(ByVal e As KeyEventArgs) As Boolean
+                If e.KeyData = Keys.Enter AndAlso Not IsCurrentCellInEditMode Then Return True
+                Return MyBase.ProcessDataGridViewKey(e)
+            End Function
+
+            ''' <summary>Mono's grid shows a cell's error in a tooltip of its own, which stays on screen
+            ''' when the error goes or the grid's window is destroyed (its dialog closed) while it shows.</summary>
+            Private Sub HideErrorTip()
+                Dim tip = TryCast(GetType(DataGridView).GetField("tooltip_window", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)?.GetValue(Me), ToolTip)
+                If tip IsNot Nothing Then tip.Hide(Me)
+            End Sub
+
+            Protected Overrides Sub OnHandleDestroyed(ByVal e As EventArgs)
+                HideErrorTip()
+                MyBase.OnHandleDestroyed(e)
+            End Sub
 
             ''' <summary>Entering the new-item row: the view adds the row itself (Mono's grid, left
             ''' to itself, adds a bound row twice and stores the first one empty). While the grid has

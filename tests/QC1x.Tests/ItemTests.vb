@@ -255,6 +255,26 @@ Public Class ItemTests
     End Sub
 
     <Fact>
+    Public Sub Refused_date_in_a_new_transaction_then_a_click_on_another_row_stores_nothing()
+        Dim id As Integer = NewItem("Refused")
+        f.Exec("INSERT Trans (ID,TransDate,Type,Shares,Price,Fee) VALUES (" & id & ",'20240102 10:00:00',1,5,10,1)")
+        Edit(id, Sub(dlg)
+                     Page(dlg, 3)
+                     Dim cells As DataGridView = StartFixture.Grids(M(dlg, "GridControl2")).First()
+                     Dim dates As Integer = StartFixture.Column(cells, M(dlg, "colTransDate"))
+                     StartFixture.Click(cells, dates, cells.NewRowIndex)
+                     cells.BeginEdit(True)
+                     cells.EditingControl.Text = "32.13.2024"
+                     StartFixture.Click(cells, dates, 0)
+                     Assert.Equal(2, cells.Rows.GetRowCount(DataGridViewElementStates.Visible))
+                     GetType(Control).GetMethod("ProcessDialogKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(cells.EditingControl, {Keys.Escape})
+                     Application.DoEvents()
+                     Assert.Equal(1, Grid(dlg, "GridView3").DataRowCount)
+                 End Sub)
+        Assert.Equal(1, CInt(f.Scalar("SELECT COUNT(*) FROM Trans WHERE ID=" & id)))
+    End Sub
+
+    <Fact>
     Public Sub Untouched_new_quote_row_is_dropped_when_left_or_deleted()
         Dim id As Integer = NewItemWithQuotes("Untouched")
         Edit(id, Sub(dlg)

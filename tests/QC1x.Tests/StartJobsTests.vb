@@ -671,6 +671,31 @@ Public Class StartJobsTests
     End Sub
 
     <Fact>
+    Public Sub Enter_opens_the_focused_item_and_its_row_stays_focused()
+        Dim d As Integer = NewDepot("Entered")
+        Dim id As Integer = NewItem(d, "EnterA")
+        NewItem(d, "EnterB")
+        f.SelectDepot(d)
+        f.FocusItem(id)
+        Config.KeyClick = False
+        Dim opened As Boolean = False
+        f.Answer = Sub(dlg As Form)
+                       opened = opened OrElse TypeOf dlg Is Item
+                       dlg.Close()
+                   End Sub
+        Dim view As DevExpress.XtraGrid.Views.Grid.GridView = f.Member("GridView1")
+        f.Ui(Sub()
+                 Dim grid As DataGridView = StartFixture.Grids(view.GridControl).First()
+                 grid.Focus()
+                 GetType(DataGridView).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, {New KeyEventArgs(Keys.Enter)})
+                 Application.DoEvents()
+             End Sub)
+        f.Answer = Nothing
+        Assert.True(opened)
+        Assert.Equal(id, CInt(view.GetRowCellValue(view.FocusedRowHandle, view.Columns("ID"))))
+    End Sub
+
+    <Fact>
     Public Sub Documents_cell_opens_the_popup_with_the_items_documents()
         Dim id As Integer = ShowNewItem("Papers")
         f.Exec("INSERT Docs (DocDate,ID,Name,FileName,FileType) VALUES ('20240102 10:00:00'," & id & ",'Report','report.txt',1)")
