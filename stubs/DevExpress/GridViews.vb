@@ -1561,7 +1561,6 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         Private Sub Grid_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
             OnKeyDown(e)
-            If Not e.Handled AndAlso e.KeyCode = Keys.Escape AndAlso Not dgv.IsCurrentCellInEditMode Then CancelRowEdit()
         End Sub
 
         ''' <summary>Escape on a row that is not in a cell edit gives an edited row back its stored
@@ -1618,7 +1617,8 @@ Namespace DevExpress.XtraGrid.Views.Base
             RestoreNewItemRow()
         End Sub
 
-        ''' <summary>Escape ended a refused value: the started row, untouched, goes as a new row goes.</summary>
+        ''' <summary>After a refused value ended (Escape, or the grid left with it): the started row,
+        ''' untouched, is dropped as an untouched new row is.</summary>
         Friend Sub DropUntouchedStartedRow()
             If pendingEdit Is Nothing AndAlso StartedRowInTable() IsNot Nothing Then DropRow(StartedRowInTable())
         End Sub
