@@ -134,6 +134,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         ' ends its edit when a value is refused, which puts it into the table early.
         Private startedRow As DataRow
         Private parseOverride As Object
+        Private textRefused As Boolean
         Private parseOverrideCell As Point = New Point(-1, -1)
         Private popupEditor As DevExpress.XtraEditors.PopupContainerEdit
         Private columnMenu As ContextMenuStrip
@@ -1061,7 +1062,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             AddHandler dgv.CellMouseClick, AddressOf Grid_CellMouseClick
             AddHandler dgv.CellBeginEdit, AddressOf Grid_CellBeginEdit
             AddHandler dgv.CellValidating, AddressOf Grid_CellValidating
-            AddHandler dgv.CellParsing, AddressOf Grid_CellParsing
             AddHandler dgv.CellValueChanged, AddressOf Grid_CellValueChanged
             AddHandler dgv.Leave, AddressOf Grid_Leave
             AddHandler dgv.DataError, AddressOf Grid_DataError
@@ -1128,7 +1128,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                     If bound AndAlso (TypeOf c.ColumnEdit Is RepositoryItemCheckEdit OrElse (c.ColumnEdit Is Nothing AndAlso dc.DataType Is GetType(Boolean))) Then
                         gc = New DataGridViewCheckBoxColumn()
                     Else
-                        gc = New DataGridViewTextBoxColumn()
+                        gc = New DataGridViewTextBoxColumn() With {.CellTemplate = New ViewTextCell()}
                     End If
                     gc.Tag = c
                     gc.Name = If(c.Name <> "", c.Name, c.FieldName)
@@ -1340,6 +1340,8 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Sub
 
         Private Sub Grid_CellBeginEdit(ByVal sender As Object, ByVal e As DataGridViewCellCancelEventArgs)
+            ' The row's edit begins: its stored values come back when it is cancelled (DropRow).
+            If IsDataRow(e.RowIndex) AndAlso Not dataView(e.RowIndex).IsNew Then dataView(e.RowIndex).BeginEdit()
             Dim c = ColumnAt(e.ColumnIndex)
             If c Is Nothing OrElse c.ColumnEdit Is Nothing Then Return
             Dim item = c.ColumnEdit
@@ -1447,21 +1449,42 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Sub
 
         Private Sub Grid_CellValidating(ByVal sender As Object, ByVal e As DataGridViewCellValidatingEventArgs)
-            If syncing OrElse Not dgv.IsCurrentCellInEditMode Then Return
-            Dim args As New BaseContainerValidateEditorEventArgs(e.FormattedValue)
-            RaiseEvent ValidatingEditor(Me, args)
-            If Not args.Valid OrElse args.Cancel Then
+            ' A text cell's text was validated before it was parsed (ParseEditedText).
+            If TypeOf dgv.CurrentCell Is ViewTextCell Then
+                e.Cancel = textRefused
+            ElseIf Not ValidEdit(e.ColumnIndex, e.RowIndex, e.FormattedValue) Then
                 e.Cancel = True
-                Dim iv As New InvalidValueExceptionEventArgs(args.ErrorText, e.FormattedValue)
-                RaiseEvent InvalidValueException(Me, iv)
-                If iv.ExceptionMode = ExceptionMode.DisplayError Then dgv(e.ColumnIndex, e.RowIndex).ErrorText = iv.ErrorText
-                Return
-            End If
-            dgv(e.ColumnIndex, e.RowIndex).ErrorText = ""
-            If Not Object.Equals(args.Value, e.FormattedValue) Then
-                parseOverride = args.Value : parseOverrideCell = New Point(e.ColumnIndex, e.RowIndex)
             End If
         End Sub
+
+        ''' <summary>The edited value goes through ValidatingEditor, which may refuse it or give it
+        ''' another value (CellParsing then takes that one).</summary>
+        Private Function ValidEdit(ByVal column As Integer, ByVal row As Integer, ByVal value As Object) As Boolean
+            If syncing OrElse Not dgv.IsCurrentCellInEditMode Then Return True
+            Dim args As New BaseContainerValidateEditorEventArgs(value)
+            RaiseEvent ValidatingEditor(Me, args)
+            If Not args.Valid OrElse args.Cancel Then
+                Dim iv As New InvalidValueExceptionEventArgs(args.ErrorText, value)
+                RaiseEvent InvalidValueException(Me, iv)
+                If iv.ExceptionMode = ExceptionMode.DisplayError Then dgv(column, row).ErrorText = iv.ErrorText
+                Return False
+            End If
+            dgv(column, row).ErrorText = ""
+            If Not Object.Equals(args.Value, value) Then
+                parseOverride = args.Value : parseOverrideCell = New Point(column, row)
+            End If
+            Return True
+        End Function
+
+        ''' <summary>Mono's grid parses an edited text before it raises CellValidating (with the
+        ''' parsed value) and raises no CellParsing: a text cell gives its text here, where it is
+        ''' validated as typed and then parsed. A refused text is left unparsed.</summary>
+        Friend Function ParseEditedText(ByVal cell As DataGridViewCell, ByVal text As Object, ByVal style As DataGridViewCellStyle) As DataGridViewCellParsingEventArgs
+            Dim e As New DataGridViewCellParsingEventArgs(cell.RowIndex, cell.ColumnIndex, text, cell.ValueType, style)
+            textRefused = Not ValidEdit(cell.ColumnIndex, cell.RowIndex, text)
+            If textRefused Then e.ParsingApplied = True Else Grid_CellParsing(dgv, e)
+            Return e
+        End Function
 
         Private Sub Grid_CellParsing(ByVal sender As Object, ByVal e As DataGridViewCellParsingEventArgs)
             If parseOverrideCell = New Point(e.ColumnIndex, e.RowIndex) Then
@@ -1519,7 +1542,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             Return target >= 0
         End Function
 
-        Private Sub Grid_Leave(ByVal sender As Object, ByVal e As EventArgs)
+        Friend Sub Grid_Leave(ByVal sender As Object, ByVal e As EventArgs)
             ' Still editing: the grid refused the value when it was left.
             If dgv.IsCurrentCellInEditMode Then dgv.CancelRefusedEdit()
             DropUntouchedStartedRow()
@@ -1566,7 +1589,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         ''' <summary>Escape on a row that is not in a cell edit gives an edited row back its stored
         ''' values; the started row is dropped.</summary>
         Friend Sub CancelRowEdit()
-            Dim drv = If(pendingEdit, StartedRowInTable())
+            Dim drv = If(pendingEdit, StartedRowView())
             If drv Is Nothing Then Return
             pendingEdit = Nothing
             DropRow(drv)
@@ -1620,12 +1643,12 @@ Namespace DevExpress.XtraGrid.Views.Base
         ''' <summary>After a refused value ended (Escape, or the grid left with it): the started row,
         ''' untouched, is dropped as an untouched new row is.</summary>
         Friend Sub DropUntouchedStartedRow()
-            If pendingEdit Is Nothing AndAlso StartedRowInTable() IsNot Nothing Then DropRow(StartedRowInTable())
+            If pendingEdit Is Nothing AndAlso StartedRowView() IsNot Nothing Then DropRow(StartedRowView())
         End Sub
 
-        ''' <summary>The started row once a refused value put it into the table (else Nothing).</summary>
-        Private Function StartedRowInTable() As DataRowView
-            If startedRow Is Nothing OrElse startedRow.RowState <> DataRowState.Added Then Return Nothing
+        ''' <summary>The started row, still new or put into the table by a refused value (else Nothing).</summary>
+        Private Function StartedRowView() As DataRowView
+            If startedRow Is Nothing Then Return Nothing
             For i = 0 To DataRowCount - 1
                 If dataView(i).Row Is startedRow Then Return dataView(i)
             Next
@@ -1722,7 +1745,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private Class ViewGrid
             Inherits DataGridView
 
-            Private ReadOnly owner As ColumnView
+            Friend ReadOnly owner As ColumnView
             Private leaving As Boolean
 
             Public Sub New(ByVal owner As ColumnView)
@@ -1732,16 +1755,55 @@ Namespace DevExpress.XtraGrid.Views.Base
 
             ''' <summary>A move to another row leaves the row first (the view's LeaveRow).</summary>
             Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, ByVal setAnchorCellAddress As Boolean, ByVal validateCurrentCell As Boolean, ByVal throughMouseClick As Boolean) As Boolean
-                If Not leaving AndAlso CurrentCell IsNot Nothing AndAlso rowIndex >= 0 AndAlso rowIndex <> CurrentCell.RowIndex Then
-                    leaving = True
-                    Try
-                        If Not owner.LeaveRow(CurrentCell.RowIndex, rowIndex, columnIndex) Then Return False
-                    Finally
-                        leaving = False
-                    End Try
-                End If
-                Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+                Try
+                    If Not leaving AndAlso CurrentCell IsNot Nothing AndAlso rowIndex >= 0 AndAlso rowIndex <> CurrentCell.RowIndex Then
+                        leaving = True
+                        Try
+                            If Not owner.LeaveRow(CurrentCell.RowIndex, rowIndex, columnIndex) Then Return False
+                        Finally
+                            leaving = False
+                        End Try
+                    End If
+                    Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+                Catch ex As DataException
+                    KeepRefusedValue()
+                    Return False
+                End Try
             End Function
+
+            ''' <summary>Mono's grid, when it refuses a value, ends the current edit of its data, which
+            ''' adds the started row to the table: a row the table refuses (a required column empty)
+            ''' throws there. The value stays refused in its editor, as when that edit ends.</summary>
+            Private Sub KeepRefusedValue()
+                If EditingControl IsNot Nothing Then EditingControl.Focus()
+            End Sub
+
+            Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+                Try
+                    MyBase.OnMouseDown(e)
+                Catch ex As DataException
+                    KeepRefusedValue()
+                End Try
+            End Sub
+
+            ''' <summary>Left while editing: the edit ends and Mono's grid destroys its editor, which
+            ''' has the focus, while the focus moves on, so that no control has it (keys reach
+            ''' nothing and a click gives it back to none): the control it moved to takes it once it
+            ''' moved. Left with a refused value that the table refused too, the grid's Leave (which
+            ''' cancels it) is raised all the same.</summary>
+            Protected Overrides Sub OnLeave(ByVal e As EventArgs)
+                If IsCurrentCellInEditMode Then BeginInvoke(New MethodInvoker(AddressOf FocusActiveControl))
+                Try
+                    MyBase.OnLeave(e)
+                Catch ex As DataException
+                    owner.Grid_Leave(Me, e)
+                End Try
+            End Sub
+
+            Private Sub FocusActiveControl()
+                Dim active = If(FindForm() Is Nothing, Nothing, FindForm().ActiveControl)
+                If active IsNot Nothing AndAlso Not active.ContainsFocus Then active.Focus()
+            End Sub
 
             ''' <summary>Escape cancels an edit: Mono's grid leaves the focus on its hidden editor, so
             ''' the grid takes it back. Escape on a row not in a cell edit cancels the row's edit.</summary>
@@ -1770,7 +1832,12 @@ Namespace DevExpress.XtraGrid.Views.Base
             ''' row that is not edited it is left to the view's KeyDown (the main grid opens its item).</summary>
             Protected Overrides Function ProcessDataGridViewKey(ByVal e As KeyEventArgs) As Boolean
                 If e.KeyData = Keys.Enter AndAlso Not IsCurrentCellInEditMode Then Return True
-                Return MyBase.ProcessDataGridViewKey(e)
+                Try
+                    Return MyBase.ProcessDataGridViewKey(e)
+                Catch ex As DataException
+                    KeepRefusedValue()
+                    Return True
+                End Try
             End Function
 
             ''' <summary>Mono's grid shows a cell's error in a tooltip of its own, which stays on screen
@@ -1793,6 +1860,18 @@ Namespace DevExpress.XtraGrid.Views.Base
             Protected Overrides Sub OnUserAddedRow(ByVal e As DataGridViewRowEventArgs)
                 If e.Row.Index = owner.DataRowCount Then owner.StartNewRow()
             End Sub
+        End Class
+
+        ''' <summary>A text cell of a view: its edited text is validated and parsed by the view
+        ''' (ParseEditedText) before Mono's grid parses it.</summary>
+        Private Class ViewTextCell
+            Inherits DataGridViewTextBoxCell
+
+            Public Overrides Function ParseFormattedValue(ByVal formattedValue As Object, ByVal cellStyle As DataGridViewCellStyle, ByVal formattedValueTypeConverter As TypeConverter, ByVal valueTypeConverter As TypeConverter) As Object
+                Dim e = DirectCast(DataGridView, ViewGrid).owner.ParseEditedText(Me, formattedValue, cellStyle)
+                If e.ParsingApplied Then Return e.Value
+                Return MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter)
+            End Function
         End Class
 
         Private Class FooterPanel

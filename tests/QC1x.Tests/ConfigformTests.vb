@@ -85,6 +85,17 @@ Public Class ConfigformTests
         Return -1
     End Function
 
+    ''' <summary>Shows the currency's rate history (the currencies page, its rates tab); its grid.</summary>
+    Private Shared Function RateGrid(cf As Configform, currency As String) As DataGridView
+        Ctl(cf, "XtraTabControl1").SelectedTabPageIndex = 2
+        Dim v6 As GridView = Ctl(cf, "GridView6")
+        v6.FocusedRowHandle = RowOf(v6, Ctl(cf, "colCurrency1"), currency)
+        Dim rates As TabControl = CType(Ctl(cf, "CurrenciesGridControl1"), Control).Controls.OfType(Of TabControl)().First()
+        rates.SelectedIndex = rates.TabCount - 1
+        Application.DoEvents()
+        Return StartFixture.Grids(rates.SelectedTab).First()
+    End Function
+
     Private Function NewDepot(name As String) As Integer
         Dim pos As Integer = CInt(f.Scalar("SELECT COUNT(*) FROM Depots")) + 1
         f.Exec("INSERT Depots (DepotName,Pos) VALUES ('" & name & "'," & pos & ")")
@@ -164,17 +175,31 @@ Public Class ConfigformTests
         Dim cur As Integer = CInt(f.Scalar("SELECT CurID FROM Currencies WHERE Currency='NZD'"))
         f.Exec("INSERT INTO CurHist (CurID,QuoteDate,Quote) VALUES (" & cur & ",'20000101 00:00:00',0.6)")
         Settings(Sub(cf)
-                     Ctl(cf, "XtraTabControl1").SelectedTabPageIndex = 2
-                     Dim v6 As GridView = Ctl(cf, "GridView6")
-                     v6.FocusedRowHandle = RowOf(v6, Ctl(cf, "colCurrency1"), "NZD")
-                     Dim rates As TabControl = CType(Ctl(cf, "CurrenciesGridControl1"), Control).Controls.OfType(Of TabControl)().First()
-                     rates.SelectedIndex = rates.TabCount - 1
-                     Application.DoEvents()
-                     Dim grid As DataGridView = StartFixture.Grids(rates.SelectedTab).First()
+                     Dim grid As DataGridView = RateGrid(cf, "NZD")
                      grid.CurrentCell = grid(StartFixture.Column(grid, Ctl(cf, "colQuoteDate")), grid.NewRowIndex)
                      StartFixture.TypeRow(grid, Format(#6/1/2020#, "d"), (0.85).ToString())
                  End Sub)
         Assert.Equal(0.85, CDbl(f.Scalar("SELECT Quote FROM CurHist WHERE CurID=" & cur & " AND QuoteDate='20200601 00:00:00'")))
+    End Sub
+
+    <Fact>
+    Public Sub Refused_date_in_a_new_rate_then_a_click_on_the_rate_above_stores_nothing()
+        f.Exec("INSERT Currencies (Currency,Symbol) VALUES ('SEK','SEK')")
+        Dim cur As Integer = CInt(f.Scalar("SELECT CurID FROM Currencies WHERE Currency='SEK'"))
+        f.Exec("INSERT INTO CurHist (CurID,QuoteDate,Quote) VALUES (" & cur & ",'20000101 00:00:00',0.1)")
+        Settings(Sub(cf)
+                     Dim grid As DataGridView = RateGrid(cf, "SEK")
+                     Dim dates As Integer = StartFixture.Column(grid, Ctl(cf, "colQuoteDate"))
+                     StartFixture.Click(grid, dates, grid.NewRowIndex)
+                     grid.BeginEdit(True)
+                     grid.EditingControl.Text = "32.13.2026"
+                     ' The rate has no date: the table refuses the row that the refused value would end.
+                     StartFixture.Click(grid, dates, 0)
+                     GetType(Control).GetMethod("ProcessDialogKey", Flags).Invoke(grid.EditingControl, New Object() {Keys.Escape})
+                     Application.DoEvents()
+                     Assert.Equal(1, grid.NewRowIndex)
+                 End Sub)
+        Assert.Equal(1, CInt(f.Scalar("SELECT COUNT(*) FROM CurHist WHERE CurID=" & cur)))
     End Sub
 
     <Fact>

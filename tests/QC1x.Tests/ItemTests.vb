@@ -275,6 +275,80 @@ Public Class ItemTests
     End Sub
 
     <Fact>
+    Public Sub Cleared_price_is_stored_empty_and_a_cleared_date_is_refused_by_the_row_check()
+        Dim id As Integer = NewItem("Cleared")
+        f.Exec("INSERT Trans (ID,TransDate,Type,Shares,Price,Fee) VALUES (" & id & ",'20240102 10:00:00',1,5,10,1)")
+        Edit(id, Sub(dlg)
+                     Page(dlg, 3)
+                     Dim cells As DataGridView = StartFixture.Grids(M(dlg, "GridControl2")).First()
+                     Dim dates As Integer = StartFixture.Column(cells, M(dlg, "colTransDate"))
+                     cells.CurrentCell = cells(StartFixture.Column(cells, M(dlg, "colPrice")), 0)
+                     cells.BeginEdit(True)
+                     cells.EditingControl.Text = ""
+                     StartFixture.Click(cells, dates, cells.NewRowIndex)
+                     cells.BeginEdit(True)
+                     cells.EditingControl.Text = ""
+                     StartFixture.Click(cells, dates, 0)
+                     Assert.Equal(1, cells.CurrentCell.RowIndex)
+                     Assert.Equal(q(602), cells.CurrentRow.ErrorText)
+                 End Sub)
+        Assert.Equal(1, CInt(f.Scalar("SELECT COUNT(*) FROM Trans WHERE ID=" & id & " AND Price IS NULL")))
+        Assert.Equal(1, CInt(f.Scalar("SELECT COUNT(*) FROM Trans WHERE ID=" & id)))
+    End Sub
+
+    <Fact>
+    Public Sub Escape_on_an_edited_transaction_gives_its_stored_value_back()
+        Dim id As Integer = NewItem("Restored")
+        f.Exec("INSERT Trans (ID,TransDate,Type,Shares,Price,Fee) VALUES (" & id & ",'20240102 10:00:00',1,5,10,1)")
+        f.Exec("INSERT Trans (ID,TransDate,Type,Shares,Price,Fee) VALUES (" & id & ",'20240103 10:00:00',1,6,11,1)")
+        Dim shares As Object = Nothing
+        Edit(id, Sub(dlg)
+                     Page(dlg, 3)
+                     Dim cells As DataGridView = StartFixture.Grids(M(dlg, "GridControl2")).First()
+                     Dim view = Grid(dlg, "GridView3")
+                     Dim row As Integer = If(CDbl(view.GetRowCellValue(0, "Shares")) = 6, 0, 1)
+                     ' The row the grid did not start on: its edit begins with the click.
+                     StartFixture.Click(cells, StartFixture.Column(cells, M(dlg, "colShares")), 1 - row)
+                     StartFixture.Click(cells, StartFixture.Column(cells, M(dlg, "colShares")), row)
+                     cells.BeginEdit(True)
+                     cells.EditingControl.Text = "7"
+                     StartFixture.Key(cells, Keys.Tab)
+                     GetType(Control).GetMethod("ProcessDialogKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(cells, {Keys.Escape})
+                     shares = view.GetRowCellValue(row, "Shares")
+                 End Sub)
+        Assert.Equal(6.0, CDbl(shares))
+        Assert.Equal(6.0, CDbl(f.Scalar("SELECT Shares FROM Trans WHERE ID=" & id & " AND TransDate='20240103 10:00:00'")))
+    End Sub
+
+    <Fact>
+    Public Sub Quote_typed_after_Tab_off_the_last_cell_of_the_row_before_is_stored()
+        Dim id As Integer = NewItem("Tabbed")
+        Dim focused As Boolean = False
+        Edit(id, Sub(dlg)
+                     Page(dlg, 4)
+                     Dim cells As DataGridView = StartFixture.Grids(M(dlg, "GridControl1")).First()
+                     Dim dates As Integer = StartFixture.Column(cells, M(dlg, "colQuoteDate"))
+                     cells.Focus()
+                     cells.CurrentCell = cells(dates, cells.NewRowIndex)
+                     Dim texts As String() = {Format(#4/2/2024#, "d"), "160", "12345", "158", "160", "158", "161"}
+                     For i As Integer = 0 To texts.Length - 1
+                         If i > 0 Then StartFixture.Key(cells, Keys.Tab)
+                         cells.BeginEdit(True)
+                         cells.EditingControl.Text = texts(i)
+                         cells.EditingControl.Focus()
+                     Next
+                     ' Tab off High, the last cell: the editor hands the key on and the dialog moves the focus.
+                     GetType(Control).GetMethod("ProcessDialogKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(cells.EditingControl, {Keys.Tab})
+                     Application.DoEvents()
+                     focused = dlg.ActiveControl.ContainsFocus
+                     cells.CurrentCell = cells(dates, cells.NewRowIndex)
+                     StartFixture.TypeRow(cells, Format(#4/3/2024#, "d"), "161")
+                 End Sub)
+        Assert.True(focused)
+        Assert.Equal(2, CInt(f.Scalar("SELECT COUNT(*) FROM Hist WHERE ID=" & id)))
+    End Sub
+
+    <Fact>
     Public Sub Untouched_new_quote_row_is_dropped_when_left_or_deleted()
         Dim id As Integer = NewItemWithQuotes("Untouched")
         Edit(id, Sub(dlg)
