@@ -34,6 +34,8 @@ Partial Public Class Chart
 
         Dim PrevFirstTransDate As Element
         Dim PrevTransDate As New Element
+        ' Factor used when the stored custom series were last converted into the benchmark scale.
+        Static BenchFactor As Double
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -340,9 +342,13 @@ Partial Public Class Chart
                     End If
 
                 End If
+            Catch ex As Exception
+                LogExc(ex)
+            End Try
 
-                ' This step sits inside the Aroon handler, so an exception in the Aroon code above
-                ' skips both the reset and the redraw of custom series.
+            ' This step has its own handler, so an exception in the Aroon code above does not
+            ' skip the reset or the redraw of custom series.
+            Try
                 If ResetChart Then
                     ElementCount = 0
                     customSeriesCount = 0
@@ -371,6 +377,7 @@ Partial Public Class Chart
                                 End If
                             Next
                         Next
+                        BenchFactor = Factor
                         BenchmarkingDone = True
                     ElseIf IndexBenchmark <= 0 And BenchmarkingDone Then
                         For Each customSeriesDate As Series In customSeriescollection
@@ -380,7 +387,7 @@ Partial Public Class Chart
                                     ' 50 / 100 = 60.
                                     tempElement.YValue = tempElement.YValue + 100
                                 End If
-                                tempElement.YValue = tempElement.YValue * Factor / 100
+                                tempElement.YValue = tempElement.YValue * BenchFactor / 100
                             Next
                         Next
 
@@ -563,6 +570,7 @@ SkipSB:
                     End If
                 End If
             Catch ex As Exception
+                LogExc(ex)
             End Try
 
             Try
@@ -584,6 +592,7 @@ SkipSB:
                     End If
                 End If
             Catch ex As Exception
+                LogExc(ex)
             End Try
 
             Try
@@ -605,6 +614,7 @@ SkipSB:
                     End If
                 End If
             Catch ex As Exception
+                LogExc(ex)
             End Try
 
             Try
@@ -626,6 +636,7 @@ SkipSB:
                     End If
                 End If
             Catch ex As Exception
+                LogExc(ex)
             End Try
 
 
@@ -655,6 +666,7 @@ SkipSB:
                     End If
                 End If
             Catch ex As Exception
+                LogExc(ex)
             End Try
 
             Try
@@ -693,7 +705,7 @@ SkipSB:
             LogExc(ex)
         End Try
 
-        Me.Cursor = Cursors.AppStarting
+        Me.Cursor = Cursors.Default
 
     End Sub
 #End Region
