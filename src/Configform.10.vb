@@ -39,13 +39,13 @@ Partial Public Class Configform
                 connection.Open()
 
                 If depotcs = 0 Then
-                    ' Both bounds are strict comparisons, so a row stamped exactly 00:00:00 on the
-                    ' start day or 23:59:59 on the end day is kept.
-                    com0.CommandText = "DELETE FROM " + "Hist" + " WHERE QuoteDate >'" + Format(DateEdit5.DateTime, "yyyyMMdd 00:00:00") + "' AND QuoteDate <'" + Format(DateEdit6.DateTime, "yyyyMMdd 23:59:59") + "'"
+                    ' The range covers the whole start day through the whole end day, up to
+                    ' midnight of the following day.
+                    com0.CommandText = "DELETE FROM " + "Hist" + " WHERE QuoteDate >='" + Format(DateEdit5.DateTime, "yyyyMMdd 00:00:00") + "' AND QuoteDate <'" + Format(DateEdit6.DateTime.AddDays(1), "yyyyMMdd 00:00:00") + "'"
                 Else
                     ' The subquery limits deletion to quotes whose item belongs to the chosen
                     ' depot.
-                    com0.CommandText = "DELETE FROM " + "Hist" + " WHERE QuoteDate >'" + Format(DateEdit5.DateTime, "yyyyMMdd 00:00:00") + "' AND QuoteDate <'" + Format(DateEdit6.DateTime, "yyyyMMdd 23:59:59") + "'" + " AND (ID IN (SELECT ID FROM Items WHERE DepotID = " + CStr(depotcs) + "))"
+                    com0.CommandText = "DELETE FROM " + "Hist" + " WHERE QuoteDate >='" + Format(DateEdit5.DateTime, "yyyyMMdd 00:00:00") + "' AND QuoteDate <'" + Format(DateEdit6.DateTime.AddDays(1), "yyyyMMdd 00:00:00") + "'" + " AND (ID IN (SELECT ID FROM Items WHERE DepotID = " + CStr(depotcs) + "))"
                 End If
 
                 ' k is the number of rows removed, and it is written to the log.
