@@ -212,7 +212,7 @@ Partial Public Class Configform
                 lastdate = reader.Item(1)
             Catch ex As Exception
             Finally
-                reader.Close()
+                If reader IsNot Nothing Then reader.Close()
                 cnn.Close()
             End Try
             Try
@@ -319,10 +319,12 @@ Partial Public Class Configform
             If i > 0 Then Subs.Log(i.ToString & " " & q(187) & ": " & q(269))
         Catch ex As SqlException
 
-            ' 2601 is SQL Server's duplicate key error on a unique index. Only that case is
-            ' reported here; the table is reloaded only for non-SQL exceptions.
+            ' 2601 is SQL Server's duplicate key error on a unique index. That case gets its own
+            ' message and other SQL errors are logged; the table is reloaded only for non-SQL exceptions.
             If ex.Number = 2601 Then
                 LogErr(q(589))
+            Else
+                LogExc(ex)
             End If
 
         Catch ex2 As Exception
@@ -672,6 +674,8 @@ err:
                 Catch ex2 As Exception
                     LogExc(ex2)
                 End Try
+            Else
+                LogExc(ex)
             End If
         Catch ex3 As Exception
             LogExc(ex3)
