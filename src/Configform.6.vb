@@ -101,7 +101,7 @@ Partial Public Class Configform
             ' tabs.
             Line_Input = Replace(Line_Input, vbTab, " ")
             RichTextBox3.Text = Line_Input
-            RichTextBox3.SelectionStart = 1
+            RichTextBox3.SelectionStart = 0
             RichTextBox3.SelectionLength = Len(Line_Input)
             RichTextBox3.SelectionColor = System.Drawing.Color.Black
 
@@ -346,7 +346,9 @@ Partial Public Class Configform
                 Else
                     ' Literal parts are compared after Trim. On a mismatch the position does not
                     ' move and no error is raised.
-                    If Trim(Format_Parts(i)) = Mid(Line_Input, Position_match, Len(Trim(Format_Parts(i)))) Then
+                    If Trim(Format_Parts(i)) = "" Then
+                        Position_match = Position_match + Len(Format_Parts(i))
+                    ElseIf Trim(Format_Parts(i)) = Mid(Line_Input, Position_match, Len(Trim(Format_Parts(i)))) Then
 
                         RichTextBox3.SelectionStart = Position_match - 1
                         RichTextBox3.SelectionLength = Len(Trim(Format_Parts(i)))
