@@ -91,7 +91,7 @@ Partial Public Class Item
             ' Starts at 1 because row 0 is already counted as BMV.
             For i = 1 To I_QCDataset.Trans.Rows.Count - 1
                 CF = CF + I_QCDataset.Trans.Item(i).Total
-                Dim d As Double = (diff - DateDiff(DateInterval.Day, d1, I_QCDataset.Trans.Item(i).TransDate)) / diff
+                Dim d As Double = (diff - DateDiff(DateInterval.Day, d0, I_QCDataset.Trans.Item(i).TransDate)) / diff
                 Summe = Summe + I_QCDataset.Trans.Item(i).Total * d
             Next
 
