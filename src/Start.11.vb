@@ -225,26 +225,32 @@ Partial Public Class Start
 
         ' Late-bound FileSystemObject. GetBaseName strips folder and extension, so
         ' "C:\data\Main.qci" names the depot "Main".
-        obj = CreateObject("Scripting.FileSystemObject")
+        Try
+            obj = CreateObject("Scripting.FileSystemObject")
 
-        connection.Open()
+            connection.Open()
 
-        Command.CommandText = "SELECT COUNT(DepotID) FROM Depots"
-        i = Command.ExecuteScalar
+            Command.CommandText = "SELECT COUNT(DepotID) FROM Depots"
+            i = Command.ExecuteScalar
 
-        ' The new depot goes after the existing ones, assuming Pos runs 1..count as Reset_DepotPos
-        ' leaves it.
-        Command.CommandText = "INSERT Depots (DepotName, Pos) VALUES (@DepotName, " & i + 1 & " )"
-        Command.Parameters.AddWithValue("@DepotName", obj.GetBaseName(OpenFileDialog1.FileName))
-        i = Command.ExecuteNonQuery()
-        LogSQL(i, Command.CommandText)
+            ' The new depot goes after the existing ones, assuming Pos runs 1..count as Reset_DepotPos
+            ' leaves it.
+            Command.CommandText = "INSERT Depots (DepotName, Pos) VALUES (@DepotName, " & i + 1 & " )"
+            Command.Parameters.AddWithValue("@DepotName", obj.GetBaseName(OpenFileDialog1.FileName))
+            i = Command.ExecuteNonQuery()
+            LogSQL(i, Command.CommandText)
 
-        ' Depot names need not be unique, so the highest DepotID with this name is taken as the
-        ' row just inserted.
-        Command.CommandText = "Select DepotID from Depots Where DepotName=@DepotName ORDER BY DepotID DESC"
-        Command.Parameters.Clear()
-        Command.Parameters.AddWithValue("@DepotName", obj.GetBaseName(OpenFileDialog1.FileName))
-        depotid = Command.ExecuteScalar
+            ' Depot names need not be unique, so the highest DepotID with this name is taken as the
+            ' row just inserted.
+            Command.CommandText = "Select DepotID from Depots Where DepotName=@DepotName ORDER BY DepotID DESC"
+            Command.Parameters.Clear()
+            Command.Parameters.AddWithValue("@DepotName", obj.GetBaseName(OpenFileDialog1.FileName))
+            depotid = Command.ExecuteScalar
+        Catch ex As Exception
+            LogExc(ex)
+            connection.Close()
+            GoTo Done
+        End Try
 
         connection.Close()
         DepotsTableAdapter.Fill(QCDataSet.Depots)
