@@ -21,6 +21,7 @@ Partial Public Class Start
         Dim tmpe() As String
         Dim count As Integer
         Dim Start, Tpos As Short
+        Dim Failed As Boolean
 
         Dim row As QCDataSet.ServersRow
         L = ""
@@ -29,14 +30,14 @@ Partial Public Class Start
         tmpe = Split(L, vbLf, -1, CompareMethod.Text)
         count = tmpe.GetUpperBound(0)
         If tmpe(0) = Config.LastServerUpdate Then Exit Sub
-        Config.LastServerUpdate = tmpe(0)
-        Subs.save_Configfile()
         For a = 1 To tmpe.GetUpperBound(0)
             L = tmpe(a)
             If Mid(L, 1, 1) = ":" Then
                 count = InStr(2, L, ":", CompareMethod.Text)
                 If count = 0 Then Continue For
+                Err.Clear()
                 Zid = Mid(L, 2, count - 2)
+                If Err.Number <> 0 Then Failed = True : Continue For
                 row = QCDataSet.Servers.Select("ZID=" & Zid)(0) : SqlCmd.CommandText = "SELECT * FROM Servers WHERE ZID=" & Zid
                 conn.Open() : count = 0 : count = If(SqlCmd.ExecuteScalar Is Nothing, 0, 1) : conn.Close()
                 If count = 0 Then         ' neue Zeile in Serverliste eintragen
@@ -44,6 +45,7 @@ Partial Public Class Start
                     conn.Open() : count = SqlCmd.ExecuteNonQuery() : conn.Close()
                 End If
 
+                Err.Clear()
                 SqlCmd.Parameters.Clear()
                 SqlCmd.CommandText = "UPDATE Servers SET "
                 Start = 1
@@ -239,16 +241,22 @@ Partial Public Class Start
                 SqlCmd.CommandText = SqlCmd.CommandText & "Low_Number=" & CInt(Mid(L, Start, Tpos - Start)) & ""
 
                 Start = Tpos + 2
-                If Mid(L, Start, 2) <> "__" Then
+                If Mid(L, Start, 2) <> "__" Or Err.Number <> 0 Then
                     LogErr(q(167))
+                    Failed = True
                 Else
                     SqlCmd.CommandText = SqlCmd.CommandText & " WHERE ZID=" & Zid
                     conn.Open() : count = SqlCmd.ExecuteNonQuery() : conn.Close()
+                    If Err.Number <> 0 Then Failed = True
                     Log(q(120) & " " & Servers & " " & q(168))
                     LogSQL(count, SqlCmd.CommandText)
                 End If
             End If
         Next
+        If Not Failed Then
+            Config.LastServerUpdate = tmpe(0)
+            Subs.save_Configfile()
+        End If
     End Sub
 
     Private Function SqlParam(ByVal cmd As SqlClient.SqlCommand, ByVal value As String) As String
