@@ -101,6 +101,9 @@ Partial Public Class Start
                 "WHERE (ID =" & ID & ") AND (QuoteDate IN (SELECT MAX(QuoteDate) FROM Hist AS Hist_1 WHERE(ID =" & ID & ") GROUP BY CONVERT(char(8), QuoteDate, 112))) "
             cmd.ExecuteNonQuery()
 
+            Dim tx As SqlTransaction = cn.BeginTransaction()
+            cmd.Transaction = tx
+
 
             ' Items vorhanden
             ' vorhandene Intraday-Daten löschen
@@ -115,6 +118,8 @@ Partial Public Class Start
                 End If
             Catch err1 As Exception
                 LogExc(err1)
+                tx.Rollback()
+                Return
             End Try
 
             Try
@@ -127,10 +132,13 @@ Partial Public Class Start
                 End If
             Catch err2 As Exception
                 LogExc(err2)
+                tx.Rollback()
+                Return
             End Try
 
             cmd.CommandText = "if exists (select * from sysobjects where name = 'TempTable') drop table TempTable"                                           'Tabelle löschen
             cmd.ExecuteNonQuery()
+            tx.Commit()
 
             ' Anz is rows deleted and Anz2 is rows reinserted, so the difference is what was
             ' removed. Example: 500 deleted and 20 reinserted logs 480.

@@ -47,4 +47,6 @@ End Class
 '       attaches the file if given (under the catalog's name, or the file's name) and returns the database name; throws SqlServerException 4060 when the database is unknown
 '   Public Function Execute(ByVal s As Session, ByVal sql As String, ByVal params As IList(Of SqlParam)) As List(Of StatementResult)
 '       runs a batch; one StatementResult per statement that the client sees (DONE token), a failed statement carries its Error
+'   Public Sub Transaction(ByVal s As Session, ByVal request As String)
+'       BEGIN, COMMIT or ROLLBACK of the session's local transaction; COMMIT and ROLLBACK do nothing when it has none
 ' It is thread safe: the server calls it from several connections at once.

@@ -27,6 +27,8 @@ Public Class Engine
     Private ReadOnly Config As New Dictionary(Of String, Integer())(StringComparer.OrdinalIgnoreCase)   ' name -> {config_value, run_value}
     Private ReadOnly Conns As New Dictionary(Of String, SqliteConnection)(StringComparer.OrdinalIgnoreCase)
     Private MasterConn As SqliteConnection
+    Private TxSession As Session      ' the session whose local transaction is open; other sessions wait for its end
+    Private TxDatabase As String
 
     Public Sub New(ByVal dataFolder As String)
         Me.DataFolder = Path.GetFullPath(dataFolder)
@@ -188,6 +190,9 @@ Public Class Engine
 
     Public Function Execute(ByVal s As Session, ByVal sql As String, ByVal params As IList(Of SqlParam)) As List(Of StatementResult)
         SyncLock Lock
+            Do While TxSession IsNot Nothing AndAlso TxSession IsNot s
+                Threading.Monitor.Wait(Lock)
+            Loop
             Dim results As New List(Of StatementResult)
             Dim parser As New TSql160Parser(True)
             Dim errs As IList(Of ParseError) = Nothing
@@ -219,6 +224,25 @@ Public Class Engine
             Return results
         End SyncLock
     End Function
+
+    ''' <summary>A local transaction (SqlConnection.BeginTransaction) runs as a SQLite transaction on the
+    ''' session's database.</summary>
+    Public Sub Transaction(ByVal s As Session, ByVal request As String)
+        SyncLock Lock
+            If request = "BEGIN" Then
+                Do While TxSession IsNot Nothing AndAlso TxSession IsNot s
+                    Threading.Monitor.Wait(Lock)
+                Loop
+                Exec(ConnFor(s.Database), "BEGIN")
+                TxSession = s
+                TxDatabase = s.Database
+            ElseIf TxSession Is s Then
+                TxSession = Nothing
+                Threading.Monitor.PulseAll(Lock)
+                Exec(ConnFor(TxDatabase), request)
+            End If
+        End SyncLock
+    End Sub
 
     Private Shared Function TokenNear(ByVal sql As String, ByVal offset As Integer) As String
         If offset < 0 OrElse offset >= sql.Length Then Return ""

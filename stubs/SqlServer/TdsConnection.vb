@@ -1,5 +1,5 @@
 ' Stand-in for SQL Server Express: one client connection (TDS packets, PRELOGIN, LOGIN7, SQL_BATCH,
-' RPC sp_executesql, ATTENTION) handed to the T-SQL engine.
+' RPC sp_executesql, ATTENTION, transaction manager requests) handed to the T-SQL engine.
 
 Public Class TdsConnection
 
@@ -9,6 +9,7 @@ Public Class TdsConnection
     Private packetSize As Integer = 4096
     Private ReadOnly session As New Session
     Private loginDatabase As String = "master"
+    Private transactionId As Long
 
     Sub New(ByVal server As TdsServer, ByVal stream As IO.Stream, ByVal spid As Integer)
         Me.server = server
@@ -23,6 +24,7 @@ Public Class TdsConnection
                 Dim msg As Byte() = ReadMessage(type, status)
                 If msg Is Nothing Then Exit Do
                 If (status And &H18) <> 0 Then   ' RESETCONNECTION / RESETCONNECTIONSKIPTRAN of a pooled connection
+                    server.Engine.Transaction(session, "ROLLBACK")
                     session.Database = loginDatabase
                     session.LastIdentity = DBNull.Value
                 End If
@@ -31,6 +33,7 @@ Public Class TdsConnection
                     Case 16 : Send(Login(msg))
                     Case 1 : Send(Batch(msg))
                     Case 3 : Send(Rpc(msg))
+                    Case 14 : Send(TransactionRequest(msg))
                     Case 6
                         Dim w As New TdsWriter
                         w.Done(&HFD, &H20, 0, 0)   ' DONE_ATTN: the attention is acknowledged
@@ -43,6 +46,7 @@ Public Class TdsConnection
         Catch ex As Exception
             Console.Error.WriteLine("connection " & spid & ": " & ex.ToString())
         Finally
+            server.Engine.Transaction(session, "ROLLBACK")
             stream.Dispose()
         End Try
     End Sub
@@ -164,6 +168,30 @@ Public Class TdsConnection
         Dim w As New TdsWriter
         Dim failed As Boolean
         Results(w, r.Unicode((msg.Length - r.Pos) \ 2), New List(Of SqlParam), &HFD, failed)
+        Return w
+    End Function
+
+    ''' <summary>Transaction manager request: 5 begins a local transaction (ENVCHANGE 8 gives its
+    ''' descriptor), 7 commits it (ENVCHANGE 9), 8 rolls it back (ENVCHANGE 10).</summary>
+    Private Function TransactionRequest(ByVal msg As Byte()) As TdsWriter
+        Dim request As Integer = SkipHeaders(msg).U16()
+        Dim w As New TdsWriter
+        Dim kinds As New Dictionary(Of Integer, String) From {{5, "BEGIN"}, {7, "COMMIT"}, {8, "ROLLBACK"}}
+        Try
+            If Not kinds.ContainsKey(request) Then Throw New SqlServerException(50000, "Transaction request " & request & " is not supported.")
+            server.Engine.Transaction(session, kinds(request))
+        Catch ex As Exception
+            w.Message(&HAA, 50000, 1, 16, ex.Message)
+            w.Done(&HFD, 2, 0, 0)
+            Return w
+        End Try
+        If request = 5 Then
+            transactionId += 1
+            w.EnvChangeBinary(8, BitConverter.GetBytes(transactionId), New Byte() {})
+        Else
+            w.EnvChangeBinary(If(request = 7, 9, 10), New Byte() {}, BitConverter.GetBytes(transactionId))
+        End If
+        w.Done(&HFD, 0, 0, 0)
         Return w
     End Function
 
