@@ -84,6 +84,7 @@ Partial Public Class Start
                 End If
                 ' Disabled categories are skipped by advancing again.
                 If Config.Ticker(TickerType) = False Then
+                    increase_Ticker = True
                     GoTo 198
                 End If
 
