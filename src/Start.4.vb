@@ -37,10 +37,10 @@ Partial Public Class Start
                 XML = Replace(XML, "ÃŸ", "ß") : XML = Replace(XML, "Ãœ", "Ü") : XML = Replace(XML, "Ã–", "Ö") : XML = Replace(XML, "Ã„", "Ä")
                 XML = Replace(XML, "Ã¶", "ö") : XML = Replace(XML, "Ã¤", "ä") : XML = Replace(XML, "Ã¼", "ü")
 
-                ' CDATA must be removed before "[[", because "<![CDATA[" only contains "[[" once
+                ' CDATA must be removed before "<![[", because "<![CDATA[" only becomes "<![[" once
                 ' the word is gone. Dropping CR/LF lets the tag searches below match across line
                 ' breaks.
-                XML = Replace(XML, vbCr, "") : XML = Replace(XML, vbLf, "") : XML = Replace(XML, "CDATA", "") : XML = Replace(XML, "[[", "") : XML = Replace(XML, "]]", "")
+                XML = Replace(XML, vbCr, "") : XML = Replace(XML, vbLf, "") : XML = Replace(XML, "CDATA", "") : XML = Replace(XML, "<![[", "") : XML = Replace(XML, "]]>", "")
 
                 start = InStr(1, XML, "<channel>")
                 If start = 0 Then GoTo err
@@ -80,6 +80,7 @@ Partial Public Class Start
                         TickerText(p, i, 0) = ""
                         TickerText(p, i, 1) = "" : TickerText(p, i, 2) = ""
                     Else
+                        TickerText(p, i, 0) = "" : TickerText(p, i, 1) = "" : TickerText(p, i, 2) = ""
                         link = InStr(pubh, XML, "<title>")
                         ' A title, link or date that is missing or lies past this item's "</item>"
                         ' skips straight to the next item.
