@@ -173,7 +173,9 @@ Partial Public Class Start
                 ' The two points sit at the visible start and end with the same Y value, which
                 ' draws a flat line at the price paid.
                 ToDay1.XDateTime = Start_Date
-                ToDay1.YValue = QCDataSet.QCview.FindById(ID).Paid
+                If Not QCDataSet.QCview.FindById(ID) Is Nothing Then
+                    ToDay1.YValue = QCDataSet.QCview.FindById(ID).Paid
+                End If
                 Series_Cost.Elements.Add(ToDay1)
                 ToDay2.XDateTime = End_Date
                 ToDay2.YValue = ToDay1.YValue
@@ -306,6 +308,9 @@ END_SL_SB:
                     Chart1.YAxis.Maximum = Double.NaN
                 End If
             Catch ex As Exception
+                LogExc(ex)
+                Chart1.YAxis.Minimum = Double.NaN
+                Chart1.YAxis.Maximum = Double.NaN
             End Try
 
             Chart1.RefreshChart()
