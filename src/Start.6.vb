@@ -404,6 +404,8 @@ Partial Public Class Start
                 LogExc(sqlExc)
             Catch exc As Exception
                 LogExc(exc)
+            Finally
+                cnErzeugen.Close()
             End Try
             ' This runs whether or not creation succeeded, so the stored last server update is
             ' cleared either way.
@@ -412,11 +414,12 @@ Partial Public Class Start
 
             Check_Servers()
             ' Tables are refilled even when DBok is False. Errors are not raised, because the
-            ' outer Catch swallows everything.
+            ' outer Catch logs and swallows everything.
             Fill_Tables()
             ' Logged only after a complete rebuild.
             If DBok Then Log(q(174)) ' new DB generated
         Catch ex As Exception
+            LogExc(ex)
         End Try
     End Sub
 
