@@ -85,7 +85,7 @@ Partial Public Class Start
         Catch Excep As System.Exception
             LogExc(Excep)
         Finally
-            myData.Close()
+            If myData IsNot Nothing Then myData.Close()
         End Try
         myConnection.Close()
 
@@ -164,7 +164,7 @@ Partial Public Class Start
         Catch Excep As System.Exception
             LogExc(Excep)
         Finally
-            myData.Close()
+            If myData IsNot Nothing Then myData.Close()
         End Try
         myConnection.Close()
         ' Runs after the reload because column 20 has just overwritten APR with the stored value.
@@ -202,8 +202,8 @@ Partial Public Class Start
             ' With no transactions the Finally still runs and APR keeps its loaded value.
             If Not myData.HasRows Then Exit Try
             myData.Read()
-            ' If the first row has no amount, dateInt, valueinv and dMin stay zero, so every later
-            ' weight divides by zero.
+            ' If the first row has no amount, dateInt, valueinv and dMin stay zero, and APR keeps
+            ' its loaded value.
             If Not myData.IsDBNull(1) Then
                 dateInt = CDate(myData.GetValue(0))
                 ' A Type 3 row counts as the negated Price instead of Shares*Price+Fee. The loop
@@ -216,12 +216,13 @@ Partial Public Class Start
                 dMin = DateDiff(DateInterval.Day, dateInt, dateEnd)
                 totiempo = dMin / 365
             End If
+            If dMin = 0 Then Exit Try
             Do While myData.Read()
                 If Not myData.IsDBNull(1) Then
-                    ' DateDiff(Day, dateEnd, date) is negative for a past date, so subtracting it
-                    ' adds the days before now: with dMin 365 and a trade 100 days ago the weight
-                    ' is (365 + 100) / 365, about 1.27.
-                    Dim timeweight As Double = (dMin - DateDiff(DateInterval.Day, dateEnd, CDate(myData.GetValue(0)))) / dMin
+                    ' DateDiff(Day, dateInt, date) counts the days after the first trade, so the
+                    ' weight is the share of the span left: with dMin 365 and a trade 100 days ago
+                    ' the weight is 100 / 365, about 0.27.
+                    Dim timeweight As Double = (dMin - DateDiff(DateInterval.Day, dateInt, CDate(myData.GetValue(0)))) / dMin
                     If myData.GetValue(3) = 3 Then
                         i = -myData.GetValue(2)
                     Else
@@ -235,13 +236,13 @@ Partial Public Class Start
             ' the first flow plus the time-weighted later flows.
             i = (value0 - valueinv - valueCF) / (valueinv + sumTw)
             ' Annualises over the years since the first transaction: i = 0.21 over 2 years gives
-            ' (1.21 ^ 0.5 - 1) * 100 = 10. This is Double arithmetic, so a zero span or zero
-            ' capital yields Infinity or NaN rather than an exception.
+            ' (1.21 ^ 0.5 - 1) * 100 = 10. This is Double arithmetic, so zero capital yields
+            ' Infinity or NaN rather than an exception.
             rowi.APR = ((i + 1) ^ (1 / totiempo) - 1) * 100
         Catch Excep As System.Exception
             LogExc(Excep)
         Finally
-            If Not myData.IsClosed Then myData.Close()
+            If myData IsNot Nothing AndAlso Not myData.IsClosed Then myData.Close()
         End Try
         myConnection.Close()
     End Sub
