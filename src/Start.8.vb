@@ -99,7 +99,7 @@ Partial Public Class Start
                     ' the deleted one. Example: deleting tab 1 (Pos 2) from Pos 1,2,3,4 leaves Pos
                     ' 1,2,3.
                     cmd.CommandText = "Update Depots Set Pos=Pos-1 WHERE Pos>" & XtraTabControl1.SelectedTabPageIndex
-                    cmd.ExecuteNonQuery()
+                    If ret > 0 Then cmd.ExecuteNonQuery()
                 Catch ex As Exception
                     ' If the shift fails, all positions are renumbered instead, so Pos stays
                     ' without gaps.
