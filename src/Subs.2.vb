@@ -213,7 +213,9 @@ Partial Module Subs
 
         Dim s As String, z As String
         Dim suchstring As String
+        Err.Clear()
         FileOpen(fhandle, file_Ini, OpenMode.Input)
+        If Err.Number <> 0 Then Exit Sub
         'Einmal den Inhalt lesen in einen langen String lesen
         s = ""
         z = ""
@@ -221,6 +223,10 @@ Partial Module Subs
             s = LineInput(fhandle)
             z = z & s & "::"
         Loop
+        If Err.Number <> 0 Then
+            FileClose(fhandle)
+            Exit Sub
+        End If
 
         '        @@@@@@@@@ config.exportwerte
         suchstring = "exportfile="
