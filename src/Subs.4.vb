@@ -176,9 +176,10 @@ Partial Module Subs
 
             Catch ex As Exception
                 Log(ex.Message)
+                Exit Sub
             End Try
             Log(q(552) & ": " & actualbackup)
-            ' This runs even when the inner Catch above handled a BACKUP error.
+            ' This runs only when the BACKUP statement succeeded.
             Config.Backup_Last = d
             save_Configfile()
         Catch ex As Exception
@@ -189,6 +190,7 @@ Partial Module Subs
     End Sub
     Public Sub QCrestore()
         Dim result As Integer
+        Dim restored As Boolean = False
 
         ' Connects to master, because the target database is taken offline and replaced during the
         ' restore.
@@ -245,6 +247,7 @@ Partial Module Subs
             command.Parameters.AddWithValue("@file", fd.FileName)
             Try
                 result = command.ExecuteNonQuery()
+                restored = True
             Catch ex As Exception
                 Log(ex.Message)
             End Try
@@ -263,6 +266,8 @@ Partial Module Subs
 
         End Try
 
+
+        If Not restored Then Exit Sub
 
         ALTERDB()
 
@@ -295,6 +300,8 @@ Partial Module Subs
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            web.Dispose()
         End Try
     End Sub
 
@@ -373,8 +380,10 @@ Partial Module Subs
                 browser = browser & ", " & My.Computer.Info.OSVersion.ToString
                 CType(request, System.Net.HttpWebRequest).UserAgent = browser
                 res = request.GetResponse
-                Dim sr As New System.IO.StreamReader(res.GetResponseStream, System.Text.Encoding.ASCII)
-                Text_new = sr.ReadToEnd()
+                Using sr As New System.IO.StreamReader(res.GetResponseStream, System.Text.Encoding.ASCII)
+                    Text_new = sr.ReadToEnd()
+                End Using
+                res.Close()
                 My.Application.DoEvents()
                 DLversion = Now()
 
@@ -423,8 +432,10 @@ Partial Module Subs
                 CType(request, System.Net.HttpWebRequest).UserAgent = browser
 
                 res = request.GetResponse
-                Dim sr As New System.IO.StreamReader(res.GetResponseStream, System.Text.Encoding.ASCII)
-                Text_new = sr.ReadToEnd()
+                Using sr As New System.IO.StreamReader(res.GetResponseStream, System.Text.Encoding.ASCII)
+                    Text_new = sr.ReadToEnd()
+                End Using
+                res.Close()
                 My.Application.DoEvents()
                 DLversion = CDate(Text_new)
 
@@ -477,8 +488,10 @@ Partial Module Subs
                 ' contents are removed and the brackets stay.
                 sourcetext_new = sourcetext_new & Mid(sourcetext, ii, jj - ii + 1)
                 jj = InStr(jj, sourcetext, ">")
+                If jj = 0 Then Exit Do
                 ii = jj
             Else
+                sourcetext_new = sourcetext_new & Mid(sourcetext, ii)
                 Exit Do
             End If
         Loop
