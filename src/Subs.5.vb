@@ -48,6 +48,11 @@ Partial Module Subs
                 ' Start the service, and wait until its status is "Running".
                 Log("Starting " + sm + " ...")
 
+                ' A service that is still stopping must reach Stopped before it can be started.
+                If service.Status.Equals(ServiceControllerStatus.StopPending) Then
+                    service.WaitForStatus(ServiceControllerStatus.Stopped)
+                End If
+
                 service.Start()
                 ' No timeout is given, so this blocks until the service reports Running.
                 service.WaitForStatus(ServiceControllerStatus.Running)
