@@ -529,6 +529,7 @@ Partial Module Subs
 
                 sc.CommandText = "IF EXISTS (SELECT * FROM syscolumns WHERE id = object_id('Items') AND name = 'Error') ALTER TABLE Items DROP COLUMN Error"
                 Try
+                    sc.ExecuteNonQuery()
                 Catch ex As Exception : LogExc(ex) : End Try
                 ' Runs only after the view above was recreated without Updated, so nothing in
                 ' QCview refers to the column any more.
@@ -539,8 +540,8 @@ Partial Module Subs
             ' any (ID, QuoteDate) pair occurs more than once in Hist.
             If version_old < 12 Then
                 ' Deletes Hist rows whose (ID, QuoteDate) pair occurs more than once and whose
-                ' HistID is below the MAX(HistID) taken over all such duplicated rows in the
-                ' second subquery.
+                ' HistID is below the MAX(HistID) of the duplicated rows with the same (ID,
+                ' QuoteDate) pair in the second subquery.
                 sc.CommandText = "DELETE FROM Hist WHERE (HistID IN " & _
 " (SELECT HistID AS Expr1 FROM Hist AS Hist_2 " & _
                                  " WHERE (HistID IN " & _
@@ -549,7 +550,7 @@ Partial Module Subs
                                  " WHERE (ID = t.ID) AND (QuoteDate = t.QuoteDate)) > 1)))))" & _
            " AND (HistID < " & _
               " (SELECT MAX(HistID) AS Expr1 FROM   Hist AS Hist_3 " & _
-                " WHERE (HistID IN " & _
+                " WHERE (Hist_3.ID = Hist.ID) AND (Hist_3.QuoteDate = Hist.QuoteDate) AND (HistID IN " & _
                                     " (SELECT HistID AS Expr1 FROM   Hist AS Hist_2 " & _
                                  " WHERE (HistID IN " & _
                                  " (SELECT HistID  FROM   Hist AS t " & _
@@ -642,6 +643,7 @@ Partial Module Subs
 
                 sc.CommandText = "IF EXISTS (SELECT * FROM syscolumns WHERE id = object_id('Items') AND name = 'CurRate') ALTER TABLE Items DROP COLUMN CurRate"
                 Try
+                    sc.ExecuteNonQuery()
                 Catch ex As Exception : LogExc(ex) : End Try
             End If
 
