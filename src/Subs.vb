@@ -79,13 +79,13 @@ Partial Module Subs
         On Error Resume Next
         Dim FileID As Short = FreeFile()
         FileOpen(FileID, file_Lng, OpenMode.Input)
-        ' Error 53 (file not found) is not sent to errtrap; under Resume Next the failing
-        ' reads that follow are skipped, so every q entry keeps the text it had before and no
-        ' message is shown.
+        ' Error 53 (file not found) is not sent to errtrap; the reads that follow are
+        ' skipped, so every q entry keeps the text it had before and no message is shown.
         If Err.Number <> 0 And Err.Number <> 53 Then
             Errtext = Err.Description & ". Please check language file name: " & file_Lng
             GoTo errtrap
         End If
+        If Err.Number = 53 Then GoTo applycaptions
         Dim LineText, arr() As String
         LineText = LineInput(FileID) 'First line: #1#Top1#Top2#Top3
 
@@ -130,6 +130,7 @@ Partial Module Subs
             Application.DoEvents()
         Loop
 
+applycaptions:
         Start.NewsPanel.Text = q(643)
         Start.DockPanel2.Text = q(401)
         Start.DockPanel3.Text = q(583)
