@@ -243,10 +243,10 @@ Partial Public Class report
             ' would otherwise pile up.
             Me.DataSet1.Tables("Transact").Clear()
             CMD1.CommandText = "SELECT Trans.TransID,  Items.Item, Trans.TransDate, Trans.Type, Trans.Shares, Trans.Price, Trans.Fee, Trans.CurrencyRate, Depots.DepotName, Items.ISIN  FROM  Trans INNER JOIN Items ON Trans.ID = Items.ID INNER JOIN Depots ON Items.DepotID = Depots.DepotID WHERE Trans.TransDate >= @DateFrom AND Trans.TransDate <= @DateTo ORDER BY Trans.TransDate DESC"
-            ' An empty date edit falls back to 1900-01-01. For @DateTo, that limits the result to
-            ' transactions on or before that date.
+            ' An empty start date falls back to 1900-01-01. An empty end date falls back to the
+            ' largest SQL date, so the upper bound is then open.
             CMD1.Parameters.AddWithValue("@DateFrom", If(DateEdit1.EditValue, CObj(New Date(1900, 1, 1))))
-            CMD1.Parameters.AddWithValue("@DateTo", If(DateEdit2.EditValue, CObj(New Date(1900, 1, 1))))
+            CMD1.Parameters.AddWithValue("@DateTo", If(DateEdit2.EditValue, CObj(System.Data.SqlTypes.SqlDateTime.MaxValue.Value)))
             RCmd = CMD1.ExecuteReader()
 
             While RCmd.Read()
