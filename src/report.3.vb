@@ -273,6 +273,7 @@ Partial Public Class report
                 Chart1.Title = " " & q(701) & " - " & q(5) & ": " & ComboBoxEdit4.EditValue
                 myseries5.Name = vbLf & vbLf & Chart1.Title
         End Select
+        connection.Dispose()
 
         Chart1.RefreshChart()
     End Sub
