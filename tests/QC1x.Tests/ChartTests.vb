@@ -321,10 +321,19 @@ Public Class ChartTests
                      Dim item = CType(Ctl(cf, "BarEditItem4"), DevExpress.XtraBars.BarEditItem)
                      Dim views = CType(GetType(DevExpress.XtraBars.BarItem).GetField("Views", Flags).GetValue(item), List(Of ToolStripItem))
                      Dim ed = CType(CType(views(0), ToolStripControlHost).Control, DevExpress.XtraEditors.BaseEdit)
+                     ' A point drawn before the benchmark, which rescales it into its percent and back.
+                     Dim graphed = Graph(cf)
+                     Press(Ctl(cf, "SimpleButton2"))
+                     graphed.GetChartBitmap()
+                     GetType(Control).GetMethod("OnMouseClick", Flags).Invoke(graphed, New Object() {New MouseEventArgs(MouseButtons.Left, 1, graphed.Width \ 2, graphed.Height \ 2, 0)})
+                     Dim drawn As Element = Find(cf, q(529) & " 0").Elements(0)
+                     Dim drawnValue As Double = drawn.YValue
                      ' The user picks the benchmark in the open look-up, then presses its clear button.
                      ed.Focus()
                      ed.EditValue = bench
                      Assert.NotNull(Find(cf, q(567) & " [%] (Index)"))
+                     ' Another range gives the benchmark another base.
+                     Range(cf, 5)
                      Dim lookup = CType(Ctl(cf, "RepositoryItemGridLookUpEdit1"), DevExpress.XtraEditors.Repository.RepositoryItemGridLookUpEdit)
                      Dim clear As Control = Nothing
                      For Each c As Control In ed.Controls
@@ -335,6 +344,7 @@ Public Class ChartTests
                      Press(clear)
                      Assert.Null(Find(cf, q(567) & " [%] (Index)"))
                      Assert.False(lookup.Buttons(1).Enabled)
+                     Near(drawnValue, drawn.YValue)
                  End Sub)
     End Sub
 

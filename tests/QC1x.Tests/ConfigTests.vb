@@ -9,6 +9,7 @@ Public Class ConfigTests
     Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "qc1x-config-" & Guid.NewGuid().ToString("N"))
     Private ReadOnly oldIni As String = Module1.file_Ini
     Private ReadOnly oldLog As String = Module1.file_Log
+    Private ReadOnly oldLng As String = Module1.file_Lng
     Private ReadOnly oldConfig As ConfigType = Module1.Config
 
     Public Sub New()
@@ -23,6 +24,7 @@ Public Class ConfigTests
         FileClose()
         Module1.file_Ini = oldIni
         Module1.file_Log = oldLog
+        Module1.file_Lng = oldLng
         Module1.Config = oldConfig
         Directory.Delete(dir, True)
     End Sub
@@ -96,6 +98,10 @@ Public Class ConfigTests
         Run("Set_Language")
         Assert.Equal("Datei", Module1.q(2))
         Assert.Equal("Depot", Module1.q(5))
+        ' Without a language file the texts stay as they are.
+        Module1.file_Lng = Path.Combine(dir, "missing.lng")
+        Run("Set_Language")
+        Assert.Equal("Datei", Module1.q(2))
     End Sub
 
 End Class

@@ -319,6 +319,8 @@ Public Class ConfigformTests
         For Each id As Integer In New Integer() {item, other}
             f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",1,'20240308 12:00:00')")
             f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",2,'20240310 12:00:00')")
+            ' A daily quote stamped at midnight of the first day of the range.
+            f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",8,'20240309 00:00:00')")
             f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",4,'20240312 12:00:00')")
         Next
         SelectDepot(depot)
@@ -328,7 +330,7 @@ Public Class ConfigformTests
                      Press(cf, "SimpleButton10")
                  End Sub, ok:=False, answer:=StartFixture.Accept())
         Assert.Equal(5.0, CDbl(f.Scalar("SELECT SUM(Quote) FROM Hist WHERE ID=" & item)))
-        Assert.Equal(7.0, CDbl(f.Scalar("SELECT SUM(Quote) FROM Hist WHERE ID=" & other)))
+        Assert.Equal(15.0, CDbl(f.Scalar("SELECT SUM(Quote) FROM Hist WHERE ID=" & other)))
     End Sub
 
     <Fact>
@@ -495,7 +497,8 @@ Public Class ConfigformTests
     <Fact>
     Public Sub Import_format_test_marks_a_good_and_a_malformed_format()
         Dim file As String = ImportFile("IMPT;2024-03-14;12.5")
-        Dim good As String = Nothing, bad As String = Nothing
+        Dim tabbed As String = ImportFile("IMPT" & vbTab & "2024-03-14" & vbTab & "12.5")
+        Dim good As String = Nothing, bad As String = Nothing, spaced As String = Nothing
         Settings(Sub(cf)
                      Ctl(cf, "RadioGroup3").SelectedIndex = 0
                      Ctl(cf, "SpinEdit1").Value = 1D
@@ -504,9 +507,14 @@ Public Class ConfigformTests
                      good = Ctl(cf, "Label66").Text
                      Ctl(cf, "TextEdit25").Text = "[&WKN];[&Date];[&Quote"
                      bad = Ctl(cf, "Label66").Text
+                     ' Tabs are read as spaces, so a tab-separated file takes spaces in its format.
+                     Ctl(cf, "ButtonEdit7").Text = tabbed
+                     Ctl(cf, "TextEdit25").Text = "[&WKN] [&Date] [&Quote]"
+                     spaced = Ctl(cf, "Label66").Text
                  End Sub, ok:=False)
         Assert.Equal(q(324), good)
         Assert.NotEqual(q(324), bad)
+        Assert.Equal(q(324), spaced)
     End Sub
 
 End Class

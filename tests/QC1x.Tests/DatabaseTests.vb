@@ -152,6 +152,19 @@ Public Class DatabaseTests
         Assert.Equal(90.0, cells("Value"))
         Assert.Equal(37.0, cells("Gain"))
         Assert.Equal(6.0, cells("ChangeId"))
+
+        ' APR: 10 bought at 100 two years ago and 10 more at 110 a year ago, 121 now. The later
+        ' 1100 counts for the half of the two years that it was held.
+        Dim held As Integer = NewItem("Held")
+        f.Exec("INSERT Trans (ID,TransDate,Type,Shares,Price,Fee) VALUES (" & held & ",'" & Format(Now.AddDays(-730), "yyyyMMdd HH:mm:ss") & "',1,10,100,0)")
+        f.Exec("INSERT Trans (ID,TransDate,Type,Shares,Price,Fee) VALUES (" & held & ",'" & Format(Now.AddDays(-365), "yyyyMMdd HH:mm:ss") & "',1,10,110,0)")
+        f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & held & ",121,'" & Format(Now, "yyyyMMdd HH:mm:ss") & "')")
+        Dim apr As Double
+        f.Ui(Sub()
+                 f.Form.Fill_Tables()
+                 apr = f.Form.QCDataSet.QCview.FindByID(held).APR
+             End Sub)
+        Assert.Equal(((1 + 320 / 1550) ^ 0.5 - 1) * 100, apr, 6)
     End Sub
 
 End Class

@@ -491,6 +491,17 @@ Public Class ItemTests
         Dim line As String = text.Split({vbNewLine}, StringSplitOptions.None).First(Function(l) l.StartsWith("Rendite = "))
         Assert.Equal(10.0, CDbl(line.Substring(10)), 6)
         Assert.Contains("BMV = 1000", text)
+
+        ' 10 more bought at 110 a year ago, half way through the two years: its 1100 counts half,
+        ' so R = (2420 - 1000 - 1100) / (1000 + 550).
+        f.Exec("INSERT Trans (ID,TransDate,Type,Shares,Price,Fee) VALUES (" & id & ",'" & Format(Now.AddDays(-365), "yyyyMMdd HH:mm:ss") & "',1,10,110,0)")
+        f.Ui(Sub() f.Form.Fill_Tables())
+        Edit(id, Sub(dlg)
+                     CType(dlg, Item).Rendite1()
+                     text = CType(f.Member("LabelControl1"), Control).Text
+                 End Sub)
+        line = text.Split({vbNewLine}, StringSplitOptions.None).First(Function(l) l.StartsWith("Rendite = "))
+        Assert.Equal(((1 + 320 / 1550) ^ 0.5 - 1) * 100, CDbl(line.Substring(10)), 6)
     End Sub
 
     ' ---- Documents ----

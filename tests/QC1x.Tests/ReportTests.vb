@@ -82,6 +82,9 @@ Public Class ReportTests
                      Assert.Equal(2, t.Rows.Count)
                      Assert.Equal("RepDatesA", t.Select("Shares = 10")(0)("ID"))
                      Assert.Equal(201.0, CDbl(t.Select("Shares = 10")(0)("Total")))
+                     ' An emptied end date leaves the range open at its end.
+                     CType(M(r, "DateEdit2"), DevExpress.XtraEditors.DateEdit).EditValue = Nothing
+                     Assert.Equal(1, t.Select("ID = 'RepDatesA'").Length)
                  End Sub)
     End Sub
 

@@ -764,6 +764,14 @@ Public Class StartJobsTests
              End Sub)
         Assert.Equal("First news", TickerLabel(1).Text)
         Assert.Equal("http://news.example/1", TickerLabel(1).ToolTip)
+        ' The category shown was switched off in the settings: the next one that is on is shown.
+        f.Ui(Sub()
+                 Config.Ticker(0) = False
+                 Config.Ticker(2) = True
+                 TickerText(2, 1, 0) = "Second feed news"
+                 f.CallPrivate("getTickerText", CShort(0), False)
+             End Sub)
+        Assert.Equal("Second feed news", TickerLabel(1).Text)
         Assert.Equal(5, CType(f.Member("Timer3"), Windows.Forms.Timer).Interval)
         ' The ticker would go on loading the feeds during the other tests.
         f.Ui(Sub()
