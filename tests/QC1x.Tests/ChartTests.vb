@@ -144,7 +144,7 @@ Public Class ChartTests
         Assert.True(Math.Abs(expected - actual) < 0.000001, "expected " & expected & ", got " & actual)
     End Sub
 
-    ' ---- C-1 / C-2: the chart of the focused item over each range ----
+    ' ---- the chart of the focused item over each range ----
 
     <Fact>
     Public Sub Chart_item_shows_the_focused_items_quotes_over_each_range()
@@ -172,7 +172,7 @@ Public Class ChartTests
                  End Sub)
     End Sub
 
-    ' ---- C-3: chart types ----
+    ' ---- chart types ----
 
     <Fact>
     Public Sub Chart_type_buttons_set_the_price_series_type()
@@ -195,7 +195,7 @@ Public Class ChartTests
                  End Sub)
     End Sub
 
-    ' ---- C-4: indicators ----
+    ' ---- indicators ----
 
     <Fact>
     Public Sub Moving_averages_and_Bollinger_bands_use_the_quotes_before_the_range()
@@ -287,7 +287,7 @@ Public Class ChartTests
                  End Sub)
     End Sub
 
-    ' ---- C-6: benchmark ----
+    ' ---- benchmark ----
 
     <Fact>
     Public Sub Benchmark_rebases_both_series_to_100_at_the_range_start()
@@ -348,7 +348,7 @@ Public Class ChartTests
                  End Sub)
     End Sub
 
-    ' ---- C-7: custom lines ----
+    ' ---- custom lines ----
 
     <Fact>
     Public Sub Custom_line_takes_clicked_points_undo_removes_them_and_drawing_goes_on()
@@ -392,7 +392,7 @@ Public Class ChartTests
                  End Sub)
     End Sub
 
-    ' ---- C-8: export ----
+    ' ---- export ----
 
     <Fact>
     Public Sub Export_to_PNG_writes_a_PNG_picture_of_the_chart()
@@ -411,7 +411,7 @@ Public Class ChartTests
         End Try
     End Sub
 
-    ' ---- C-9: window place ----
+    ' ---- window place ----
 
     <Fact>
     Public Sub Window_place_is_stored_on_resize_end_and_used_on_the_next_open()
