@@ -13,7 +13,7 @@ Partial Public Class Configform
         Dim infoText As String
 
         Dim i, u, result_id, hdrZeilen, ftrZeilen As Integer    'u kann zeilen überspringen, falls keine auftritt
-        Dim tmp2q As HistType
+        Dim quoteRecord As HistType
 
         Dim sFormat As String = ""
 
@@ -151,7 +151,7 @@ Partial Public Class Configform
                     ' Tabs become spaces, so a literal space in the format also matches
                     ' tab-separated files.
                     rowContent = Replace(rowContent, Chr(9), " ")
-                    With tmp2q
+                    With quoteRecord
                         ' -1 marks a price or volume that the format does not supply.
                         .value = -1
                         .Value_date = "00:00"
@@ -215,7 +215,7 @@ Partial Public Class Configform
                                     Case "[&Volume]"
                                         Try
                                             temp = CDbl(fieldContent)
-                                            tmp2q.volume = CSng(temp)
+                                            quoteRecord.volume = CSng(temp)
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -226,7 +226,7 @@ Partial Public Class Configform
                                         fieldContent = Replace(fieldContent, ".", Application.CurrentCulture.NumberFormat.NumberDecimalSeparator)     'umrechnen falls kommadarstellung fehlt
                                         Try
                                             temp = CDbl(fieldContent)
-                                            tmp2q.value = CDbl(temp)
+                                            quoteRecord.value = CDbl(temp)
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -234,7 +234,7 @@ Partial Public Class Configform
                                     Case "[&Quote.Int]"
                                         Try
                                             temp = CLng(fieldContent)
-                                            tmp2q.value = CDbl(temp)
+                                            quoteRecord.value = CDbl(temp)
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -251,7 +251,7 @@ Partial Public Class Configform
                                             ' number. Leading zeros still count, because the text
                                             ' itself is appended.
                                             temp = CLng(fieldContent)
-                                            tmp2q.value = CDbl(Val(Str(tmp2q.value) & "." & fieldContent))
+                                            quoteRecord.value = CDbl(Val(Str(quoteRecord.value) & "." & fieldContent))
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -261,7 +261,7 @@ Partial Public Class Configform
                                         fieldContent = Replace(fieldContent, ".", Application.CurrentCulture.NumberFormat.NumberDecimalSeparator)     'umrechnen falls kommadarstellung fehlt
                                         Try
                                             temp = CDbl(fieldContent)
-                                            tmp2q.Open = CDbl(temp)
+                                            quoteRecord.Open = CDbl(temp)
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -269,7 +269,7 @@ Partial Public Class Configform
                                     Case "[&Open.Int]"
                                         Try
                                             temp = CLng(fieldContent)
-                                            tmp2q.Open = CDbl(temp)
+                                            quoteRecord.Open = CDbl(temp)
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -278,7 +278,7 @@ Partial Public Class Configform
                                     Case "[&Open.Frac]"
                                         Try
                                             temp = CLng(fieldContent)
-                                            tmp2q.Open = CDbl(Val(Str(tmp2q.Open) & "." & fieldContent))
+                                            quoteRecord.Open = CDbl(Val(Str(quoteRecord.Open) & "." & fieldContent))
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -288,7 +288,7 @@ Partial Public Class Configform
                                         fieldContent = Replace(fieldContent, ".", Application.CurrentCulture.NumberFormat.NumberDecimalSeparator)     'umrechnen falls kommadarstellung fehlt
                                         Try
                                             temp = CDbl(fieldContent)
-                                            tmp2q.Close = CDbl(temp)
+                                            quoteRecord.Close = CDbl(temp)
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -296,7 +296,7 @@ Partial Public Class Configform
                                     Case "[&Close.Int]"
                                         Try
                                             temp = CLng(fieldContent)
-                                            tmp2q.Close = CDbl(temp)
+                                            quoteRecord.Close = CDbl(temp)
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -305,7 +305,7 @@ Partial Public Class Configform
                                     Case "[&Close.Frac]"
                                         Try
                                             temp = CLng(fieldContent)
-                                            tmp2q.Close = CDbl(Val(Str(tmp2q.Close) & "." & fieldContent))
+                                            quoteRecord.Close = CDbl(Val(Str(quoteRecord.Close) & "." & fieldContent))
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -315,7 +315,7 @@ Partial Public Class Configform
                                         fieldContent = Replace(fieldContent, ".", Application.CurrentCulture.NumberFormat.NumberDecimalSeparator)     'umrechnen falls kommadarstellung fehlt
                                         Try
                                             temp = CDbl(fieldContent)
-                                            tmp2q.High = CDbl(temp)
+                                            quoteRecord.High = CDbl(temp)
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -323,7 +323,7 @@ Partial Public Class Configform
                                     Case "[&High.Int]"
                                         Try
                                             temp = CLng(fieldContent)
-                                            tmp2q.High = CDbl(temp)
+                                            quoteRecord.High = CDbl(temp)
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -332,7 +332,7 @@ Partial Public Class Configform
                                     Case "[&High.Frac]"
                                         Try
                                             temp = CLng(fieldContent)
-                                            tmp2q.High = CDbl(Val(Str(tmp2q.High) & "." & fieldContent))
+                                            quoteRecord.High = CDbl(Val(Str(quoteRecord.High) & "." & fieldContent))
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -342,7 +342,7 @@ Partial Public Class Configform
                                         fieldContent = Replace(fieldContent, ".", Application.CurrentCulture.NumberFormat.NumberDecimalSeparator)     'umrechnen falls kommadarstellung fehlt
                                         Try
                                             temp = CDbl(fieldContent)
-                                            tmp2q.Low = CDbl(temp)
+                                            quoteRecord.Low = CDbl(temp)
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -350,7 +350,7 @@ Partial Public Class Configform
                                     Case "[&Low.Int]"
                                         Try
                                             temp = CLng(fieldContent)
-                                            tmp2q.Low = CDbl(temp)
+                                            quoteRecord.Low = CDbl(temp)
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -359,7 +359,7 @@ Partial Public Class Configform
                                     Case "[&Low.Frac]"
                                         Try
                                             temp = CLng(fieldContent)
-                                            tmp2q.Low = CDbl(Val(Str(tmp2q.Low) & "." & fieldContent))
+                                            quoteRecord.Low = CDbl(Val(Str(quoteRecord.Low) & "." & fieldContent))
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -369,7 +369,7 @@ Partial Public Class Configform
                                         Try
                                             temp = CDate(fieldContent)
                                             dateimport = True
-                                            tmp2q.Value_date = CDate(temp) + tmp2q.Value_date.TimeOfDay
+                                            quoteRecord.Value_date = CDate(temp) + quoteRecord.Value_date.TimeOfDay
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -447,7 +447,7 @@ Partial Public Class Configform
                                         Try
                                             temp = CDate(fieldContent)
                                             timeimport = True
-                                            tmp2q.Value_date = tmp2q.Value_date.Date + CDate(temp).TimeOfDay
+                                            quoteRecord.Value_date = quoteRecord.Value_date.Date + CDate(temp).TimeOfDay
                                         Catch ex As Exception
                                             error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                             GoTo naechste
@@ -508,14 +508,14 @@ Partial Public Class Configform
                         ' only checked separately, so an impossible pair such as 31.2.2021 rejects
                         ' the row here.
                         Try
-                            tmp2q.Value_date = New Date(year, month, day) + tmp2q.Value_date.TimeOfDay
+                            quoteRecord.Value_date = New Date(year, month, day) + quoteRecord.Value_date.TimeOfDay
                         Catch ex As Exception
                             error_msg = q(321) & " - " & day & "." & month & "." & year
                             GoTo naechste
                         End Try
                     End If
                     If timeimport = False Then
-                        tmp2q.Value_date = tmp2q.Value_date.AddHours(hour).AddMinutes(minute)
+                        quoteRecord.Value_date = quoteRecord.Value_date.AddHours(hour).AddMinutes(minute)
                     End If
 
                     col = 0
@@ -525,7 +525,7 @@ Partial Public Class Configform
                             ' whatever WKN, ISIN or ticker the row holds.
                             col = CInt(Start.GridView1.GetFocusedRowCellValue(Start.colID))
                             If col >= 0 Then
-                                saveQuote(col, tmp2q)
+                                saveQuote(col, quoteRecord)
                             End If
                         Case 1  'die update möglichkeit aller im import vorhandenen Datensätze
                             For Each Item As QCDataSet.ItemsRow In Start.QCDataSet.Items
@@ -533,11 +533,11 @@ Partial Public Class Configform
                                 ' ISIN and ISIN before ticker, so each item gets at most one save
                                 ' per row. Any number of items can match.
                                 If wkn <> "" And wkn = Item.WKN Then
-                                    saveQuote(Item.ID, tmp2q)
+                                    saveQuote(Item.ID, quoteRecord)
                                 ElseIf isin <> "" And isin = Item.ISIN Then
-                                    saveQuote(Item.ID, tmp2q)
+                                    saveQuote(Item.ID, quoteRecord)
                                 ElseIf ticker <> "" And ticker = Item.TICKER Then
-                                    saveQuote(Item.ID, tmp2q)
+                                    saveQuote(Item.ID, quoteRecord)
                                 Else
                                     'do nothing
                                 End If
@@ -549,13 +549,13 @@ Partial Public Class Configform
                                 ' above.
                                 If depotid = Item.DepotID Then
                                     If wkn <> "" And wkn = Item.WKN Then
-                                        saveQuote(Item.ID, tmp2q)
+                                        saveQuote(Item.ID, quoteRecord)
                                         ImportfoundCurID = True
                                     ElseIf isin <> "" And isin = Item.ISIN Then
-                                        saveQuote(Item.ID, tmp2q)
+                                        saveQuote(Item.ID, quoteRecord)
                                         ImportfoundCurID = True
                                     ElseIf ticker <> "" And ticker = Item.TICKER Then
-                                        saveQuote(Item.ID, tmp2q)
+                                        saveQuote(Item.ID, quoteRecord)
                                         ImportfoundCurID = True
                                     End If
                                 End If
@@ -592,7 +592,7 @@ Partial Public Class Configform
                                 Finally
                                     dbconnection.Close()
                                 End Try
-                                saveQuote(result_id, tmp2q)
+                                saveQuote(result_id, quoteRecord)
                             End If
                     End Select
 

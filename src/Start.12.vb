@@ -35,7 +35,7 @@ Partial Public Class Start
         Dim Zeilen As Long
         Dim DR As SqlClient.SqlDataReader = Nothing
         Dim Qc As QCDataSet.QCviewRow = Nothing
-        Dim dummy_temp As String = ""
+        Dim export_line As String = ""
 
         ' Opened outside the Try, so a connection failure propagates to the caller.
         connection.Open()
@@ -108,11 +108,11 @@ Partial Public Class Start
             i = FreeFile()
             FileOpen(i, file_Export, OpenMode.Output)
             ' Qc is still Nothing here, so the combined header gets no security row. HeaderFooter
-            ' leaves its result in dummy_temp, which is written only when it is not blank.
-            HeaderFooter(Header, dummy_temp, i, Qc)
+            ' leaves its result in export_line, which is written only when it is not blank.
+            HeaderFooter(Header, export_line, i, Qc)
 
-            If Trim(dummy_temp) <> "" Then
-                PrintLine(i, Trim(dummy_temp))
+            If Trim(export_line) <> "" Then
+                PrintLine(i, Trim(export_line))
             End If
 
             rowsVisible = Visible_Rows()
@@ -163,9 +163,9 @@ Partial Public Class Start
                     End Try
                     j = FreeFile()
                     FileOpen(j, zw1, OpenMode.Output)
-                    HeaderFooter(Header, dummy_temp, j, Qc)
-                    If Trim(dummy_temp) <> "" Then
-                        PrintLine(j, Trim(dummy_temp))
+                    HeaderFooter(Header, export_line, j, Qc)
+                    If Trim(export_line) <> "" Then
+                        PrintLine(j, Trim(export_line))
                     End If
                 End If
 
@@ -259,7 +259,7 @@ Partial Public Class Start
                         ' the latest-QuoteDate query.
                         If Config.exportall Or (d = Zeilen) Then
 
-                            dummy_temp = ""
+                            export_line = ""
                             ' The template is scanned one character at a time, and characters that
                             ' do not start a known token are copied unchanged. Len(FormatString)
                             ' is evaluated once, when the loop starts.
@@ -272,8 +272,8 @@ Partial Public Class Start
                                     ' [&BR] ends the current output line early and writes it to
                                     ' file i only. The rest of the template continues on a new
                                     ' line.
-                                    PrintLine(i, Trim(dummy_temp))
-                                    dummy_temp = ""
+                                    PrintLine(i, Trim(export_line))
+                                    export_line = ""
                                     ' After a match d1 moves to the token's closing bracket. The
                                     ' later checks in this pass then test from "]" and cannot
                                     ' match, since every token starts with "[". Next then steps
@@ -284,49 +284,49 @@ Partial Public Class Start
 
                                 tst_string = "[&Name]"
                                 If Mid(FormatString, d1, Len(tst_string)) = tst_string Then
-                                    dummy_temp = dummy_temp + Trim(Qc.Item)
+                                    export_line = export_line + Trim(Qc.Item)
                                     d1 = d1 + Len(tst_string) - 1
                                     flag_tst = 1
                                 End If
 
                                 tst_string = "[&WKN]"
                                 If Mid(FormatString, d1, Len(tst_string)) = tst_string Then
-                                    dummy_temp = dummy_temp + Trim(Qc.WKN)
+                                    export_line = export_line + Trim(Qc.WKN)
                                     d1 = d1 + Len(tst_string) - 1
                                     flag_tst = 1
                                 End If
 
                                 tst_string = "[&ISIN]"
                                 If Mid(FormatString, d1, Len(tst_string)) = tst_string Then
-                                    dummy_temp = dummy_temp + Trim(Qc.ISIN)
+                                    export_line = export_line + Trim(Qc.ISIN)
                                     d1 = d1 + Len(tst_string) - 1
                                     flag_tst = 1
                                 End If
 
                                 tst_string = "[&Ticker]"
                                 If Mid(FormatString, d1, Len(tst_string)) = tst_string Then
-                                    dummy_temp = dummy_temp + Trim(Qc.TICKER)
+                                    export_line = export_line + Trim(Qc.TICKER)
                                     d1 = d1 + Len(tst_string) - 1
                                     flag_tst = 1
                                 End If
 
                                 tst_string = "[&Currency]"
                                 If Mid(FormatString, d1, Len(tst_string)) = tst_string Then
-                                    dummy_temp = dummy_temp + QCDataSet.Currencies.FindByCurID(Qc.CurID).Currency
+                                    export_line = export_line + QCDataSet.Currencies.FindByCurID(Qc.CurID).Currency
                                     d1 = d1 + Len(tst_string) - 1
                                     flag_tst = 1
                                 End If
 
                                 tst_string = "[&CurrencyRate]"
                                 If Mid(FormatString, d1, Len(tst_string)) = tst_string Then
-                                    dummy_temp = dummy_temp + Trim(CStr(Qc.CurRate))
+                                    export_line = export_line + Trim(CStr(Qc.CurRate))
                                     d1 = d1 + Len(tst_string) - 1
                                     flag_tst = 1
                                 End If
 
                                 tst_string = "[&Quote]"
                                 If Mid(FormatString, d1, Len(tst_string)) = tst_string Then
-                                    dummy_temp = dummy_temp + Format(qt.value, "0.0000")
+                                    export_line = export_line + Format(qt.value, "0.0000")
                                     d1 = d1 + Len(tst_string) - 1
                                     flag_tst = 1
                                 End If
@@ -337,9 +337,9 @@ Partial Public Class Start
                                     ' Open, Close, High and Low and their Int and Frac parts, but
                                     ' not to Quote.
                                     If qdp < 0 Then
-                                        dummy_temp = dummy_temp + Format(0, "0")
+                                        export_line = export_line + Format(0, "0")
                                     Else
-                                        dummy_temp = dummy_temp + Format(qdp, "0")
+                                        export_line = export_line + Format(qdp, "0")
                                     End If
                                     d1 = d1 + Len(tst_string) - 1
                                     flag_tst = 1
@@ -348,9 +348,9 @@ Partial Public Class Start
                                 tst_string = "[&Open]"
                                 If Mid(FormatString, d1, Len(tst_string)) = tst_string Then
                                     If qt.Open < 0 Then
-                                        dummy_temp = dummy_temp + Format(0, "0")
+                                        export_line = export_line + Format(0, "0")
                                     Else
-                                        dummy_temp = dummy_temp + Format(qt.Open, "0.0000")
+                                        export_line = export_line + Format(qt.Open, "0.0000")
                                     End If
                                     d1 = d1 + Len(tst_string) - 1
                                     flag_tst = 1
@@ -359,9 +359,9 @@ Partial Public Class Start
                                 tst_string = "[&Open.Int]"
                                 If Mid(FormatString, d1, Len(tst_string)) = tst_string Then
                                     If qt.Open < 0 Then
-                                        dummy_temp = dummy_temp + Format(0, "0")
+                                        export_line = export_line + Format(0, "0")
                                     Else
-                                        dummy_temp = dummy_temp + Format(Int(qt.Open), "0")
+                                        export_line = export_line + Format(Int(qt.Open), "0")
                                     End If
                                     d1 = d1 + Len(tst_string) - 1
                                     flag_tst = 1
@@ -370,7 +370,7 @@ Partial Public Class Start
                                 tst_string = "[&Open.Frac]"
                                 If Mid(FormatString, d1, Len(tst_string)) = tst_string Then
                                     If qt.Open < 0 Then
-                                        dummy_temp = dummy_temp + Format(0, "0")
+                                        export_line = export_line + Format(0, "0")
                                     Else
                                         ' The fraction goes through a string and back into a
                                         ' Double, so InStr sees the Double's own text and trailing
@@ -381,7 +381,7 @@ Partial Public Class Start
                                         Dim temp_db As Double = Format(qt.Open - Int(qt.Open), "0.0000")
                                         Dim flag_DM As Double = InStr(temp_db, ".")
                                         If flag_DM = 0 Then flag_DM = InStr(temp_db, ",")
-                                        dummy_temp = dummy_temp + Mid(temp_db, flag_DM + 1)
+                                        export_line = export_line + Mid(temp_db, flag_DM + 1)
                                     End If
                                     d1 = d1 + Len(tst_string) - 1
                                     flag_tst = 1
@@ -390,9 +390,9 @@ Partial Public Class Start
                                 tst_string = "[&Close]"
                                 If Mid(FormatString, d1, Len(tst_string)) = tst_string Then
                                     If qt.Close < 0 Then
-                                        dummy_temp = dummy_temp + Format(0, "0")
+                                        export_line = export_line + Format(0, "0")
                                     Else
-                                        dummy_temp = dummy_temp + Format(qt.Close, "0.0000")
+                                        export_line = export_line + Format(qt.Close, "0.0000")
                                     End If
                                     d1 = d1 + Len(tst_string) - 1
                                     flag_tst = 1
@@ -401,9 +401,9 @@ Partial Public Class Start
                                 tst_string = "[&Close.Int]"
                                 If Mid(FormatString, d1, Len(tst_string)) = tst_string Then
                                     If qt.Close < 0 Then
-                                        dummy_temp = dummy_temp + Format(0, "0")
+                                        export_line = export_line + Format(0, "0")
                                     Else
-                                        dummy_temp = dummy_temp + Format(Int(qt.Close), "0")
+                                        export_line = export_line + Format(Int(qt.Close), "0")
                                     End If
                                     d1 = d1 + Len(tst_string) - 1
                                     flag_tst = 1
@@ -412,12 +412,12 @@ Partial Public Class Start
                                 tst_string = "[&Close.Frac]"
                                 If Mid(FormatString, d1, Len(tst_string)) = tst_string Then
                                     If qt.Close < 0 Then
-                                        dummy_temp = dummy_temp + Format(0, "0")
+                                        export_line = export_line + Format(0, "0")
                                     Else
                                         Dim temp_db As Double = Format(qt.Close - Int(qt.Close), "0.0000")
                                         Dim flag_DM As Double = InStr(temp_db, ".")
                                         If flag_DM = 0 Then flag_DM = InStr(temp_db, ",")
-                                        dummy_temp = dummy_temp + Mid(temp_db, flag_DM + 1)
+                                        export_line = export_line + Mid(temp_db, flag_DM + 1)
                                     End If
                                     d1 = d1 + Len(tst_string) - 1
                                     flag_tst = 1
@@ -426,9 +426,9 @@ Partial Public Class Start
                                 tst_string = "[&High]"
                                 If Mid(FormatString, d1, Len(tst_string)) = tst_string Then
                                     If qt.High < 0 Then
-                                        dummy_temp = dummy_temp + Format(0, "0")
+                                        export_line = export_line + Format(0, "0")
                                     Else
-                                        dummy_temp = dummy_temp + Format(qt.High, "0.0000")
+                                        export_line = export_line + Format(qt.High, "0.0000")
                                     End If
                                     d1 = d1 + Len(tst_string) - 1
                                     flag_tst = 1
@@ -437,9 +437,9 @@ Partial Public Class Start
                                 tst_string = "[&High.Int]"
                                 If Mid(FormatString, d1, Len(tst_string)) = tst_string Then
                                     If qt.High < 0 Then
-                                        dummy_temp = dummy_temp + Format(0, "0")
+                                        export_line = export_line + Format(0, "0")
                                     Else
-                                        dummy_temp = dummy_temp + Format(Int(qt.High), "0")
+                                        export_line = export_line + Format(Int(qt.High), "0")
                                     End If
                                     d1 = d1 + Len(tst_string) - 1
                                     flag_tst = 1
@@ -448,12 +448,12 @@ Partial Public Class Start
                                 tst_string = "[&High.Frac]"
                                 If Mid(FormatString, d1, Len(tst_string)) = tst_string Then
                                     If qt.High < 0 Then
-                                        dummy_temp = dummy_temp + Format(0, "0")
+                                        export_line = export_line + Format(0, "0")
                                     Else
                                         Dim temp_db As Double = Format(qt.High - Int(qt.High), "0.0000")
                                         Dim flag_DM As Double = InStr(temp_db, ".")
                                         If flag_DM = 0 Then flag_DM = InStr(temp_db, ",")
-                                        dummy_temp = dummy_temp + Mid(temp_db, flag_DM + 1)
+                                        export_line = export_line + Mid(temp_db, flag_DM + 1)
                                     End If
                                     d1 = d1 + Len(tst_string) - 1
                                     flag_tst = 1
@@ -462,9 +462,9 @@ Partial Public Class Start
                                 tst_string = "[&Low]"
                                 If Mid(FormatString, d1, Len(tst_string)) = tst_string Then
                                     If qt.Low < 0 Then
-                                        dummy_temp = dummy_temp + Format(0, "0")
+                                        export_line = export_line + Format(0, "0")
                                     Else
-                                        dummy_temp = dummy_temp + Format(qt.Low, "0.0000")
+                                        export_line = export_line + Format(qt.Low, "0.0000")
                                     End If
                                     d1 = d1 + Len(tst_string) - 1
                                     flag_tst = 1
@@ -473,9 +473,9 @@ Partial Public Class Start
                                 tst_string = "[&Low.Int]"
                                 If Mid(FormatString, d1, Len(tst_string)) = tst_string Then
                                     If qt.Low < 0 Then
-                                        dummy_temp = dummy_temp + Format(0, "0")
+                                        export_line = export_line + Format(0, "0")
                                     Else
-                                        dummy_temp = dummy_temp + Format(Int(qt.Low), "0")
+                                        export_line = export_line + Format(Int(qt.Low), "0")
                                     End If
                                     d1 = d1 + Len(tst_string) - 1
                                     flag_tst = 1
@@ -484,12 +484,12 @@ Partial Public Class Start
                                 tst_string = "[&Low.Frac]"
                                 If Mid(FormatString, d1, Len(tst_string)) = tst_string Then
                                     If qt.Low < 0 Then
-                                        dummy_temp = dummy_temp + Format(0, "0")
+                                        export_line = export_line + Format(0, "0")
                                     Else
                                         Dim temp_db As Double = Format(qt.Low - Int(qt.Low), "0.0000")
                                         Dim flag_DM As Double = InStr(temp_db, ".")
                                         If flag_DM = 0 Then flag_DM = InStr(temp_db, ",")
-                                        dummy_temp = dummy_temp + Mid(temp_db, flag_DM + 1)
+                                        export_line = export_line + Mid(temp_db, flag_DM + 1)
                                     End If
                                     d1 = d1 + Len(tst_string) - 1
                                     flag_tst = 1
@@ -497,7 +497,7 @@ Partial Public Class Start
 
                                 tst_string = "[&Quote.Int]"
                                 If Mid(FormatString, d1, Len(tst_string)) = tst_string Then
-                                    dummy_temp = dummy_temp + Format(Int(qt.value), "0")
+                                    export_line = export_line + Format(Int(qt.value), "0")
                                     d1 = d1 + Len(tst_string) - 1
                                     flag_tst = 1
                                 End If
@@ -509,7 +509,7 @@ Partial Public Class Start
                                     Dim temp_db As Double = Format(qt.value - Int(qt.value), "0.0000")
                                     Dim flag_DM As Double = InStr(temp_db, ".")
                                     If flag_DM = 0 Then flag_DM = InStr(temp_db, ",")
-                                    dummy_temp = dummy_temp + Mid(temp_db, flag_DM + 1)
+                                    export_line = export_line + Mid(temp_db, flag_DM + 1)
                                     d1 = d1 + Len(tst_string) - 1
                                     flag_tst = 1
                                 End If
@@ -518,28 +518,28 @@ Partial Public Class Start
                                 If Mid(FormatString, d1, Len(tst_string)) = tst_string Then
                                     ' "d" and "t" are the current culture's short date and short
                                     ' time patterns.
-                                    dummy_temp = dummy_temp + Format(qt.Value_date, "d")
+                                    export_line = export_line + Format(qt.Value_date, "d")
                                     d1 = d1 + Len(tst_string) - 1
                                     flag_tst = 1
                                 End If
 
                                 tst_string = "[&Date.Day]"
                                 If Mid(FormatString, d1, Len(tst_string)) = tst_string Then
-                                    dummy_temp = dummy_temp + Format(DatePart(DateInterval.Day, qt.Value_date), "00")
+                                    export_line = export_line + Format(DatePart(DateInterval.Day, qt.Value_date), "00")
                                     d1 = d1 + Len(tst_string) - 1
                                     flag_tst = 1
                                 End If
 
                                 tst_string = "[&Date.Month]"
                                 If Mid(FormatString, d1, Len(tst_string)) = tst_string Then
-                                    dummy_temp = dummy_temp + Format(DatePart(DateInterval.Month, qt.Value_date), "00")
+                                    export_line = export_line + Format(DatePart(DateInterval.Month, qt.Value_date), "00")
                                     d1 = d1 + Len(tst_string) - 1
                                     flag_tst = 1
                                 End If
 
                                 tst_string = "[&Date.Year]"
                                 If Mid(FormatString, d1, Len(tst_string)) = tst_string Then
-                                    dummy_temp = dummy_temp & DatePart(DateInterval.Year, qt.Value_date)
+                                    export_line = export_line & DatePart(DateInterval.Year, qt.Value_date)
                                     d1 = d1 + Len(tst_string) - 1
                                     flag_tst = 1
                                 End If
@@ -548,14 +548,14 @@ Partial Public Class Start
                                 If Mid(FormatString, d1, Len(tst_string)) = tst_string Then
                                     ' Takes characters 3 and 4 of the year's text, which are the
                                     ' last two digits of a four-digit year.
-                                    dummy_temp = dummy_temp + Mid(DatePart(DateInterval.Year, qt.Value_date), 3, 2)
+                                    export_line = export_line + Mid(DatePart(DateInterval.Year, qt.Value_date), 3, 2)
                                     d1 = d1 + Len(tst_string) - 1
                                     flag_tst = 1
                                 End If
 
                                 tst_string = "[&Time]"
                                 If Mid(FormatString, d1, Len(tst_string)) = tst_string Then
-                                    dummy_temp = dummy_temp + Format(qt.Value_date, "t")
+                                    export_line = export_line + Format(qt.Value_date, "t")
                                     d1 = d1 + Len(tst_string) - 1
                                     flag_tst = 1
                                 End If
@@ -564,27 +564,27 @@ Partial Public Class Start
                                 If Mid(FormatString, d1, Len(tst_string)) = tst_string Then
                                     ' Hour and minute are not zero-padded, unlike day and month,
                                     ' so 9:05 gives "9" and "5".
-                                    dummy_temp = dummy_temp & DatePart(DateInterval.Hour, qt.Value_date)
+                                    export_line = export_line & DatePart(DateInterval.Hour, qt.Value_date)
                                     d1 = d1 + Len(tst_string) - 1
                                     flag_tst = 1
                                 End If
 
                                 tst_string = "[&Time.Minute]"
                                 If Mid(FormatString, d1, Len(tst_string)) = tst_string Then
-                                    dummy_temp = dummy_temp & DatePart(DateInterval.Minute, qt.Value_date)
+                                    export_line = export_line & DatePart(DateInterval.Minute, qt.Value_date)
                                     d1 = d1 + Len(tst_string) - 1
                                     flag_tst = 1
                                 End If
 
-                                If flag_tst = 0 Then dummy_temp = dummy_temp + Mid(FormatString, d1, 1)
+                                If flag_tst = 0 Then export_line = export_line + Mid(FormatString, d1, 1)
                             Next
 
                             ' Trim also removes leading and trailing spaces that come from the
                             ' template itself.
-                            PrintLine(i, Trim(dummy_temp))
+                            PrintLine(i, Trim(export_line))
 
                             If Config.exportseparate = True Then
-                                PrintLine(j, Trim(dummy_temp))
+                                PrintLine(j, Trim(export_line))
                             End If
 
                         End If
@@ -594,9 +594,9 @@ Next_Loop:
                         qdp = qd
                     Next
                     If Config.exportseparate = True Then
-                        HeaderFooter(Footer, dummy_temp, j, Qc)
-                        If Trim(dummy_temp) <> "" Then
-                            PrintLine(j, Trim(dummy_temp))
+                        HeaderFooter(Footer, export_line, j, Qc)
+                        If Trim(export_line) <> "" Then
+                            PrintLine(j, Trim(export_line))
                         End If
                         FileClose(j)
                     End If
@@ -611,9 +611,9 @@ wrongitem:
 
             ' Qc here is the last row looked up in the loop, which is not necessarily an exported
             ' one.
-            HeaderFooter(Footer, dummy_temp, i, Qc)
-            If Trim(dummy_temp) <> "" Then
-                PrintLine(i, Trim(dummy_temp))
+            HeaderFooter(Footer, export_line, i, Qc)
+            If Trim(export_line) <> "" Then
+                PrintLine(i, Trim(export_line))
             End If
 ende:
             ' FileClose() with no arguments closes every file opened with FileOpen, including

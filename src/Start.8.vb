@@ -72,13 +72,13 @@ Partial Public Class Start
     End Sub
 
     Private Sub Delete_Portfolio(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem11.ItemClick
-        Dim cnnFoo As New SqlClient.SqlConnection(connectionString)
-        Dim cmd = New SqlClient.SqlCommand("", cnnFoo)
+        Dim cnn As New SqlClient.SqlConnection(connectionString)
+        Dim cmd = New SqlClient.SqlCommand("", cnn)
         Dim ret As Integer
 
         If XtraMessageBox.Show(q(65) & XtraTabControl1.SelectedTabPage.Text & "?", "QuoteCompiler", MessageBoxButtons.OKCancel, MessageBoxIcon.Question) = DialogResult.OK Then
             Try
-                cnnFoo.Open()
+                cnn.Open()
                 Try
                     ' The tab's Tooltip holds the DepotID. A non-numeric Tooltip throws here and
                     ' is logged.
@@ -105,7 +105,7 @@ Partial Public Class Start
                     ' without gaps.
                     Reset_DepotPos()
                 End Try
-                cnnFoo.Close()
+                cnn.Close()
             Catch ex As Exception
                 LogExc(ex)
             Finally
@@ -123,8 +123,8 @@ Partial Public Class Start
         KeyClick()
         Bar1.Reset()
         Application.DoEvents()
-        Dim cnnFoo As New SqlClient.SqlConnection(connectionString)
-        Dim cmd = New SqlClient.SqlCommand("", cnnFoo)
+        Dim cnn As New SqlClient.SqlConnection(connectionString)
+        Dim cmd = New SqlClient.SqlCommand("", cnn)
         Dim ret As Integer
 
         ' "Change" tells the shared name dialog to rename rather than create.
@@ -136,7 +136,7 @@ Partial Public Class Start
                 Try
                     cmd.CommandText = "UPDATE Depots SET DepotName=@DepotName WHERE DepotID='" & CType(XtraTabControl1.SelectedTabPage.Tooltip, Integer) & "'"
                     cmd.Parameters.AddWithValue("@DepotName", Trim(Action))
-                    cnnFoo.Open()
+                    cnn.Open()
                     ret = cmd.ExecuteNonQuery()
                     Log(q(5) & " " & Trim(Action) & " " & q(71))
                     LogSQL(ret, cmd.CommandText)
@@ -150,7 +150,7 @@ Partial Public Class Start
                     LogExc(ex)
                 End Try
             Finally
-                cnnFoo.Close()
+                cnn.Close()
             End Try
         End If
     End Sub
@@ -158,8 +158,8 @@ Partial Public Class Start
     Private Sub BarButtonItem9_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem9.ItemClick
         Bar1.Reset()
         Application.DoEvents()
-        Dim cnnFoo As New SqlClient.SqlConnection(connectionString)
-        Dim cmd = New SqlClient.SqlCommand("", cnnFoo)
+        Dim cnn As New SqlClient.SqlConnection(connectionString)
+        Dim cmd = New SqlClient.SqlCommand("", cnn)
         Dim ret As Integer
 
         Action = "New"
@@ -167,7 +167,7 @@ Partial Public Class Start
         If Trim(Action) <> "" Then
             Try
                 Try
-                    cnnFoo.Open()
+                    cnn.Open()
                     cmd.CommandText = "Select Count(DepotID) FROM Depots"
                     ret = cmd.ExecuteScalar
                     ' Appends the new portfolio after the existing ones. Example: 3 portfolios
@@ -182,7 +182,7 @@ Partial Public Class Start
                     LogExc(ex)
                 End Try
             Finally
-                cnnFoo.Close()
+                cnn.Close()
             End Try
         End If
     End Sub
