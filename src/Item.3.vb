@@ -1,4 +1,0 @@
-Partial Public Class Item
-    Inherits DevExpress.XtraEditors.XtraForm
-
-End Class
