@@ -46,38 +46,38 @@ Partial Public Class Chart
                 fromdt = CDate(BarEditItem1.EditValue)
                 todt = CDate(BarEditItem2.EditValue)
             Case 1
-                fromdt = CDate(Now.Date)
-                todt = CDate(Now)
+                fromdt = Now.Date
+                todt = Now
             Case 2
                 fromdt = DateAdd(DateInterval.Day, -7, Now)
-                todt = CDate(Now)
+                todt = Now
             Case 3
                 fromdt = DateAdd(DateInterval.Month, -1, Now)
-                todt = CDate(Now)
+                todt = Now
             Case 4
                 fromdt = DateAdd(DateInterval.Month, -3, Now)
-                todt = CDate(Now)
+                todt = Now
             Case 5
                 fromdt = DateAdd(DateInterval.Month, -6, Now)
-                todt = CDate(Now)
+                todt = Now
             Case 6
                 fromdt = DateAdd(DateInterval.Year, -1, Now)
-                todt = CDate(Now)
+                todt = Now
             Case 7
                 fromdt = DateAdd(DateInterval.Year, -3, Now)
-                todt = CDate(Now)
+                todt = Now
             Case 8
                 fromdt = DateAdd(DateInterval.Year, -5, Now)
-                todt = CDate(Now)
+                todt = Now
             Case 9
                 fromdt = DateAdd(DateInterval.Year, -10, Now)
-                todt = CDate(Now)
+                todt = Now
             Case 10
                 fromdt = DateAdd(DateInterval.Year, -20, Now)
-                todt = CDate(Now)
+                todt = Now
             Case Else
                 fromdt = DateAdd(DateInterval.Year, -20, Now)
-                todt = CDate(Now)
+                todt = Now
         End Select
 
         ' Every sub-step below catches its own errors, so one failing indicator does not stop the

@@ -152,7 +152,7 @@ Partial Public Class Configform
         Try
             '' General Chart Style
             Chart1.Type = CInt(ChartStyle)
-            Chart1.XAxis.Scale = CInt(3)
+            Chart1.XAxis.Scale = dotnetCHARTING.WinForms.Scale.Time
             Chart1.TempDirectory = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
 
             '' Background option
