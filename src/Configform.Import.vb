@@ -456,7 +456,8 @@ Partial Public Class Configform
                                         Try
                                             temp = CByte(fieldContent)
                                             hour = CByte(temp)
-                                            If temp < 0 Or temp > 24 Then
+                                            ' Hours must be 0 to 23.
+                                            If temp < 0 Or temp >= 24 Then
                                                 error_msg = q(321) & " - " & fieldName & ": " & fieldContent
                                                 GoTo naechste
                                             End If
@@ -565,9 +566,8 @@ Partial Public Class Configform
                                 Try
                                     dbconnection.Open()
                                     ' The item is first inserted under the placeholder name
-                                    ' 'QCnew' and then found again by that name. This only works
-                                    ' while no other item carries it, which the rename right after
-                                    ' keeps true.
+                                    ' 'QCnew'; SCOPE_IDENTITY is the ID of this connection's
+                                    ' insert, whatever other rows carry that name.
                                     dbcommand.CommandText = "Insert Items (DepotID,Item,WKN, ISIN, TICKER, CurID,Hide,Skip,ExcludeFromExport) Values (" & depotid & ", 'QCnew', @WKN, @ISIN, @TICKER,0,0,0,0)"
                                     dbcommand.Parameters.Clear()
                                     dbcommand.Parameters.AddWithValue("@WKN", wkn)
@@ -576,7 +576,7 @@ Partial Public Class Configform
                                     temp = dbcommand.ExecuteNonQuery
                                     dbcommand.Parameters.Clear()
 
-                                    dbcommand.CommandText = "Select ID FROM Items WHERE ITEM='QCnew'"
+                                    dbcommand.CommandText = "SELECT SCOPE_IDENTITY()"
                                     result_id = CInt(dbcommand.ExecuteScalar)
                                     ' The name from the row is set through a parameter, so quotes
                                     ' or other characters in it cannot change the statement.
@@ -589,6 +589,9 @@ Partial Public Class Configform
 
                                 Catch ex As Exception
                                     LogExc(ex)
+                                    ' Without its new item the row is not saved, so no quote
+                                    ' goes to an earlier row's item.
+                                    GoTo naechste
                                 Finally
                                     dbconnection.Close()
                                 End Try

@@ -15,6 +15,7 @@ Public Class DLclass
 	Public Sub DL()
 		IsReady = False
 		TMP1 = ""
+		Dim response As System.Net.WebResponse = Nothing
 		Try
 			Dim oHttpRequest As System.Net.WebRequest = WebRequest.Create(Urli)
 
@@ -24,7 +25,6 @@ Public Class DLclass
 				oHttpRequest.Proxy = myProxy
 			End If
 
-			Dim response As System.Net.WebResponse
 			strTexT1 = ""
 			CType(oHttpRequest, System.Net.HttpWebRequest).UserAgent = "Mozilla/4.0 (compatible; MSIE 6.0; Windows NT 5.1; SV1; .NET CLR 1.1.4322; .NET CLR 2.0.50727)"
 			response = oHttpRequest.GetResponse()
@@ -39,7 +39,11 @@ Public Class DLclass
 		Catch ex As Exception
 			Subs.LogExc(ex)
 			TMP1 = (ex.Message)
+			' An error answer such as a 404 page holds its connection until its response is closed.
+			If TypeOf ex Is WebException AndAlso CType(ex, WebException).Response IsNot Nothing Then CType(ex, WebException).Response.Close()
 		Finally
+			' A response that failed while being read is closed here as well.
+			If response IsNot Nothing Then response.Close()
 			' Set in Finally so a polling caller stops waiting even after an exception.
 			IsReady = True
 		End Try

@@ -193,18 +193,25 @@ Partial Public Class Item
                                     If i_year = 0 Then i_year = i_day
                                     If firstMonth = "" Then firstMonth = MoM
                                     If firstYear = "" Then firstYear = Po
-                                    ' The pieces of yyyy-mm-dd are put back together as dd.mm.yyyy
-                                    ' and parsed with de-DE, which expects that order. For
-                                    ' example, "2011-09-09" becomes "09.09.2011".
-                                    Date1 = Date.Parse(i_day & "." & MoM & "." & Po, System.Globalization.CultureInfo.CreateSpecificCulture("de-de"))
-                                    ' Every stored day gets the fixed time 20:01:00, in all three
-                                    ' sources.
-                                    Date1 = Date1 & " " & TimeValue("20:01:00")
+                                    ' A row that does not parse (an error page or malformed text)
+                                    ' ends the source like an empty answer, through Schluss0.
+                                    Try
+                                        ' The pieces of yyyy-mm-dd are put back together as
+                                        ' dd.mm.yyyy and parsed with de-DE, which expects that
+                                        ' order. For example, "2011-09-09" becomes "09.09.2011".
+                                        Date1 = Date.Parse(i_day & "." & MoM & "." & Po, System.Globalization.CultureInfo.CreateSpecificCulture("de-de"))
+                                        ' Every stored day gets the fixed time 20:01:00, in all
+                                        ' three sources.
+                                        Date1 = Date1 & " " & TimeValue("20:01:00")
 
-                                    ' Arguments after the date are volume, then CSV columns 1, 4,
-                                    ' 3, 2 (open, close, low, high). The Ariva call passes its
-                                    ' columns in the same positions.
-                                    xoria = Start.Write_Hist(rowi, Val(Mid(coll, populate_count + 1, BEEndJ - populate_count - 1)), Date1, Val(Mid(coll, BEEndJ + 1, BEEndM - BEEndJ)), Val(Mid(coll, mDay + 1, mMonth - mDay - 1)), Val(Mid(coll, populate_count + 1, BEEndJ - populate_count - 1)), Val(Mid(coll, myear + 1, populate_count - myear - 1)), Val(Mid(coll, mMonth + 1, myear - mMonth - 1)))
+                                        ' Arguments after the date are volume, then CSV columns 1,
+                                        ' 4, 3, 2 (open, close, low, high). The Ariva call passes
+                                        ' its columns in the same positions.
+                                        xoria = Start.Write_Hist(rowi, Val(Mid(coll, populate_count + 1, BEEndJ - populate_count - 1)), Date1, Val(Mid(coll, BEEndJ + 1, BEEndM - BEEndJ)), Val(Mid(coll, mDay + 1, mMonth - mDay - 1)), Val(Mid(coll, populate_count + 1, BEEndJ - populate_count - 1)), Val(Mid(coll, myear + 1, populate_count - myear - 1)), Val(Mid(coll, mMonth + 1, myear - mMonth - 1)))
+                                    Catch ex As Exception
+                                        LogExc(ex)
+                                        GoTo Schluss0
+                                    End Try
 
                                     If xoria = "ok" Then
                                         Log(symbol_s & ": " & Date1)
@@ -560,10 +567,13 @@ Schluss1:
                     mymday = InStr(TiefEnd + 1, coll, "right"">", CompareMethod.Text) + 7
                     BEEndM = InStr(mymday + 1, coll, "&nbsp;", CompareMethod.Text) 'end volume
 
-                    Date1 = CDate(i_day & "." & MoM & "." & Po)
+                    ' The page's dates and numbers are German, so they are parsed with de-DE as
+                    ' in the other sources, whatever the regional setting.
+                    Dim de As System.Globalization.CultureInfo = System.Globalization.CultureInfo.CreateSpecificCulture("de-de")
+                    Date1 = Date.Parse(i_day & "." & MoM & "." & Po, de)
                     Date1 = Date1 & " " & TimeValue("20:01:00")
 
-                    xoria = Start.Write_Hist(rowi, Mid(coll, Hoch, Til - Hoch), Date1, Mid(coll, mymday, BEEndM - mymday), Mid(coll, Schl_, Auf - Schl_), Mid(coll, Hoch, Til - Hoch), Mid(coll, Tief_, TiefEnd - Tief_), Mid(coll, BEEndJ, Vol - BEEndJ))
+                    xoria = Start.Write_Hist(rowi, Double.Parse(Mid(coll, Hoch, Til - Hoch), de), Date1, Double.Parse(Mid(coll, mymday, BEEndM - mymday), de), Double.Parse(Mid(coll, Schl_, Auf - Schl_), de), Double.Parse(Mid(coll, Hoch, Til - Hoch), de), Double.Parse(Mid(coll, Tief_, TiefEnd - Tief_), de), Double.Parse(Mid(coll, BEEndJ, Vol - BEEndJ), de))
 
                     If xoria = "ok" Then
                         Log(symbol_s & ": " & Date1)

@@ -30,7 +30,7 @@ Public Class GermanGridLocalizer
 			Case GridStringId.MenuColumnBestFitAllColumns
 				Return Q(18)
 			Case GridStringId.MenuGroupPanelFullExpand
-				Return "xxx"
+				Return Q(810)
 			Case GridStringId.MenuGroupPanelFullCollapse
 				Return Q(19)
 			Case GridStringId.MenuGroupPanelClearGrouping

@@ -69,7 +69,7 @@ Public Module Module1
 
 #Region "Language and settings"
     ' Texts of the chosen language, filled by Set_Language from file_Lng.
-    Public q(809) As String
+    Public q(810) As String
     Public Config As New ConfigType
     ' Result of the Language dialog (index of the chosen language).
     Public askforLanguage As Integer

@@ -26,7 +26,9 @@ Partial Public Class Start
         Dim row As QCDataSet.ServersRow
         L = ""
         On Error Resume Next
-        Subs.DL2("http://servers.example/servers.txt", L)
+        ' A failed download is logged and ends the check; LastServerUpdate stays as it was.
+        Servers = Subs.DL2("http://servers.example/servers.txt", L)
+        If Servers <> "" Then LogErr(q(120) & ": " & Servers) : Exit Sub
         tmpe = Split(L, vbLf, -1, CompareMethod.Text)
         count = tmpe.GetUpperBound(0)
         If tmpe(0) = Config.LastServerUpdate Then Exit Sub
@@ -39,11 +41,15 @@ Partial Public Class Start
                 Zid = Mid(L, 2, count - 2)
                 If Err.Number <> 0 Then Failed = True : Continue For
                 row = QCDataSet.Servers.Select("ZID=" & Zid)(0) : SqlCmd.CommandText = "SELECT * FROM Servers WHERE ZID=" & Zid
+                ' A failing lookup or insert of the row marks the check as failed and skips the
+                ' line.
+                Err.Clear()
                 conn.Open() : count = 0 : count = If(SqlCmd.ExecuteScalar Is Nothing, 0, 1) : conn.Close()
                 If count = 0 Then         ' neue Zeile in Serverliste eintragen
                     SqlCmd.CommandText = "INSERT Servers (ZID) VALUES (" & Zid & ")"
                     conn.Open() : count = SqlCmd.ExecuteNonQuery() : conn.Close()
                 End If
+                If Err.Number <> 0 Then Failed = True : LogErr(q(120) & " " & Zid & ": " & Err.Description) : Continue For
 
                 Err.Clear()
                 SqlCmd.Parameters.Clear()
@@ -247,8 +253,7 @@ Partial Public Class Start
                 Else
                     SqlCmd.CommandText = SqlCmd.CommandText & " WHERE ZID=" & Zid
                     conn.Open() : count = SqlCmd.ExecuteNonQuery() : conn.Close()
-                    If Err.Number <> 0 Then Failed = True
-                    Log(q(120) & " " & Servers & " " & q(168))
+                    If Err.Number <> 0 Then Failed = True : LogErr(q(120) & " " & Servers & ": " & Err.Description) Else Log(q(120) & " " & Servers & " " & q(168))
                     LogSQL(count, SqlCmd.CommandText)
                 End If
             End If

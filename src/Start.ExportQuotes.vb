@@ -176,15 +176,15 @@ Partial Public Class Start
                     foreground.Parameters.AddWithValue("@ID", qd)
                     If Config.exportall Then
                         foreground.Parameters.AddWithValue("@From", Config.exportFrom.Date)
-                        ' @To is midnight after exportTo. With <= this takes in the whole exportTo
-                        ' day, plus any row stamped exactly at that midnight. @From is midnight of
+                        ' @To is midnight after exportTo. With < this takes in the whole exportTo
+                        ' day, but no row stamped exactly at that midnight. @From is midnight of
                         ' exportFrom.
                         foreground.Parameters.AddWithValue("@To", DateAdd(DateInterval.Day, 1, Config.exportTo).Date)
                         ' The count uses the same filter as the SELECT below, and Zeilen bounds
                         ' the read loop.
-                        foreground.CommandText = "SELECT COUNT(*) FROM Hist WHERE ID=@ID AND QuoteDate >= @From AND QuoteDate <= @To"
+                        foreground.CommandText = "SELECT COUNT(*) FROM Hist WHERE ID=@ID AND QuoteDate >= @From AND QuoteDate < @To"
                         Zeilen = foreground.ExecuteScalar
-                        foreground.CommandText = "SELECT * FROM Hist WHERE ID=@ID AND QuoteDate >= @From AND QuoteDate <= @To ORDER BY QuoteDate ASC"
+                        foreground.CommandText = "SELECT * FROM Hist WHERE ID=@ID AND QuoteDate >= @From AND QuoteDate < @To ORDER BY QuoteDate ASC"
                     Else
                         ' Selects every row whose QuoteDate equals the latest timestamp for this
                         ' ID.
@@ -202,9 +202,10 @@ Partial Public Class Start
                 End Try
 
                 ' With no rows, nothing is written or logged for this security. With
-                ' exportseparate, its file keeps only the header and is closed by FileClose() at
-                ' ende.
+                ' exportseparate, its file keeps only the header and is closed here, so a later
+                ' security of the same name can open it again.
                 If DR.HasRows = False Then
+                    If Config.exportseparate = True Then FileClose(j)
                     GoTo closereader
                 Else
                     DR.Read()
@@ -270,9 +271,12 @@ Partial Public Class Start
                                 tst_string = "[&BR]"
                                 If Mid(FormatString, d1, Len(tst_string)) = tst_string Then
                                     ' [&BR] ends the current output line early and writes it to
-                                    ' file i only. The rest of the template continues on a new
-                                    ' line.
+                                    ' file i and, with exportseparate, to file j. The rest of the
+                                    ' template continues on a new line.
                                     PrintLine(i, Trim(export_line))
+                                    If Config.exportseparate = True Then
+                                        PrintLine(j, Trim(export_line))
+                                    End If
                                     export_line = ""
                                     ' After a match d1 moves to the token's closing bracket. The
                                     ' later checks in this pass then test from "]" and cannot
@@ -622,8 +626,9 @@ ende:
 
             ResultClick()
             If doyouwanttooverwritetheexistingfile Then Log(q(258) + " " + file_Export)
-            ' Runs after FileClose(), so the launched program sees complete files.
-            If zw_ex = 255 Then Process.Start(executable, zw_file)
+            ' Runs after FileClose(), so the launched program sees complete files. A file name
+            ' goes in quotes, so a path with spaces stays one argument.
+            If zw_ex = 255 Then Process.Start(executable, If(zw_file = "", "", Chr(34) & zw_file & Chr(34)))
 
             save_Configfile()
 

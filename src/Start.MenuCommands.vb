@@ -178,14 +178,14 @@ Partial Public Class Start
 
             Try
                 cn.Open()
-                ' The copy is first named QC_Tmp so its new ID can be found by name. This assumes
-                ' no other item carries that name, since ExecuteScalar returns only the first
-                ' match.
+                ' The copy is first named QC_Tmp until its new ID is known.
                 cmd.CommandText = "INSERT INTO Items (Item, WKN, ISIN, TICKER,CurID,SL,SB,Comments,Hide,ExcludeFromExport,Skip,StockExchange,ServerID,CategoryTypeID,CategoryRegionID,CategorySectorID,CategoryCustomID,DepotID,Link,Link2) " & _
                     "Select 'QC_Tmp', WKN, ISIN, TICKER,CurID,SL,SB,Comments,Hide,ExcludeFromExport,Skip,StockExchange,ServerID,CategoryTypeID,CategoryRegionID,CategorySectorID,CategoryCustomID,DepotID, Link,Link2 from Items Where ID=" & ID1
                 cmd.ExecuteNonQuery()
 
-                cmd.CommandText = "Select ID FROM Items WHERE ITEM='QC_Tmp'"
+                ' SCOPE_IDENTITY is the ID of this connection's insert, whatever other rows carry
+                ' 'QC_Tmp'.
+                cmd.CommandText = "SELECT SCOPE_IDENTITY()"
                 ID2 = cmd.ExecuteScalar
 
                 ' Gives the copy the source item's name once its ID is known.

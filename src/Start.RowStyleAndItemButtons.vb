@@ -135,16 +135,16 @@ Partial Public Class Start
         Dim ID As Long
         Try
             SqlConnection.Open()
-            ' The new row gets the placeholder name 'QCnew' so its ID can be found again; the
-            ' depot ID is read from the selected tab's Tooltip, and non-numeric text throws into
-            ' the Catch.
+            ' The new row gets the placeholder name 'QCnew' until its ID is known; the depot ID
+            ' is read from the selected tab's Tooltip, and non-numeric text throws into the Catch.
             SqlCommand.CommandText = "Insert Items (DepotID,Item,CurID,Hide,Skip,ExcludeFromExport) Values (" & CInt(XtraTabControl1.SelectedTabPage.Tooltip) & ",'QCnew',0,0,0,0)"
             v = SqlCommand.ExecuteNonQuery
             LogSQL(v, SqlCommand.CommandText)
-            ' This lookup assumes only the new row carries 'QCnew'.
-            SqlCommand.CommandText = "Select ID FROM Items WHERE ITEM='QCnew'"
+            ' SCOPE_IDENTITY is the ID of this connection's insert, whatever other rows carry
+            ' 'QCnew'.
+            SqlCommand.CommandText = "SELECT SCOPE_IDENTITY()"
             ID = SqlCommand.ExecuteScalar
-            ' The placeholder is cleared so the next insert finds only its own row.
+            ' The placeholder name is cleared.
             SqlCommand.CommandText = "Update Items SET Item='' WHERE ID=" & ID
             SqlCommand.ExecuteNonQuery()
             SqlConnection.Close()

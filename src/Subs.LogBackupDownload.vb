@@ -327,7 +327,7 @@ Partial Module Subs
             strText = ""
             ' A non-HTTP address makes this cast throw, which ends up in the outer Catch.
             CType(myWebRequest, System.Net.HttpWebRequest).UserAgent = "Mozilla/4.0 (compatible; MSIE 6.0; Windows NT 5.1; SV1; .NET CLR 1.1.4322; .NET CLR 2.0.50727)"
-            Dim myWebResponse As System.Net.WebResponse
+            Dim myWebResponse As System.Net.WebResponse = Nothing
 
             Try
                 myWebResponse = myWebRequest.GetResponse()
@@ -337,6 +337,10 @@ Partial Module Subs
 
             Catch Ex As Exception
                 Err_ = Ex.Message
+                ' An error answer such as a 404 page holds its connection until its response is
+                ' closed, and so does a response that failed while being read.
+                If TypeOf Ex Is System.Net.WebException AndAlso CType(Ex, System.Net.WebException).Response IsNot Nothing Then CType(Ex, System.Net.WebException).Response.Close()
+                If myWebResponse IsNot Nothing Then myWebResponse.Close()
             End Try
             My.Application.DoEvents()
 

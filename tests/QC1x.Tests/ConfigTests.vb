@@ -98,6 +98,7 @@ Public Class ConfigTests
         Run("Set_Language")
         Assert.Equal("Datei", Module1.q(2))
         Assert.Equal("Depot", Module1.q(5))
+        Assert.Equal("Alle aufklappen", DevExpress.XtraGrid.Localization.GridLocalizer.Active.GetLocalizedString(DevExpress.XtraGrid.Localization.GridStringId.MenuGroupPanelFullExpand))
         ' Without a language file the texts stay as they are.
         Module1.file_Lng = Path.Combine(dir, "missing.lng")
         Run("Set_Language")

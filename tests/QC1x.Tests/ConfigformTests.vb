@@ -468,11 +468,18 @@ Public Class ConfigformTests
 
     <Fact>
     Public Sub Import_mode_2_makes_one_item_per_security_in_a_new_depot()
-        SetImport(ImportFile("NEWA;2024-03-14;1.5", "NEWA;2024-03-15;2.5", "NEWB;2024-03-15;4"), "[&WKN];[&Date];[&Quote]")
-        f.Click("BarButtonItem46")
-        Dim depot As Integer = CInt(f.Scalar("SELECT MAX(DepotID) FROM Depots WHERE DepotName='Import'"))
-        Assert.Equal(2, CInt(f.Scalar("SELECT COUNT(*) FROM Items WHERE DepotID=" & depot)))
-        Assert.Equal(4.0, CDbl(f.Scalar("SELECT SUM(Hist.Quote) FROM Hist INNER JOIN Items ON Hist.ID=Items.ID WHERE Items.WKN='NEWA' AND Items.DepotID=" & depot)))
+        ' A placeholder row that an earlier run left behind stays as it is.
+        Dim left As Integer = NewItem(NewDepot("Left"), "QCnew")
+        Try
+            SetImport(ImportFile("NEWA;2024-03-14;1.5", "NEWA;2024-03-15;2.5", "NEWB;2024-03-15;4"), "[&WKN];[&Date];[&Quote]")
+            f.Click("BarButtonItem46")
+            Dim depot As Integer = CInt(f.Scalar("SELECT MAX(DepotID) FROM Depots WHERE DepotName='Import'"))
+            Assert.Equal(2, CInt(f.Scalar("SELECT COUNT(*) FROM Items WHERE DepotID=" & depot)))
+            Assert.Equal(4.0, CDbl(f.Scalar("SELECT SUM(Hist.Quote) FROM Hist INNER JOIN Items ON Hist.ID=Items.ID WHERE Items.WKN='NEWA' AND Items.DepotID=" & depot)))
+            Assert.Equal("QCnew", f.Scalar("SELECT Item FROM Items WHERE ID=" & left))
+        Finally
+            f.Exec("DELETE FROM Items WHERE ID=" & left)
+        End Try
     End Sub
 
     <Fact>
@@ -482,6 +489,11 @@ Public Class ConfigformTests
         SetImport(ImportFile("IMPP;14:30;15.03.2024;9.5"), "[&WKN];[&Time];[&Date.Day].[&Date.Month].[&Date.Year];[&Quote]")
         f.Click("BarButtonItem29")
         Assert.Equal(#3/15/2024 2:30:00 PM#, CDate(f.Scalar("SELECT QuoteDate FROM Hist WHERE ID=" & item)))
+        ' Hour 24 rejects its row, and hour 23 is the last one taken.
+        SetImport(ImportFile("IMPP;24:00;16.03.2024;9.5", "IMPP;23:15;17.03.2024;9.5"), "[&WKN];[&Time.Hour]:[&Time.Minute];[&Date.Day].[&Date.Month].[&Date.Year];[&Quote]")
+        f.Click("BarButtonItem29")
+        Assert.Equal(#3/17/2024 11:15:00 PM#, CDate(f.Scalar("SELECT MAX(QuoteDate) FROM Hist WHERE ID=" & item)))
+        Assert.Equal(2, CInt(f.Scalar("SELECT COUNT(*) FROM Hist WHERE ID=" & item)))
     End Sub
 
     <Fact>

@@ -388,24 +388,38 @@ Public Class StartJobsTests
 
     <Fact>
     Public Sub New_item_is_added_to_the_selected_portfolio()
-        Dim id As Integer = NewDepot("Items")
-        f.SelectDepot(id)
-        f.Click("BarButtonItem12")
-        Assert.Equal(1, CInt(f.Scalar("SELECT COUNT(*) FROM Items WHERE DepotID=" & id)))
-        Assert.Equal(0, CInt(f.Scalar("SELECT COUNT(*) FROM Items WHERE Item='QCnew'")))
+        ' A placeholder row that an earlier run left behind stays as it is.
+        Dim left As Integer = NewItem(NewDepot("Left"), "QCnew")
+        Try
+            Dim id As Integer = NewDepot("Items")
+            f.SelectDepot(id)
+            f.Click("BarButtonItem12")
+            Assert.Equal(1, CInt(f.Scalar("SELECT COUNT(*) FROM Items WHERE DepotID=" & id)))
+            Assert.Equal(left, CInt(f.Scalar("SELECT ID FROM Items WHERE Item='QCnew'")))
+            Assert.Equal(1, CInt(f.Scalar("SELECT COUNT(*) FROM Items WHERE Item='QCnew'")))
+        Finally
+            f.Exec("DELETE FROM Items WHERE ID=" & left)
+        End Try
     End Sub
 
     <Fact>
     Public Sub Copy_item_copies_its_quotes()
-        Dim d As Integer = NewDepot("Copies")
-        Dim id As Integer = NewItem(d, "Orig")
-        f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",10,'20240102 10:00:00')")
-        f.Ui(Sub() f.Form.Fill_Tables())
-        f.SelectDepot(d)
-        f.FocusItem(id)
-        f.Click("BarButtonItem39")
-        Assert.Equal(2, CInt(f.Scalar("SELECT COUNT(*) FROM Items WHERE Item='Orig'")))
-        Assert.Equal(2, CInt(f.Scalar("SELECT COUNT(*) FROM Hist INNER JOIN Items ON Hist.ID=Items.ID WHERE Items.Item='Orig'")))
+        ' A placeholder row that an earlier run left behind stays as it is.
+        Dim left As Integer = NewItem(NewDepot("LeftTmp"), "QC_Tmp")
+        Try
+            Dim d As Integer = NewDepot("Copies")
+            Dim id As Integer = NewItem(d, "Orig")
+            f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",10,'20240102 10:00:00')")
+            f.Ui(Sub() f.Form.Fill_Tables())
+            f.SelectDepot(d)
+            f.FocusItem(id)
+            f.Click("BarButtonItem39")
+            Assert.Equal(2, CInt(f.Scalar("SELECT COUNT(*) FROM Items WHERE Item='Orig' AND DepotID=" & d)))
+            Assert.Equal(2, CInt(f.Scalar("SELECT COUNT(*) FROM Hist INNER JOIN Items ON Hist.ID=Items.ID WHERE Items.Item='Orig'")))
+            Assert.Equal("QC_Tmp", f.Scalar("SELECT Item FROM Items WHERE ID=" & left))
+        Finally
+            f.Exec("DELETE FROM Items WHERE ID=" & left)
+        End Try
     End Sub
 
     <Fact>
@@ -537,6 +551,45 @@ Public Class StartJobsTests
     <Fact>
     Public Sub Export_quotes_writes_the_custom_format()
         Assert.Contains("ExpItem;WExpItem;" & Format(42.5, "0.0000"), ExportQuote("Exp", "ExpItem", "42.5", "[&Name];[&WKN];[&Quote]"))
+        ' A date range into a file per security in a folder with a space, then launched with the
+        ' file: the next day's midnight quote is outside the range, the line break reaches the
+        ' security's file too, two securities of one name without quotes end the export normally,
+        ' and the program gets the file as one argument.
+        Dim d As Integer = NewDepot("ExpRange")
+        NewItem(d, "Twin")
+        NewItem(d, "Twin")
+        Dim id As Integer = NewItem(d, "RangeItem")
+        f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",1.5,'20240105 12:00:00')")
+        f.Exec("INSERT Hist (ID,Quote,QuoteDate) VALUES (" & id & ",2.5,'20240106 00:00:00')")
+        f.Ui(Sub() f.Form.Fill_Tables())
+        f.SelectDepot(d)
+        Dim folder As String = Path.Combine(f.Data, "export range")
+        Directory.CreateDirectory(folder)
+        Dim script As String = Path.Combine(f.Data, "launched.sh")
+        System.IO.File.WriteAllText(script, "#!/bin/sh" & vbLf & "echo ""$#:$1"" > """ & script & ".txt""" & vbLf)
+        Process.Start("chmod", "+x " & script).WaitForExit()
+        Config.exportfile = Path.Combine(folder, "q.txt")
+        Config.exportformat_custom1 = "[&Name][&BR][&Date];[&Quote]"
+        Config.exportall = True
+        Config.exportFrom = #1/1/2024#
+        Config.exportTo = #1/5/2024#
+        Config.exportseparate = True
+        Config.exportexe_custom1 = script
+        Config.exportlaunch_custom1 = 255
+        Config.exportlaunchParam_custom1 = 255
+        Try
+            f.Click("BarButtonItem34")
+            Assert.Equal({"RangeItem", "05.01.2024;" & Format(1.5, "0.0000")}, System.IO.File.ReadAllLines(Path.Combine(folder, "q_RangeItem.txt")))
+            Dim waited As Integer = 0
+            Do Until System.IO.File.Exists(script & ".txt") OrElse waited > 100
+                Thread.Sleep(100) : waited += 1
+            Loop
+            Assert.Equal("1:" & Config.exportfile, System.IO.File.ReadAllText(script & ".txt").Trim())
+        Finally
+            Config.exportall = False
+            Config.exportseparate = False
+            Config.exportlaunch_custom1 = 0
+        End Try
     End Sub
 
     <Fact>

@@ -80,13 +80,19 @@ Public Class WebTests
     ''' <summary>Downloads the history of an item from its source (HistSource) as the settings
     ''' dialog's batch does (the default Item instance, exchange from the item), and checks that Hist
     ''' holds the daily quotes of the data from d1 to d2.</summary>
-    Private Sub History_is_the_data_of_the_range(histSource As Integer, ticker As String, isin As String, wkn As String)
-        Dim id As Integer = NewItem("H" & histSource & ticker, wkn, isin, ticker, "HistSource,StockExchange", histSource & ",0")
+    Private Sub History_is_the_data_of_the_range(histSource As Integer, ticker As String, isin As String, wkn As String, Optional culture As String = "de-DE")
+        Dim id As Integer = NewItem("H" & histSource & ticker & culture, wkn, isin, ticker, "HistSource,StockExchange", histSource & ",0")
         Dim d1 As Date = #3/4/2024#, d2 As Date = #3/15/2024#
         f.Ui(Sub()
                  Dim forms As Object = GetType(Start).Assembly.GetType("QC1x.My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(Nothing)
                  Dim dlg As Item = forms.GetType().GetProperty("Item", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(forms)
-                 dlg.Hist_Quotes(f.Form.QCDataSet.QCview.FindById(id), False, d1, d2)
+                 Dim own As CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+                 Threading.Thread.CurrentThread.CurrentCulture = New CultureInfo(culture)
+                 Try
+                     dlg.Hist_Quotes(f.Form.QCDataSet.QCview.FindById(id), False, d1, d2)
+                 Finally
+                     Threading.Thread.CurrentThread.CurrentCulture = own
+                 End Try
              End Sub)
         Dim expected As List(Of String) = Quotes(ticker).Where(Function(r) r(1) >= Format(d1, "yyyy-MM-dd") AndAlso r(1) <= Format(d2, "yyyy-MM-dd")).
             Select(Function(r) r(1) & ";" & String.Join(";", {3, 4, 5, 6}.Select(Function(i) CDbl(Val(r(i))).ToString("0.00##", Inv))) & ";" & If(r(7) = "", "0", r(7))).ToList()
@@ -120,6 +126,12 @@ Public Class WebTests
     <Fact>
     Public Sub Update_item_writes_the_quote_of_a_server_from_the_server_list()
         Config.LastServerUpdate = ""
+        ' A server list that cannot be downloaded is logged.
+        Config.ProxyPort = 1
+        Dim logged As String = File.ReadAllText(Module1.file_Log)
+        f.Ui(Sub() f.CallPrivate("Check_Servers"))
+        Config.ProxyPort = WebFixture.Port
+        Assert.Contains(q(120) & ": ", File.ReadAllText(Module1.file_Log).Substring(logged.Length))
         f.Ui(Sub()
                  f.CallPrivate("Check_Servers")
                  f.Form.Fill_Tables()
@@ -145,9 +157,11 @@ Public Class WebTests
 
     <Fact>
     Public Sub Historical_quotes_from_source_3_are_the_daily_quotes_of_the_range()
-        ' Source 3 asks for the ISIN and reads the HTML table.
+        ' Source 3 asks for the ISIN and reads the HTML table, whose German dates and numbers
+        ' are read the same under another regional setting.
         Dim s As String() = Data("securities.csv")(2)
         History_is_the_data_of_the_range(3, s(3), s(2), s(1))
+        History_is_the_data_of_the_range(3, s(3), s(2), s(1), "en-US")
     End Sub
 
     ' ---- Update_News, the ticker's feeds ----
